@@ -1,0 +1,55 @@
+Partial Class frmMain
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents pnlTitulo As Panel
+    Friend WithEvents lblTitulo As Label
+    Friend WithEvents pnlMenu As Panel
+    Friend WithEvents pnlAcciones As Panel
+    Friend WithEvents btnTramadoFondo As FontAwesome.Sharp.IconButton
+    Friend WithEvents pnlLogo As Panel
+    Friend WithEvents picLogoTelsarex As PictureBox
+    Friend WithEvents btnInformacion As Syncfusion.WinForms.Controls.SfButton
+    Friend WithEvents btnConfiguracion As Syncfusion.WinForms.Controls.SfButton
+    Friend WithEvents btnRitmos As Syncfusion.WinForms.Controls.SfButton
+    Friend WithEvents btnComunicacion As Syncfusion.WinForms.Controls.SfButton
+    Friend WithEvents btnTest As Syncfusion.WinForms.Controls.SfButton
+    Friend WithEvents btnTelemandos As Syncfusion.WinForms.Controls.SfButton
+    Friend WithEvents pnlConfiguracion As Panel
+    Friend WithEvents pnlContenedorFormularios As Panel
+    Friend WithEvents btnFotocelula As Syncfusion.WinForms.Controls.SfButton
+    Friend WithEvents mnuContextual As Syncfusion.Windows.Forms.Tools.ContextMenuStripEx
+    Friend WithEvents mnuOpcion1 As ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem1 As ToolStripMenuItem
+    Friend WithEvents OpenFileDialog1 As OpenFileDialog
+    Friend WithEvents SaveFileDialog1 As SaveFileDialog
+    Friend WithEvents SfToolTip1 As Syncfusion.Windows.Forms.SfToolTip
+    Friend WithEvents btnGPS As Syncfusion.WinForms.Controls.SfButton
+    Friend WithEvents cmbListaPuertos2 As ComboBox
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Label4 As Label
+    Friend WithEvents SfScrollFrame1 As Syncfusion.WinForms.Controls.SfScrollFrame
+    Friend WithEvents comActivo As IO.Ports.SerialPort
+    Friend WithEvents ImageListFlags As ImageList
+    Friend WithEvents lblMainColor As Label
+    Friend WithEvents picMainColor As PictureBox
+    Friend WithEvents lblMainDivergencia As Label
+    Friend WithEvents tmrGetCursor As System.Windows.Forms.Timer
+    Friend WithEvents ImageListButtons As ImageList
+    Friend WithEvents lnkPuertos As LinkLabel
+    Friend WithEvents pnlFondoBotonesMain As Panel
+    Friend WithEvents btnAyuda As FontAwesome.Sharp.IconButton
+    Friend WithEvents btnEscribirBaliza As FontAwesome.Sharp.IconButton
+    Friend WithEvents btnMinimizar2 As FontAwesome.Sharp.IconButton
+    Friend WithEvents btnMaximizar2 As FontAwesome.Sharp.IconButton
+    Friend WithEvents btnMinimizar As FontAwesome.Sharp.IconButton
+    Friend WithEvents btnCerrar2 As FontAwesome.Sharp.IconButton
+    Friend WithEvents btnCerrar As FontAwesome.Sharp.IconButton
+    Friend WithEvents btnMaximizar As FontAwesome.Sharp.IconButton
+    Friend WithEvents picLogoTELSAREXInv As PictureBox
+    Friend WithEvents Panel3 As Panel
+    Friend WithEvents btnLeerBaliza As FontAwesome.Sharp.IconButton
+    Friend WithEvents cmbIdiomas As Syncfusion.WinForms.ListView.SfComboBox
+    Friend WithEvents cmbListaPuertos As Syncfusion.WinForms.ListView.SfComboBox
+    Friend WithEvents pnlPuerto As Panel
+End Class
