@@ -193,6 +193,11 @@ Module ModComun
         End Try
     End Function
 
+    'Copia independiente de una trama, para guardarla en una lista de tramas
+    Public Function ArrayCopy(ByVal TramaIn() As Byte) As Byte()
+        Return CType(TramaIn.Clone(), Byte())
+    End Function
+
     Public Sub AddTitleGbox(gboxIn As GradientPanelExt, Titulo As String, Optional Ancho As Integer = 200)
         Try
             ' Old primitives are cleared so repeated calls replace the title instead of stacking a

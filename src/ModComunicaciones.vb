@@ -576,18 +576,18 @@ ManejadeoManual_COM_Ocupado:
                 Select Case mvarTipoDispositivoSegunTramaWho
                     Case "B360"
                         Console.WriteLine("B360" & vbNewLine)
-                        Dim TramaB360() As Byte
-                        TramaB360 = {64, 51, 54, 48, 13, &H0, &H0, &H0, &H0, &H0, 1, &H60, &HC2} '@360
+                        Dim TramaB360Who() As Byte
+                        TramaB360Who = {64, 51, 54, 48, 13, &H0, &H0, &H0, &H0, &H0, 1, &H60, &HC2} '@360
                         RespuestaEsperada = {35, 51, 54, 48, 13, 0, 0, 0, 0, 0, 1}
-                        Dim resul As Boolean = EnviarTrama_OtrosDispositivos(TramaB360, RespuestaEsperada, 4000, 3)
+                        Dim resul As Boolean = EnviarTrama_OtrosDispositivos(TramaB360Who, RespuestaEsperada, 4000, 3)
                         DesconectarCom()
                         If resul Then Return "DISPOSITIVO_B360"
                     Case "MF20"
                         Console.WriteLine("MF20" & vbNewLine)
-                        Dim TramaMF20() As Byte
-                        TramaMF20 = {64, 77, 70, 50, 13, &H0, &H0, &H0, &H0, &H0, 1, &HA5, &H45} '@MF2
+                        Dim TramaMF20Who() As Byte
+                        TramaMF20Who = {64, 77, 70, 50, 13, &H0, &H0, &H0, &H0, &H0, 1, &HA5, &H45} '@MF2
                         RespuestaEsperada = {35, 77, 70, 50, 13, 0, 0, 0, 0, 0, 1}
-                        Dim resul As Boolean = EnviarTrama_OtrosDispositivos(TramaMF20, RespuestaEsperada, 4000, 3)
+                        Dim resul As Boolean = EnviarTrama_OtrosDispositivos(TramaMF20Who, RespuestaEsperada, 4000, 3)
                         DesconectarCom()
                         If resul Then Return "DISPOSITIVO_MF20"
                     Case "MF07"

@@ -480,6 +480,37 @@ Module ModConstantes
         VERSION_TABLA_RITMOS
         NOTA_PRO
         ESTADO_AIS
+        'Grupos de lectura (no coinciden con los subcomandos 0..10 que también se piden)
+        LECTURA_MODO_PRODUCCION = 20
+        LECTURA_VERIFICACION_ALIMENTACION_CONFIRMACION = 21
+        LECTURA_SEGURIDAD_BALIZA_PLACA_ALIMENTACION = 22
+    End Enum
+
+    'Llamada a EnviarConfiguracion_Baliza desde el formulario PRO: la escritura de la configuración PRO
+    Public Enum TipoLLamadaEnviarConfiguracion_Baliza
+        FormularioAcual = SUBCOMANDO_ESCRITURA.CONFIGURACION_PRO
+    End Enum
+
+    'Tablas de la baliza que se leen por registro
+    Public Enum TABLAS
+        HW = SUBCOMANDO_LECTURA.CONFIGURACION
+    End Enum
+
+    'Resultado de la lectura de ritmos personales: cualquier valor distinto de OK es fallo
+    Public Enum RESULTADO_LECTURA
+        RITMOS_PERSONALES = 0
+        OK = 1
+        ERROR_NO_OK = 2
+    End Enum
+
+    'Tipos de baliza, con los números de CTE_TIPO_BALIZA_*. Las de producción: MF08 con Bluetooth, MF09 por cable
+    Public Enum TIPO_BALIZA
+        TEXTO360 = CTE_TIPO_BALIZA_B360
+        MF07 = CTE_TIPO_BALIZA_MF07
+        MF08 = CTE_TIPO_BALIZA_MF08
+        MF09 = CTE_TIPO_BALIZA_MF09
+        PRODUCCION_BLUETOOTH = CTE_TIPO_BALIZA_MF08
+        PRODUCCION_CABLE = CTE_TIPO_BALIZA_MF09
     End Enum
 
     Public Enum SUBCOMANDO_ESCRITURA
@@ -540,6 +571,7 @@ Module ModConstantes
         BASICO = 0
         TELSAREX = 1
         TELLELIO = 2
+        AVANZADO = 3
     End Enum
 
     Public mvarModoUsuario As MODO_USUARIO = MODO_USUARIO.BASICO

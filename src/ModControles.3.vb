@@ -222,7 +222,7 @@ ErrorControlado:
                     ' The colour is reset before the value is set, so a red mark from an earlier
                     ' change does not stay.
                     Ctrl.ForeColor() = Color.Black
-                    If TypeOf Ctrl Is CheckBox Then Ctrl.ForeColor() = COLOR_AZUL_MSM
+                    If TypeOf Ctrl Is CheckBox Then Ctrl.ForeColor() = COLOR_AZUL_TELSAREX
                 End If
 
                 ' TextBoxExt is excluded here so that it reaches its own branch below.

@@ -514,7 +514,7 @@ Partial Module ModControles
             Dim LT As New List(Of Byte())
             If SubComando = SUBCOMANDO_ESCRITURA.CONFIGURACION_PRO Then
                 LT = MontarTramaEscrituraDispositivo_PRO()
-            ElseIf SubComando = SUBCOMANDO_ESCRITURA.BASICA Then
+            ElseIf SubComando = SUBCOMANDO_ESCRITURA.CONFIGURACION_BASICA Then
                 LT = MontarTramaEscrituraDispositivo_BASICA()
             ElseIf SubComando = SUBCOMANDO_ESCRITURA.RITMOS Or SubComando = SUBCOMANDO_ESCRITURA.RITMOS_PERSONALES Then
                 LT = MontarTramaEscrituraDispositivo_RITMOS(RutaFichero)

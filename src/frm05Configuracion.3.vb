@@ -89,7 +89,7 @@ Partial Public Class frm05Configuracion
             ' ya que por cambiar los Paneles Solares, no nos cambia el Tipo de Tablas, a no ser que coincidan a la vez el panel y los leds
             Dim bolRespuesta As Boolean
             Dim mvarTramaDevuelta As String
-            Dim mvarTrama As String
+            Dim mvarTrama As Byte()
             Dim UnDatoOBytes As Byte()
             mvarTramaDevuelta = ""
             mvarTrama = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, ModConstantes.TABLAS.HW, REGISTROS_HW.TipoTablas, 1)

@@ -308,7 +308,7 @@ Partial Public Class frm05Ritmos
                 dgvRitmosIn.Columns.Add("cDuty", mvarCadenaTraduccion(331))
                 dgvRitmosIn.Columns.Add("cTdest", mvarCadenaTraduccion(332))
 
-                If mvarModoUsuario = User.Standard Then
+                If mvarModoUsuario = MODO_USUARIO.BASICO Then
                     dgvRitmos.Columns("cTdest").Visible = False
                 Else
                     dgvRitmos.Columns("cTdest").Visible = True

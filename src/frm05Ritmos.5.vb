@@ -38,7 +38,6 @@ Partial Public Class frm05Ritmos
 
     End Sub
 
-    Private Delegate Sub Delegate_Escritura_Ritmos_EnDispositivo(VersionIn As String)
     Private Sub Escritura_Ritmos_EnDispositivo_ConDelegado(VersionIn As String)
 
         Try
@@ -176,7 +175,6 @@ Partial Public Class frm05Ritmos
 
     End Sub
 
-    Private Delegate Sub Delegate_LecturaRitmosDesdeDispositivo(EsRitmoPersonal As Boolean)
     Private Sub Lectura_Ritmos_DesdeDispositivo_ConDelegado(EsRitmoPersonal As Boolean)
 
         Try

@@ -3,12 +3,6 @@ Imports System.Runtime.InteropServices
 Partial Class frmMain
     Inherits System.Windows.Forms.Form
 
-    <DllImport("user32.DLL", EntryPoint:="ReleaseCapture")>
-    Private Shared Sub ReleaseCapture()
-    End Sub
-    <DllImport("user32.DLL", EntryPoint:="SendMessage")>
-    Private Shared Sub SendMessage(hWnd As IntPtr, wMsg As Integer, wParam As Integer, lParam As Integer)
-    End Sub
 
 
  Protected Overrides ReadOnly Property CreateParams() As CreateParams

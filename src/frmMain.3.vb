@@ -1,7 +1,7 @@
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Private mvarResultadoLecturaRitmosPersonales As Integer = 2
+    Public mvarResultadoLecturaRitmosPersonales As Integer = 2
 
     Sub New()
         Try
@@ -119,7 +119,7 @@ Partial Public Class frmMain
             Me.MaximizedBounds = Screen.PrimaryScreen.WorkingArea
 
             'DESHABILITO EL BOTON DE CONFIGURACION: F05CONFIGURACION
-            If mvarModoUsuario = MODO_USUARIO.USUARIO_FABRICA Then
+            If mvarModoUsuario = MODO_USUARIO.BASICO Then
 
                 'Cargamos el panel del Puerto COM en el nivel del botón CONFIGURACION [btnConfiguracion]
                 pnlPuerto.Top = btnConfiguracion.Top

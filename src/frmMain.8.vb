@@ -7,7 +7,6 @@ Partial Public Class frmMain
     Public Delegate Sub Delegado_EscribirLogBT_Panel(ByVal TextoIn As String)
     Public Delegate Sub Delegado_EscribirReintentos(ByVal TextoIn As String)
     Public Delegate Sub Delegado_InicializarBotonBT()
-    Public Delegate Sub Delegate_ImportarFichero(ByVal RutaFichero As String)
 
     Public Enum Opciones_Controles As Integer
         Informacion = 0

@@ -1,0 +1,22 @@
+Namespace My
+
+  'Arranque de la aplicación: el formulario principal es la instancia por defecto de frmMain,
+  'por la que los módulos acceden a la ventana principal (frmMain.comActivo, ...).
+  Partial Friend Class MyApplication
+
+    <Global.System.Diagnostics.DebuggerStepThroughAttribute()> _
+    Public Sub New()
+      MyBase.New(Global.Microsoft.VisualBasic.ApplicationServices.AuthenticationMode.Windows)
+      Me.IsSingleInstance = False
+      Me.EnableVisualStyles = True
+      Me.SaveMySettingsOnExit = True
+      Me.ShutDownStyle = Global.Microsoft.VisualBasic.ApplicationServices.ShutdownMode.AfterMainFormCloses
+    End Sub
+
+    <Global.System.Diagnostics.DebuggerStepThroughAttribute()> _
+    Protected Overrides Sub OnCreateMainForm()
+      Me.MainForm = Global.elnevo.frmMain
+    End Sub
+  End Class
+
+End Namespace
