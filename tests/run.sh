@@ -1,0 +1,11 @@
+#!/bin/bash
+# Builds the program, the stand-ins and the tests, then runs the tests under Mono with a virtual display.
+# The runner is copied beside the tests so that the program finds lng/ and the tables where it looks for them.
+set -e
+cd "$(dirname "$0")/.."
+dotnet build tests/elnevo.Tests.vbproj -nologo -v q -clp:ErrorsOnly
+out=tests/bin/Debug/net48
+cp ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/* "$out/"
+cd "$out"
+export MONO_IOMAP=all
+xvfb-run -a -s "-screen 0 1280x1024x24" mono xunit.console.exe elnevo.Tests.dll -parallel none -noshadow "$@"
