@@ -1,0 +1,5 @@
+Public Class frmTest
+
+    Public mvarFormularioModificado As Boolean = False
+
+End Class
