@@ -221,7 +221,7 @@ Module ModComun
         Try
             Dim camposSinEvento As New Generic.SortedList(Of String, String())
 
-            ' The first three characters of the form name are dropped, so "f05GPS" gives "GPS".
+            ' The first three characters of the form name are dropped, so "frm05Telemandos" gives "05Telemandos".
             ' The forms below use their own lists instead.
             Dim aCuales() As String = {frmIn.Name.Substring(3)}
 
@@ -235,6 +235,8 @@ Module ModComun
                 aCuales = {"ConfigPro", "Calculos"}
             ElseIf frmIn.Name = f05GPS.Name Then
                 aCuales = {"GPS", "EstGPSp3"}
+            ElseIf frmIn.Name = f05Fotocelula.Name Then
+                aCuales = {"Fotocelula"}
             End If
 
             For x = 0 To aCuales.Count - 1
