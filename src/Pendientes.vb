@@ -17,8 +17,4 @@ Module Pendientes
         Throw New NotImplementedException("GetListaControles: issue 5")
     End Function
 
-    Public Function BuscarActualizaciones(ByVal Url As String, ByVal VersionActual As String, ByVal Silencioso As Boolean) As String
-        Throw New NotImplementedException("BuscarActualizaciones: issue 4")
-    End Function
-
 End Module
