@@ -212,8 +212,11 @@ Namespace Syncfusion.WinForms.ListView
                     Next
                 End If
                 mvarCombo.EndUpdate()
-                ' A new list starts with its first item selected.
+                ' A new list starts with its first item selected; filling it is not a user's choice,
+                ' so SelectedIndexChanged is not raised.
+                mvarSilencio = True
                 If mvarCombo.Items.Count > 0 Then mvarCombo.SelectedIndex = 0
+                mvarSilencio = False
             End Set
         End Property
 
@@ -242,12 +245,15 @@ Namespace Syncfusion.WinForms.ListView
             End Get
             Set(value As String)
                 Dim i As Integer = If(String.IsNullOrEmpty(value), -1, mvarCombo.FindStringExact(value))
+                ' Setting the text selects silently, without SelectedIndexChanged.
+                mvarSilencio = True
                 If i >= 0 OrElse mvarCombo.DropDownStyle = ComboBoxStyle.DropDownList Then
                     mvarCombo.SelectedIndex = i
                 Else
                     mvarCombo.SelectedIndex = -1
                     mvarCombo.Text = value
                 End If
+                mvarSilencio = False
             End Set
         End Property
 
@@ -279,8 +285,10 @@ Namespace Syncfusion.WinForms.ListView
             mvarCombo.Focus()
         End Sub
 
+        Private mvarSilencio As Boolean
+
         Private Sub mvarCombo_SelectedIndexChanged(sender As Object, e As EventArgs) Handles mvarCombo.SelectedIndexChanged
-            RaiseEvent SelectedIndexChanged(Me, e)
+            If Not mvarSilencio Then RaiseEvent SelectedIndexChanged(Me, e)
         End Sub
 
         Private Sub mvarCombo_TextChanged(sender As Object, e As EventArgs) Handles mvarCombo.TextChanged
