@@ -110,6 +110,7 @@ Module ModComunicaciones
                 Mi_Sleep(1000)
                 frmMain.comActivo.Open()
             End Try
+            If Type.GetType("Mono.Runtime") IsNot Nothing Then frmMain.SondearPuerto_Mono()
 
             Return True
         Catch ex As Exception

@@ -186,6 +186,26 @@ Partial Public Class frmMain
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Mono never raises SerialPort.DataReceived, and comActivo_DataReceived is the program's only
+    ''' way to receive. Under Mono, ConectarCom starts this once: a background thread that calls the
+    ''' handler whenever bytes are waiting on the open port.
+    ''' </summary>
+    Public Sub SondearPuerto_Mono()
+        If mvarHiloSondeoMono IsNot Nothing Then Exit Sub
+        mvarHiloSondeoMono = New Thread(Sub()
+                                            Do
+                                                Try
+                                                    If comActivo.IsOpen AndAlso comActivo.BytesToRead > 0 Then comActivo_DataReceived(comActivo, Nothing)
+                                                Catch ex As Exception
+                                                End Try
+                                                Thread.Sleep(10)
+                                            Loop
+                                        End Sub) With {.IsBackground = True}
+        mvarHiloSondeoMono.Start()
+    End Sub
+    Private mvarHiloSondeoMono As Thread
+
     Private Sub frmMain_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         Try
 
