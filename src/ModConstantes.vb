@@ -333,6 +333,78 @@ Module ModConstantes
     Public mvarFraseAtencionModoFotocelula As String = ""
     Public mvarFraseAtencionRecalcularRitmo As String = ""
 
+    ' Índices de mvarCadenaTraduccion (línea del fichero lng\*.lng) de los textos del formulario principal
+    Public Const cFraseVersion As Integer = 3
+    Public Const cFrase_130_PuertoCOM As Integer = 130
+    Public Const cfrase_131_TELSAREX As Integer = 131
+    Public Const cA_CFR00 As Integer = 900
+    Public Const cCFR01 As Integer = 901
+    Public Const cCFR02 As Integer = 902
+    Public Const cCFR03 As Integer = 903
+    Public Const cCFR04 As Integer = 904
+    Public Const cA_249_GPS As Integer = 249
+    Public Const cCFR05 As Integer = 905
+    Public Const cCFR06 As Integer = 906
+    Public Const cCFR07 As Integer = 907
+    Public Const cCFR08 As Integer = 908
+    Public Const cCFR09 As Integer = 154
+    Public Const cCFR10 As Integer = 155
+    Public Const cCFR11 As Integer = 909
+    Public Const cCF12 As Integer = 137
+    Public Const cCF13 As Integer = 138
+    Public Const cCF14 As Integer = 910
+    Public Const cCFR15 As Integer = 911
+    Public Const cCFR16 As Integer = 103
+    Public Const cVF_W_MAIN_MnuContextual As Integer = 912
+    Public Const cVF_W_MAIN_OPCIONMnu1 As Integer = 913
+    Public Const cVF_W_MAIN_OPCIONMnu2 As Integer = 914
+    Public Const cFrase_OtrosDispositivosBT As Integer = 747
+    Public Const cFrase_TituloResultadoBT As Integer = 915
+    Public Const cTextoConexion As Integer = 703
+    Public Const cFraseDesconectado As Integer = 698
+    Public Const cFrase_460_ConnectGPRS As Integer = 702
+    Public Const cFrase_ConfDefecto_Refrescar As Integer = 916
+    Public Const cFrase_TerminosConexion As Integer = 917
+    Public Const cFrase_CancelarEditar As Integer = 182
+    Public Const cFRase_bt_producto As Integer = 918
+    Public Const cFrase_SeleccionarPuerto As Integer = 919
+    Public Const cFrase_Alarmas As Integer = 318
+    Public Const RF_CFR12 As Integer = 920
+    Public Const RF_CFR13 As Integer = 921
+    Public Const RF_CFR14 As Integer = 922
+
+    ' Índices de mvarCadenaTraduccion de los mensajes de revisión y lectura de la baliza
+    Public Enum CTE_CADENA
+        TEXTO_BALIZA_REQUERIDO = 930
+        TEXTO_CONTRASEÑA_IRDA = 931
+        TEXTO_CONTRASEÑA_BLUETOOTH_REQUERIDO = 1047
+        TEXTO_CONTRASEÑA_BLUETOOTH_REQUERIDO_NEW = 1038
+        CUADRO_HIBERNACION_FECHAS_IGUALES = 932
+        CUADRO_FOTOCELULA_ERROR_ATENUADO = 933
+        CUADRO_FOTOCELULA_ERROR_ATENUADO_2 = 934
+        CUADRO_FOTOCELULA_ERROR_ATENUADO_3 = 935
+        CUADRO_GPS_ZONAS_HORARIAS = 936
+        CUADRO_GPS_ZONA_VERANO_FORZAR_COLOR = 937
+        CUADRO_GPS_ZONA_VERANO_FORZAR_COLOR_2 = 938
+        CUADRO_RITMOS_SUGERENCIA_AUTOMATICO = 939
+        CUADRO_RITMOS_TEXTO_POWER_PWM_1 = 940
+        ERROR_LECTURA_TRAMAS_TECNICO = 941
+        ERROR_LECTURA_TRAMAS_TECNICO_2 = 942
+        TEXTO_LECTURA_DATOS = 943
+        MENSAJE_LECTURA_RITMOS_CORRECTA = 944
+        MENSAJE_LECTURA_RITMOS_ERROR = 945
+        MENSAJE_LECTURA_CORRECTA = 946
+    End Enum
+
+    ' Índices de mvarCadenaTraduccion de los colores del combo cmbConfProColor
+    Public Enum Registro
+        f07_Blanca = 283
+        f07_Verde = 284
+        f07_Roja = 285
+        f07_Amarilla = 286
+        f07_Azul = 287
+    End Enum
+
 #End Region
 
 
