@@ -126,6 +126,7 @@ Namespace Syncfusion.WinForms.ListView
             End Get
             Set(value As Integer)
                 mvarItemHeight = Math.Max(1, value)
+                mvarCombo.ItemHeight = mvarItemHeight
                 mvarCombo.Invalidate()
             End Set
         End Property
@@ -137,11 +138,47 @@ Namespace Syncfusion.WinForms.ListView
         End Sub
     End Class
 
+    ''' <summary>The hosted ComboBox; it tells when its list is about to open, before the list
+    ''' is sized, so that a handler can still refill it.</summary>
+    Friend Class ComboInterno
+        Inherits ComboBox
+
+        Private mvarAvisado As Boolean
+
+        Public Event Abriendo As EventHandler
+
+        Private Sub Avisar()
+            If mvarAvisado Then Return
+            mvarAvisado = True
+            RaiseEvent Abriendo(Me, EventArgs.Empty)
+        End Sub
+
+        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            If e.Button = MouseButtons.Left AndAlso Not DroppedDown Then Avisar()
+            MyBase.OnMouseDown(e)
+        End Sub
+
+        Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
+            If Not DroppedDown AndAlso (e.KeyCode = Keys.F4 OrElse (e.Alt AndAlso (e.KeyCode = Keys.Down OrElse e.KeyCode = Keys.Up))) Then Avisar()
+            MyBase.OnKeyDown(e)
+        End Sub
+
+        Protected Overrides Sub OnDropDown(e As EventArgs)
+            Avisar()
+            MyBase.OnDropDown(e)
+        End Sub
+
+        Protected Overrides Sub OnDropDownClosed(e As EventArgs)
+            mvarAvisado = False
+            MyBase.OnDropDownClosed(e)
+        End Sub
+    End Class
+
     Public Class SfComboBox
         Inherits Control
         Implements ISupportInitialize
 
-        Private WithEvents mvarCombo As New ComboBox()
+        Private WithEvents mvarCombo As New ComboInterno()
         Private ReadOnly mvarLista As DropDownListView
         Private ReadOnly mvarStyle As New Styles.ComboBoxVisualStyle()
         Private mvarDataSource As Object
@@ -287,7 +324,7 @@ Namespace Syncfusion.WinForms.ListView
             OnTextChanged(e)
         End Sub
 
-        Private Sub mvarCombo_DropDown(sender As Object, e As EventArgs) Handles mvarCombo.DropDown
+        Private Sub mvarCombo_Abriendo(sender As Object, e As EventArgs) Handles mvarCombo.Abriendo
             RaiseEvent DropDownOpening(Me, New Events.DropDownOpeningEventArgs())
         End Sub
 

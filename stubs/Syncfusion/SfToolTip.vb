@@ -26,6 +26,7 @@ Namespace Syncfusion.Windows.Forms
         Public Sub New()
             mvarToolTip.OwnerDraw = True
             mvarToolTip.AutoPopDelay = 30000
+            mvarToolTip.ShowAlways = True
         End Sub
 
         Public Sub New(container As IContainer)
