@@ -323,6 +323,7 @@ Partial Class frm05Fotocelula
         '
         'dtpFotoHibernacion_FechaIni
         '
+        Me.dtpFotoHibernacion_FechaIni.DateTimePattern = Syncfusion.WinForms.Input.Enums.DateTimePattern.MonthDay
         Me.dtpFotoHibernacion_FechaIni.Font = New System.Drawing.Font("Roboto", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dtpFotoHibernacion_FechaIni.Location = New System.Drawing.Point(20, 118)
         Me.dtpFotoHibernacion_FechaIni.Name = "dtpFotoHibernacion_FechaIni"
@@ -331,6 +332,7 @@ Partial Class frm05Fotocelula
         '
         'dtpFotoHibernacion_FechaFin
         '
+        Me.dtpFotoHibernacion_FechaFin.DateTimePattern = Syncfusion.WinForms.Input.Enums.DateTimePattern.MonthDay
         Me.dtpFotoHibernacion_FechaFin.Font = New System.Drawing.Font("Roboto", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dtpFotoHibernacion_FechaFin.Location = New System.Drawing.Point(165, 118)
         Me.dtpFotoHibernacion_FechaFin.Name = "dtpFotoHibernacion_FechaFin"
