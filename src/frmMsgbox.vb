@@ -12,6 +12,9 @@ Public Class frmMsgbox
     Public mvarTitulo As String = ""
 
     Private Sub frmMsgbox_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' MsgBoxOni sizes the form from the text before showing it; short texts stay readable.
+        Me.Width = Math.Max(Me.Width, Me.MinimumSize.Width)
+        Me.Height = Math.Max(Me.Height, Me.MinimumSize.Height)
         Me.Text = mvarTitulo
         lblCuerpo.Text = mvarCuerpo
 
