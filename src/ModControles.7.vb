@@ -253,8 +253,8 @@ Partial Module ModControles
     ''' <summary>
     ''' The controls each section holds: key = control name, value(0) = the caption used in
     ''' messages. The sections are the ones the files, the change marks and the general list use;
-    ''' a page name from DetectarCambioDeContenido ("05Informacion", "05Fotocelula") gives its
-    ''' page's section. Only ConfigPro holds cmbConfProPanelesSolares, which tells a PRO file from
+    ''' the information page's name from DetectarCambioDeContenido ("05Informacion") gives its
+    ''' section. Only ConfigPro holds cmbConfProPanelesSolares, which tells a PRO file from
     ''' a main file. Any other name gives an empty list.
     ''' </summary>
     Public Function GetListaControles(ByVal TipoIn As String) As SortedList(Of String, String())
@@ -268,7 +268,7 @@ Partial Module ModControles
                 Lista.Add("nudComBluetoothTiempoWakeUp", {T(17)})
                 Lista.Add("nudComBluetoothTiempoSleep", {T(16)})
                 Lista.Add("txtComIrdaPass", {T(8)})
-            Case CTE_TIPO_FOTOCELULA, "05Fotocelula"
+            Case CTE_TIPO_FOTOCELULA
                 Lista.Add("cmbFotoModoFuncionamiento", {T(70)})
                 Lista.Add("nudFotoAtenuacionNocturna", {T(828)})
                 Lista.Add("nudFotoUmbralNoche", {T(67)})
@@ -281,14 +281,14 @@ Partial Module ModControles
                 Lista.Add("nudFotoOffsetSeguridad", {T(570)})
             Case CTE_TIPO_GPS
                 Lista.Add("chkGpsActivarSincro", {T(92)})
-                Lista.Add("nudGpsOffsetSincronismo", {T(86)})
+                Lista.Add("nudGpsOffsetSincronismo", {T(87)})
                 Lista.Add("cmbGpsZonasHorarias", {T(83)})
             Case CTE_TIPO_ESTADO_GPS_PARTE_1
                 Lista.Add("txtGpsFechaHoraUTC", {"UTC"})
-                Lista.Add("txtGpsFechaHoraLocal", {T(83)})
+                Lista.Add("txtGpsFechaHoraLocal", {"Local"})
             Case CTE_TIPO_ESTADO_GPS_PARTE_2
-                Lista.Add("txtGpsOrtoLocal", {T(87)})
-                Lista.Add("txtGpsOcasoLocal", {T(88)})
+                Lista.Add("txtGpsOrtoLocal", {"Orto"})
+                Lista.Add("txtGpsOcasoLocal", {"Ocaso"})
                 Lista.Add("lblGpsActualmenteEsHorarioVerano", {T(89)})
             Case CTE_TIPO_ESTADO_GPS_PARTE_3
                 ' The summer-time settings go into the main file with the GPS section.
@@ -298,7 +298,7 @@ Partial Module ModControles
             Case CTE_TIPO_ESTADO_GPS_PARTE_4
                 Lista.Add("txtGpsSatelitesEnUso", {T(84)})
                 Lista.Add("txtGpsSatelitesDetectados", {T(85)})
-                Lista.Add("txtGpsCalidadGPS", {T(101)})
+                Lista.Add("txtGpsCalidadGPS", {"QGPS"})
                 Lista.Add("txtGpsLatReal", {T(81)})
                 Lista.Add("txtGpsLonReal", {T(82)})
             Case CTE_TIPO_RITMOS
