@@ -193,6 +193,11 @@ Module ModComun
         End Try
     End Function
 
+    'Copia independiente de una trama, para guardarla en una lista de tramas
+    Public Function ArrayCopy(ByVal TramaIn() As Byte) As Byte()
+        Return CType(TramaIn.Clone(), Byte())
+    End Function
+
     Public Sub AddTitleGbox(gboxIn As GradientPanelExt, Titulo As String, Optional Ancho As Integer = 200)
         Try
             ' Old primitives are cleared so repeated calls replace the title instead of stacking a
@@ -221,7 +226,7 @@ Module ModComun
         Try
             Dim camposSinEvento As New Generic.SortedList(Of String, String())
 
-            ' The first three characters of the form name are dropped, so "f05GPS" gives "GPS".
+            ' The first three characters of the form name are dropped, so "frm05Telemandos" gives "05Telemandos".
             ' The forms below use their own lists instead.
             Dim aCuales() As String = {frmIn.Name.Substring(3)}
 
@@ -235,6 +240,8 @@ Module ModComun
                 aCuales = {"ConfigPro", "Calculos"}
             ElseIf frmIn.Name = f05GPS.Name Then
                 aCuales = {"GPS", "EstGPSp3"}
+            ElseIf frmIn.Name = f05Fotocelula.Name Then
+                aCuales = {"Fotocelula"}
             End If
 
             For x = 0 To aCuales.Count - 1
