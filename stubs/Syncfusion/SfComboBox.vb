@@ -190,7 +190,6 @@ Namespace Syncfusion.WinForms.ListView
         Public Sub New()
             mvarCombo.DrawMode = DrawMode.OwnerDrawVariable
             mvarCombo.DropDownStyle = ComboBoxStyle.DropDown
-            mvarCombo.Dock = DockStyle.Fill
             mvarLista = New DropDownListView(mvarCombo)
             Controls.Add(mvarCombo)
             AddHandler mvarStyle.EditorStyle.Cambiado, AddressOf AplicarColores
@@ -309,6 +308,12 @@ Namespace Syncfusion.WinForms.ListView
         Protected Overrides Sub OnBackColorChanged(e As EventArgs)
             MyBase.OnBackColorChanged(e)
             AplicarColores(Me, e)
+        End Sub
+
+        ' The hosted combo fills the control whatever its Padding.
+        Protected Overrides Sub OnLayout(levent As LayoutEventArgs)
+            MyBase.OnLayout(levent)
+            mvarCombo.Bounds = ClientRectangle
         End Sub
 
         Protected Overrides Sub OnGotFocus(e As EventArgs)
