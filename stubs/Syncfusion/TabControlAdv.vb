@@ -149,6 +149,13 @@ Namespace Syncfusion.Windows.Forms.Tools
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
             mvarIniciando = False
+            ' The pages take the panel colour of the theme.
+            If Not ThemeStyle.TabPanelBackColor.IsEmpty Then
+                For Each pagina In mvarPaginas
+                    pagina.UseVisualStyleBackColor = False
+                    pagina.BackColor = ThemeStyle.TabPanelBackColor
+                Next
+            End If
             ActualizarPaginas()
         End Sub
     End Class
