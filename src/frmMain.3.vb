@@ -595,9 +595,9 @@ Partial Public Class frmMain
 
             'BUCLE: Buscamos las carpetas de dentro de la ruta con los datos de los HardWard Leds
             For Each directorio In My.Computer.FileSystem.GetDirectories(mvarRutaDatos)
-                ' The folder name is the text after the last backslash. For example,
-                ' ...\TablasDatos_MF08\LED_A gives LED_A.
-                posInicio = InStrRev(directorio, "\", -1, vbBinaryCompare)
+                ' The folder name is the text after the last backslash or slash (Mono lists
+                ' folders with slashes). For example, ...\TablasDatos_MF08\LED_A gives LED_A.
+                posInicio = InStrRev(directorio.Replace("/", "\"), "\", -1, vbBinaryCompare)
                 directorioNombre = Mid(directorio, posInicio + 1, directorio.Length)
 
                 'CARGO LAS CARPETAS DE LOS DIFERENTES TIPOS DE HARD WARD LED EN LA LISTA DE DIRECTORIOS DISPONIBLES EN EL COMBO DE HW LED
