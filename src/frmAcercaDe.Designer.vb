@@ -37,7 +37,7 @@ Partial Class frmAcercaDe
         Me.lblTitulo.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(108, Byte), Integer))
         Me.lblTitulo.Location = New System.Drawing.Point(20, 10)
         Me.lblTitulo.Name = "lblTitulo"
-        Me.lblTitulo.Size = New System.Drawing.Size(420, 40)
+        Me.lblTitulo.Size = New System.Drawing.Size(520, 40)
         Me.lblTitulo.Text = "Acerca de"
         Me.lblTitulo.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
@@ -47,7 +47,7 @@ Partial Class frmAcercaDe
         Me.Label1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(108, Byte), Integer))
         Me.Label1.Location = New System.Drawing.Point(20, 60)
         Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(420, 25)
+        Me.Label1.Size = New System.Drawing.Size(520, 40)
         Me.Label1.Text = "Label1"
         Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -55,9 +55,9 @@ Partial Class frmAcercaDe
         '
         Me.Label2.Font = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(108, Byte), Integer))
-        Me.Label2.Location = New System.Drawing.Point(20, 90)
+        Me.Label2.Location = New System.Drawing.Point(20, 100)
         Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(420, 25)
+        Me.Label2.Size = New System.Drawing.Size(520, 40)
         Me.Label2.Text = "Label2"
         Me.Label2.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -65,9 +65,9 @@ Partial Class frmAcercaDe
         '
         Me.Label3.Font = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label3.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(108, Byte), Integer))
-        Me.Label3.Location = New System.Drawing.Point(20, 120)
+        Me.Label3.Location = New System.Drawing.Point(20, 140)
         Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(420, 25)
+        Me.Label3.Size = New System.Drawing.Size(520, 40)
         Me.Label3.Text = "Label3"
         Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -75,9 +75,9 @@ Partial Class frmAcercaDe
         '
         Me.Label4.Font = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label4.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(108, Byte), Integer))
-        Me.Label4.Location = New System.Drawing.Point(20, 150)
+        Me.Label4.Location = New System.Drawing.Point(20, 185)
         Me.Label4.Name = "Label4"
-        Me.Label4.Size = New System.Drawing.Size(420, 25)
+        Me.Label4.Size = New System.Drawing.Size(520, 25)
         Me.Label4.Text = "Label4"
         Me.Label4.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -85,9 +85,9 @@ Partial Class frmAcercaDe
         '
         Me.lblVersionSw.Font = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblVersionSw.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(108, Byte), Integer))
-        Me.lblVersionSw.Location = New System.Drawing.Point(20, 185)
+        Me.lblVersionSw.Location = New System.Drawing.Point(20, 215)
         Me.lblVersionSw.Name = "lblVersionSw"
-        Me.lblVersionSw.Size = New System.Drawing.Size(420, 25)
+        Me.lblVersionSw.Size = New System.Drawing.Size(520, 25)
         Me.lblVersionSw.Text = "Versión"
         Me.lblVersionSw.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -95,9 +95,9 @@ Partial Class frmAcercaDe
         '
         Me.lnkCondicionesUso.Font = New System.Drawing.Font("Century Gothic", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lnkCondicionesUso.LinkColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(108, Byte), Integer))
-        Me.lnkCondicionesUso.Location = New System.Drawing.Point(20, 220)
+        Me.lnkCondicionesUso.Location = New System.Drawing.Point(20, 245)
         Me.lnkCondicionesUso.Name = "lnkCondicionesUso"
-        Me.lnkCondicionesUso.Size = New System.Drawing.Size(420, 25)
+        Me.lnkCondicionesUso.Size = New System.Drawing.Size(520, 25)
         Me.lnkCondicionesUso.Text = "Condiciones de uso"
         Me.lnkCondicionesUso.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
@@ -106,7 +106,7 @@ Partial Class frmAcercaDe
         Me.AutoScaleDimensions = New System.Drawing.SizeF(96.0!, 96.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi
         Me.BackColor = System.Drawing.Color.White
-        Me.ClientSize = New System.Drawing.Size(460, 260)
+        Me.ClientSize = New System.Drawing.Size(560, 285)
         Me.Controls.Add(Me.lblTitulo)
         Me.Controls.Add(Me.Label1)
         Me.Controls.Add(Me.Label2)
@@ -120,7 +120,7 @@ Partial Class frmAcercaDe
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.ShowInTaskbar = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Acerca de"
         Me.ResumeLayout(False)
 

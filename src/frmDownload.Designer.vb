@@ -65,7 +65,7 @@ Partial Class frmDownload
         Me.Name = "frmDownload"
         Me.MinimizeBox = False
         Me.ShowInTaskbar = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Nueva versión disponible"
         Me.ResumeLayout(False)
         Me.PerformLayout()

@@ -52,7 +52,7 @@ Partial Class frmLog
         Me.Name = "frmLog"
         Me.MinimizeBox = False
         Me.ShowInTaskbar = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Log de incidencias"
         Me.ResumeLayout(False)
         Me.PerformLayout()

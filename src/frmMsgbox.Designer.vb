@@ -39,10 +39,11 @@ Partial Class frmMsgbox
         Me.lblCuerpo.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(108, Byte), Integer))
         Me.lblCuerpo.Location = New System.Drawing.Point(60, 0)
         Me.lblCuerpo.Name = "lblCuerpo"
-        Me.lblCuerpo.Padding = New System.Windows.Forms.Padding(0, 10, 10, 0)
+        Me.lblCuerpo.Padding = New System.Windows.Forms.Padding(0, 5, 10, 5)
         Me.lblCuerpo.Size = New System.Drawing.Size(214, 106)
         Me.lblCuerpo.TabIndex = 0
         Me.lblCuerpo.Text = "Mensaje"
+        Me.lblCuerpo.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'picIcono
         '
