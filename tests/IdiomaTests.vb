@@ -1,0 +1,17 @@
+Public Class IdiomaTests
+
+    ' El programa carga lng\ENG.lng por defecto; la línea n es el texto n que leen los formularios.
+    <Fact>
+    Public Sub Cargar_Lista_Idiomas_General_ENG_DaTextoACadaIndice()
+        Cargar_Lista_Idiomas_General(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "lng", "ENG.lng"))
+
+        ' El relleno del cargador llega a 1000; la página de comunicaciones lee hasta 1050.
+        Assert.Equal("Bluetooth power", mvarCadenaTraduccion(1050))
+        ' El botón Bluetooth cambia GPRS por BLUETOOTH en este texto.
+        Assert.Contains("GPRS", mvarCadenaTraduccion(cFrase_460_ConnectGPRS))
+        For Each n As Integer In [Enum].GetValues(GetType(CTE_CADENA))
+            Assert.False(String.IsNullOrEmpty(mvarCadenaTraduccion(n)), "CTE_CADENA " & n)
+        Next
+    End Sub
+
+End Class
