@@ -126,6 +126,7 @@ Namespace Syncfusion.WinForms.ListView
             End Get
             Set(value As Integer)
                 mvarItemHeight = Math.Max(1, value)
+                mvarCombo.ItemHeight = mvarItemHeight
                 mvarCombo.Invalidate()
             End Set
         End Property
@@ -137,11 +138,47 @@ Namespace Syncfusion.WinForms.ListView
         End Sub
     End Class
 
+    ''' <summary>The hosted ComboBox; it tells when its list is about to open, before the list
+    ''' is sized, so that a handler can still refill it.</summary>
+    Friend Class ComboInterno
+        Inherits ComboBox
+
+        Private mvarAvisado As Boolean
+
+        Public Event Abriendo As EventHandler
+
+        Private Sub Avisar()
+            If mvarAvisado Then Return
+            mvarAvisado = True
+            RaiseEvent Abriendo(Me, EventArgs.Empty)
+        End Sub
+
+        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            If e.Button = MouseButtons.Left AndAlso Not DroppedDown Then Avisar()
+            MyBase.OnMouseDown(e)
+        End Sub
+
+        Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
+            If Not DroppedDown AndAlso (e.KeyCode = Keys.F4 OrElse (e.Alt AndAlso (e.KeyCode = Keys.Down OrElse e.KeyCode = Keys.Up))) Then Avisar()
+            MyBase.OnKeyDown(e)
+        End Sub
+
+        Protected Overrides Sub OnDropDown(e As EventArgs)
+            Avisar()
+            MyBase.OnDropDown(e)
+        End Sub
+
+        Protected Overrides Sub OnDropDownClosed(e As EventArgs)
+            mvarAvisado = False
+            MyBase.OnDropDownClosed(e)
+        End Sub
+    End Class
+
     Public Class SfComboBox
         Inherits Control
         Implements ISupportInitialize
 
-        Private WithEvents mvarCombo As New ComboBox()
+        Private WithEvents mvarCombo As New ComboInterno()
         Private ReadOnly mvarLista As DropDownListView
         Private ReadOnly mvarStyle As New Styles.ComboBoxVisualStyle()
         Private mvarDataSource As Object
@@ -153,7 +190,6 @@ Namespace Syncfusion.WinForms.ListView
         Public Sub New()
             mvarCombo.DrawMode = DrawMode.OwnerDrawVariable
             mvarCombo.DropDownStyle = ComboBoxStyle.DropDown
-            mvarCombo.Dock = DockStyle.Fill
             mvarLista = New DropDownListView(mvarCombo)
             Controls.Add(mvarCombo)
             AddHandler mvarStyle.EditorStyle.Cambiado, AddressOf AplicarColores
@@ -212,8 +248,11 @@ Namespace Syncfusion.WinForms.ListView
                     Next
                 End If
                 mvarCombo.EndUpdate()
-                ' A new list starts with its first item selected.
+                ' A new list starts with its first item selected; filling it is not a user's choice,
+                ' so SelectedIndexChanged is not raised.
+                mvarSilencio = True
                 If mvarCombo.Items.Count > 0 Then mvarCombo.SelectedIndex = 0
+                mvarSilencio = False
             End Set
         End Property
 
@@ -242,12 +281,15 @@ Namespace Syncfusion.WinForms.ListView
             End Get
             Set(value As String)
                 Dim i As Integer = If(String.IsNullOrEmpty(value), -1, mvarCombo.FindStringExact(value))
+                ' Setting the text selects silently, without SelectedIndexChanged.
+                mvarSilencio = True
                 If i >= 0 OrElse mvarCombo.DropDownStyle = ComboBoxStyle.DropDownList Then
                     mvarCombo.SelectedIndex = i
                 Else
                     mvarCombo.SelectedIndex = -1
                     mvarCombo.Text = value
                 End If
+                mvarSilencio = False
             End Set
         End Property
 
@@ -274,20 +316,28 @@ Namespace Syncfusion.WinForms.ListView
             AplicarColores(Me, e)
         End Sub
 
+        ' The hosted combo fills the control whatever its Padding.
+        Protected Overrides Sub OnLayout(levent As LayoutEventArgs)
+            MyBase.OnLayout(levent)
+            mvarCombo.Bounds = ClientRectangle
+        End Sub
+
         Protected Overrides Sub OnGotFocus(e As EventArgs)
             MyBase.OnGotFocus(e)
             mvarCombo.Focus()
         End Sub
 
+        Private mvarSilencio As Boolean
+
         Private Sub mvarCombo_SelectedIndexChanged(sender As Object, e As EventArgs) Handles mvarCombo.SelectedIndexChanged
-            RaiseEvent SelectedIndexChanged(Me, e)
+            If Not mvarSilencio Then RaiseEvent SelectedIndexChanged(Me, e)
         End Sub
 
         Private Sub mvarCombo_TextChanged(sender As Object, e As EventArgs) Handles mvarCombo.TextChanged
             OnTextChanged(e)
         End Sub
 
-        Private Sub mvarCombo_DropDown(sender As Object, e As EventArgs) Handles mvarCombo.DropDown
+        Private Sub mvarCombo_Abriendo(sender As Object, e As EventArgs) Handles mvarCombo.Abriendo
             RaiseEvent DropDownOpening(Me, New Events.DropDownOpeningEventArgs())
         End Sub
 
