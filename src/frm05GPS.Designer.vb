@@ -170,7 +170,7 @@ Partial Class frm05GPS
         Me.Label5.Font = New System.Drawing.Font("Roboto", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label5.Location = New System.Drawing.Point(15, 122)
         Me.Label5.Name = "Label5"
-        Me.Label5.Size = New System.Drawing.Size(250, 24)
+        Me.Label5.Size = New System.Drawing.Size(270, 24)
         Me.Label5.TabIndex = 6
         Me.Label5.Text = "Offset de sincronismo"
         Me.Label5.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -180,7 +180,7 @@ Partial Class frm05GPS
         Me.nudGpsOffsetSincronismo.DecimalPlaces = 1
         Me.nudGpsOffsetSincronismo.Font = New System.Drawing.Font("Roboto", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.nudGpsOffsetSincronismo.Increment = New Decimal(New Integer() {1, 0, 0, 65536})
-        Me.nudGpsOffsetSincronismo.Location = New System.Drawing.Point(275, 122)
+        Me.nudGpsOffsetSincronismo.Location = New System.Drawing.Point(310, 122)
         Me.nudGpsOffsetSincronismo.Maximum = New Decimal(New Integer() {255, 0, 0, 65536})
         Me.nudGpsOffsetSincronismo.Name = "nudGpsOffsetSincronismo"
         Me.nudGpsOffsetSincronismo.Size = New System.Drawing.Size(80, 24)
@@ -234,7 +234,7 @@ Partial Class frm05GPS
         Me.Label10.Font = New System.Drawing.Font("Roboto", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.Label10.Location = New System.Drawing.Point(15, 248)
         Me.Label10.Name = "Label10"
-        Me.Label10.Size = New System.Drawing.Size(180, 24)
+        Me.Label10.Size = New System.Drawing.Size(250, 24)
         Me.Label10.TabIndex = 12
         Me.Label10.Text = "Meses inicio / fin"
         Me.Label10.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -242,20 +242,20 @@ Partial Class frm05GPS
         'nudGpsHorarioVeranoMesIni
         '
         Me.nudGpsHorarioVeranoMesIni.Font = New System.Drawing.Font("Roboto", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.nudGpsHorarioVeranoMesIni.Location = New System.Drawing.Point(205, 248)
+        Me.nudGpsHorarioVeranoMesIni.Location = New System.Drawing.Point(270, 248)
         Me.nudGpsHorarioVeranoMesIni.Maximum = New Decimal(New Integer() {12, 0, 0, 0})
         Me.nudGpsHorarioVeranoMesIni.Name = "nudGpsHorarioVeranoMesIni"
-        Me.nudGpsHorarioVeranoMesIni.Size = New System.Drawing.Size(70, 24)
+        Me.nudGpsHorarioVeranoMesIni.Size = New System.Drawing.Size(55, 24)
         Me.nudGpsHorarioVeranoMesIni.TabIndex = 13
         Me.nudGpsHorarioVeranoMesIni.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'nudGpsHorarioVeranoMesFin
         '
         Me.nudGpsHorarioVeranoMesFin.Font = New System.Drawing.Font("Roboto", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.nudGpsHorarioVeranoMesFin.Location = New System.Drawing.Point(285, 248)
+        Me.nudGpsHorarioVeranoMesFin.Location = New System.Drawing.Point(335, 248)
         Me.nudGpsHorarioVeranoMesFin.Maximum = New Decimal(New Integer() {12, 0, 0, 0})
         Me.nudGpsHorarioVeranoMesFin.Name = "nudGpsHorarioVeranoMesFin"
-        Me.nudGpsHorarioVeranoMesFin.Size = New System.Drawing.Size(70, 24)
+        Me.nudGpsHorarioVeranoMesFin.Size = New System.Drawing.Size(55, 24)
         Me.nudGpsHorarioVeranoMesFin.TabIndex = 14
         Me.nudGpsHorarioVeranoMesFin.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
@@ -554,7 +554,7 @@ Partial Class frm05GPS
         Me.RatingControlGPS.Font = New System.Drawing.Font("Roboto", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.RatingControlGPS.Location = New System.Drawing.Point(15, 229)
         Me.RatingControlGPS.Name = "RatingControlGPS"
-        Me.RatingControlGPS.Size = New System.Drawing.Size(150, 22)
+        Me.RatingControlGPS.Size = New System.Drawing.Size(230, 22)
         Me.RatingControlGPS.TabIndex = 31
         Me.RatingControlGPS.Text = "Número de satélites válidos"
         Me.RatingControlGPS.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -570,7 +570,7 @@ Partial Class frm05GPS
         Me.txtGpsSatelitesDetectados.CanOverrideStyle = True
         Me.txtGpsSatelitesDetectados.CornerRadius = 3
         Me.txtGpsSatelitesDetectados.Font = New System.Drawing.Font("Roboto", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.txtGpsSatelitesDetectados.Location = New System.Drawing.Point(175, 229)
+        Me.txtGpsSatelitesDetectados.Location = New System.Drawing.Point(255, 229)
         Me.txtGpsSatelitesDetectados.Metrocolor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(74, Byte), Integer), CType(CType(108, Byte), Integer))
         Me.txtGpsSatelitesDetectados.Name = "txtGpsSatelitesDetectados"
         Me.txtGpsSatelitesDetectados.ReadOnly = True
