@@ -9,6 +9,8 @@ Public Class PaginasTests
         AddHandler cierre.Tick, Sub() Application.OpenForms.OfType(Of frmMsgbox)().ToList().ForEach(Sub(f) f.Close())
         cierre.Start()
 
+        ' The program starts for MF09 unless TIPO= says otherwise (frmMain.New).
+        mvarTipoBaliza = CTE_TIPO_BALIZA_MF09
         f05Ritmos.Inicializar_Formulario()
         f05Fotocelula.Inicializar_Formulario()
         f05GPS.Inicializar_Formulario()
