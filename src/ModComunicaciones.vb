@@ -278,7 +278,7 @@ Module ModComunicaciones
                             If Not mvarDatosBuffer.Contains(35) Then
                                 mvarDatosBuffer = Nothing
                             Else
-                                mPosCabecera = Array.IndexOf(mvarDatosBuffer, 35)
+                                mPosCabecera = Array.IndexOf(mvarDatosBuffer, CByte(35))
                             End If
 
                         End If
@@ -302,7 +302,7 @@ Module ModComunicaciones
                                 MostrarTextoConsola(String.Join(", ", mvarDatosBuffer.Select(Function(b) b.ToString())), 0)
                                 ' The buffer may have been trimmed, so the header position is
                                 ' found again.
-                                mPosCabecera = Array.IndexOf(mvarDatosBuffer, 35)
+                                mPosCabecera = Array.IndexOf(mvarDatosBuffer, CByte(35))
                                 If respuestaOk Then
                                     RespuestaValorada = "Ok"
                                     Exit For
