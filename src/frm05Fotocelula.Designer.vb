@@ -62,8 +62,6 @@ Partial Class frm05Fotocelula
         CType(Me.nudFotoAtenuacionNocturna, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.gboxFotoHibernacion, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.gboxFotoHibernacion.SuspendLayout()
-        CType(Me.dtpFotoHibernacion_FechaIni, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.dtpFotoHibernacion_FechaFin, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.picFotoHibernacionFechasInfo, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.gboxFotoRelojAstronomico, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.gboxFotoRelojAstronomico.SuspendLayout()
@@ -323,6 +321,7 @@ Partial Class frm05Fotocelula
         '
         'dtpFotoHibernacion_FechaIni
         '
+        Me.dtpFotoHibernacion_FechaIni.DateTimePattern = Syncfusion.WinForms.Input.Enums.DateTimePattern.MonthDay
         Me.dtpFotoHibernacion_FechaIni.Font = New System.Drawing.Font("Roboto", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dtpFotoHibernacion_FechaIni.Location = New System.Drawing.Point(20, 118)
         Me.dtpFotoHibernacion_FechaIni.Name = "dtpFotoHibernacion_FechaIni"
@@ -331,6 +330,7 @@ Partial Class frm05Fotocelula
         '
         'dtpFotoHibernacion_FechaFin
         '
+        Me.dtpFotoHibernacion_FechaFin.DateTimePattern = Syncfusion.WinForms.Input.Enums.DateTimePattern.MonthDay
         Me.dtpFotoHibernacion_FechaFin.Font = New System.Drawing.Font("Roboto", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.dtpFotoHibernacion_FechaFin.Location = New System.Drawing.Point(165, 118)
         Me.dtpFotoHibernacion_FechaFin.Name = "dtpFotoHibernacion_FechaFin"
@@ -453,8 +453,6 @@ Partial Class frm05Fotocelula
         CType(Me.nudFotoAtenuacionNocturna, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.gboxFotoHibernacion, System.ComponentModel.ISupportInitialize).EndInit()
         Me.gboxFotoHibernacion.ResumeLayout(False)
-        CType(Me.dtpFotoHibernacion_FechaIni, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.dtpFotoHibernacion_FechaFin, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.picFotoHibernacionFechasInfo, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.gboxFotoRelojAstronomico, System.ComponentModel.ISupportInitialize).EndInit()
         Me.gboxFotoRelojAstronomico.ResumeLayout(False)
