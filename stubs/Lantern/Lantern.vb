@@ -3,8 +3,8 @@
 ' where no lantern is attached. It keeps a memory that starts as a fresh lantern's, stores what it is
 ' written, answers memory reads from it, and answers the status requests from its own state with plain
 ' fixed readings (battery, light, temperature, position).
-' Run: mono Lantern.exe 7|8|9 (the model it plays), with standard input and output joined by socat to
-' a pseudo-terminal (see start.sh). Notes on each frame go to standard error.
+' Run: mono Lantern.exe 7|8|9 [bt] (the model it plays; bt puts the Bluetooth module of ModuloBT.vb in
+' front of it), with standard input and output joined by socat to a pseudo-terminal (see start.sh). Notes on each frame go to standard error.
 Module Lantern
 
     Private Const CTE_HARDWARE As String = "2.0"
@@ -20,8 +20,9 @@ Module Lantern
 
     Sub Main(args As String())
         If args.Length > 0 Then mvarModelo = args(0).Substring(args(0).Length - 1)
+        mvarBluetooth = args.Contains("bt")
         If Not "789".Contains(mvarModelo) Then
-            Console.Error.WriteLine("Uso: mono Lantern.exe 7|8|9")
+            Console.Error.WriteLine("Uso: mono Lantern.exe 7|8|9 [bt]")
             Environment.Exit(2)
         End If
         ' A fresh lantern: every rhythm record carries its own number, table version 1, a name.
@@ -34,16 +35,13 @@ Module Lantern
         Console.Error.WriteLine("Baliza MF0" & mvarModelo & " lista")
 
         Dim entrada = Console.OpenStandardInput()
-        Dim salida = Console.OpenStandardOutput()
+        mvarSalida = Console.OpenStandardOutput()
+        IniciarBT(mvarModelo)
         Dim bloque(1023) As Byte
         Do
             Dim n As Integer = entrada.Read(bloque, 0, bloque.Length)
             If n <= 0 Then Exit Do
-            Dim respuesta() As Byte = Recibir(bloque.Take(n).ToArray())
-            If respuesta.Length > 0 Then
-                salida.Write(respuesta, 0, respuesta.Length)
-                salida.Flush()
-            End If
+            Escribir(If(mvarBluetooth, RecibirBT(bloque.Take(n).ToArray()), Recibir(bloque.Take(n).ToArray())))
         Loop
     End Sub
 
