@@ -19,8 +19,8 @@ Module ModuloBT
     Private mvarLinea As New Text.StringBuilder
 
     Public Sub IniciarBT(modelo As String)
-        mvarEnAlcance = {New String() {"3C4A92E10A01", "-58", "MF0" & modelo & " PUERTO NORTE"},
-                         New String() {"3C4A92E10A02", "-71", "MF0" & modelo & " DIQUE SUR"}}
+        mvarEnAlcance = {New String() {"3C4A92E10A01", "-58", "MF0" & modelo & "-PUERTO-NORTE"},
+                         New String() {"3C4A92E10A02", "-71", "MF0" & modelo & "-DIQUE-SUR"}}
     End Sub
 
     Public Function RecibirBT(bytes() As Byte) As Byte()
