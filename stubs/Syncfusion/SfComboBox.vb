@@ -248,10 +248,10 @@ Namespace Syncfusion.WinForms.ListView
                     Next
                 End If
                 mvarCombo.EndUpdate()
-                ' A new list starts with its first item selected; filling it is not a user's choice,
-                ' so SelectedIndexChanged is not raised.
+                ' A new list starts with nothing selected (the Watermark shows) and raises no
+                ' SelectedIndexChanged; choosing an item afterwards does.
                 mvarSilencio = True
-                If mvarCombo.Items.Count > 0 Then mvarCombo.SelectedIndex = 0
+                mvarCombo.SelectedIndex = -1
                 mvarSilencio = False
             End Set
         End Property
