@@ -378,6 +378,13 @@ Partial Module ModControles
                 Lista.Add("txtTelemandosAlarmas", {T(318)})
             Case CTE_TIPO_ALARMAS_INFO
                 Lista.Add("txtInformacionAlarmas", {T(318)})
+            Case CTE_TIPO_ESTADO_ACTUAL
+                ' The main window's status summary, which the status parsers fill.
+                Lista.Add("txtMainModoFotocelula", {T(cCFR10).Replace(":", "")})
+                Lista.Add("txtMainGpsActivo", {T(cCFR09).Replace(":", "")})
+                Lista.Add("txtMainBluetoothActivado", {T(cCFR15).Replace(":", "")})
+                Lista.Add("txtMainIrdaActivado", {T(cCF14).Replace(":", "")})
+                Lista.Add("txtMainVbat", {"Vbat"})
             Case CTE_TIPO_CONFIG, CTE_TIPO_TELEMANDOS
                 ' The whole page: its sections together.
                 Dim Secciones() As String = IIf(TipoIn = CTE_TIPO_CONFIG, {CTE_TIPO_CONFIG_PRO, CTE_TIPO_CALCULOS, CTE_TIPO_INFO_RITMO_23},
