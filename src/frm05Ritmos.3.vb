@@ -403,7 +403,9 @@ Partial Public Class frm05Ritmos
             Dim RutaIn = Parametros(1)
 
 
-            If Me.InvokeRequired Then
+            ' The grid is asked, not the form: under Mono a form still creating its window on its
+            ' first show (when VisibleChanged starts this thread) answers False.
+            If dgvRitmos.InvokeRequired Then
                 Dim d As New Delegate_RellenarGridRitmos_ConFormateo(AddressOf RellenarGridRitmos_ConFormateo)
                 ' Returns without waiting. The arguments must stay in the order Version, path.
                 BeginInvoke(d, New Object() {Version, RutaIn})
