@@ -1,4 +1,0 @@
-'Miembros que rellenan otras incidencias abiertas (se borran al escribirlos).
-Module Pendientes
-
-End Module
