@@ -24,10 +24,19 @@ Module Lantern
             Console.Error.WriteLine("Uso: mono Lantern.exe 7|8|9")
             Environment.Exit(2)
         End If
-        ' A fresh lantern: every rhythm record carries its own number, table version 1, a name.
+        ' A fresh lantern: every rhythm record carries its own number, custom rhythm 1 is "Fl 5s"
+        ' (period 5 s, 10 %, one 0.5 s flash), table version 1, a name, and a factory setting (range
+        ' 3 nm / 15 cd, rhythm 1, 3.5 sun hours, latitude 43, IrDA key 123, time zone UTC+0), as
+        ' address and value pairs.
         For n = 1 To 256
             mvarMemoria(DIRECCION_RITMOS + (n - 1) * 72) = n \ 256
             mvarMemoria(DIRECCION_RITMOS + (n - 1) * 72 + 1) = n Mod 256
+        Next
+        Text.Encoding.ASCII.GetBytes("Fl 5s").CopyTo(mvarMemoria, DIRECCION_RITMOS + 2)
+        Dim Fabrica() As Integer = {117, 3, 118, 15, 110, 123, 113, 12, 123, 1, 124, 35, 125, 43,
+            531, 100, 532, 10, 534, 10, 535, 2, 537, 10, 539, 90}
+        For i = 0 To Fabrica.Length - 1 Step 2
+            mvarMemoria(Fabrica(i)) = Fabrica(i + 1)
         Next
         mvarMemoria(DIRECCION_VERSION_TABLA) = 1
         Text.Encoding.ASCII.GetBytes("MF0" & mvarModelo).CopyTo(mvarMemoria, 130)
@@ -114,10 +123,11 @@ Module Lantern
                 Console.Error.WriteLine("  guardado: " & BitConverter.ToString(trama, 11, cuenta))
                 Return Respuesta(trama, {})
             Case 2
-                ' FORZAR_NOCHE switches on by command, FORZAR_DIA off, FOTOCELULA back to the photocell.
+                ' FORZAR_NOCHE switches on by command, FORZAR_DIA to the forced (off) state, FOTOCELULA back
+                ' to the photocell.
                 Select Case trama(6)
                     Case 3 : mvarEstadoFotocelula = 3
-                    Case 4 : mvarEstadoFotocelula = 0
+                    Case 4 : mvarEstadoFotocelula = 6
                     Case 5 : mvarEstadoFotocelula = 2
                 End Select
                 Return Respuesta(trama, {})

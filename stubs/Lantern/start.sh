@@ -9,8 +9,8 @@ RAIZ=$PWD; MODELO=${1:-9}; TIPO=${2:-$MODELO}
 PUERTO=${PUERTO:-/dev/ttyS_COM9}; PANTALLA=${PANTALLA:-:99}
 mkdir -p stubs/ptyfix/bin
 gcc -shared -fPIC -O2 -o stubs/ptyfix/bin/ptyfix.so stubs/ptyfix/ptyfix.c -ldl
-dotnet build stubs/Lantern/Lantern.vbproj -nologo -v q
-dotnet build src/elnevo.vbproj -nologo -v q
+dotnet build stubs/Lantern/Lantern.vbproj -nologo -v q -clp:ErrorsOnly
+dotnet build src/elnevo.vbproj -nologo -v q -clp:ErrorsOnly
 rm -f "$PUERTO"
 socat pty,raw,echo=0,link="$PUERTO" EXEC:"mono $RAIZ/stubs/Lantern/bin/Debug/net48/Lantern.exe $MODELO" \
     2>stubs/Lantern/bin/lantern.log &
