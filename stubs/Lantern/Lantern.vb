@@ -24,17 +24,25 @@ Module Lantern
             Console.Error.WriteLine("Uso: mono Lantern.exe 7|8|9")
             Environment.Exit(2)
         End If
-        ' A fresh lantern: every rhythm record carries its own number, custom rhythm 1 is "Fl 5s"
-        ' (period 5 s, 10 %, one 0.5 s flash), table version 1, a name, and a factory setting (range
-        ' 3 nm / 15 cd, rhythm 1, 3.5 sun hours, latitude 43, IrDA key 123, time zone UTC+0), as
-        ' address and value pairs.
+        ' A fresh lantern: every rhythm record carries its own number, the six custom rhythms are
+        ' "Fl 5s" (period 5 s, 10 %, one 0.5 s flash), table version 1, a name, and a factory
+        ' setting (range 3 nm / 15 cd, rhythm 1, 3.5 sun hours, latitude 43, IrDA key 123, time zone
+        ' UTC+0) as address and value pairs.
         For n = 1 To 256
-            mvarMemoria(DIRECCION_RITMOS + (n - 1) * 72) = n \ 256
-            mvarMemoria(DIRECCION_RITMOS + (n - 1) * 72 + 1) = n Mod 256
+            Dim r As Integer = DIRECCION_RITMOS + (n - 1) * 72
+            mvarMemoria(r) = n \ 256
+            mvarMemoria(r + 1) = n Mod 256
+            If n <= 6 Then
+                Text.Encoding.ASCII.GetBytes("Fl 5s").CopyTo(mvarMemoria, r + 2)
+                mvarMemoria(r + 19) = 100
+                mvarMemoria(r + 20) = 10
+                mvarMemoria(r + 22) = 10
+                mvarMemoria(r + 23) = 2
+                mvarMemoria(r + 25) = 10
+                mvarMemoria(r + 27) = 90
+            End If
         Next
-        Text.Encoding.ASCII.GetBytes("Fl 5s").CopyTo(mvarMemoria, DIRECCION_RITMOS + 2)
-        Dim Fabrica() As Integer = {117, 3, 118, 15, 110, 123, 113, 12, 123, 1, 124, 35, 125, 43,
-            531, 100, 532, 10, 534, 10, 535, 2, 537, 10, 539, 90}
+        Dim Fabrica() As Integer = {117, 3, 118, 15, 110, 123, 113, 12, 123, 1, 124, 35, 125, 43}
         For i = 0 To Fabrica.Length - 1 Step 2
             mvarMemoria(Fabrica(i)) = Fabrica(i + 1)
         Next
@@ -101,7 +109,10 @@ Module Lantern
             who(4) = who.Length
             Return PonerCRC(who)
         End If
-        If cabecera <> "MF" & mvarModelo Then Return Nothing
+        If cabecera <> "MF" & mvarModelo Then
+            Console.Error.WriteLine("Trama para " & cabecera & ": sin respuesta")
+            Return Nothing
+        End If
 
         Dim direccion As Integer = trama(7) * 65536 + trama(8) * 256 + trama(9)
         Dim cuenta As Integer = trama(10)
