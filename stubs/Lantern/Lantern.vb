@@ -25,10 +25,27 @@ Module Lantern
             Console.Error.WriteLine("Uso: mono Lantern.exe 7|8|9 [bt]")
             Environment.Exit(2)
         End If
-        ' A fresh lantern: every rhythm record carries its own number, table version 1, a name.
+        ' A fresh lantern: every rhythm record carries its own number, the six custom rhythms are
+        ' "Fl 5s" (period 5 s, 10 %, one 0.5 s flash), table version 1, a name, and a factory
+        ' setting (range 3 nm / 15 cd, rhythm 1, 3.5 sun hours, latitude 43, IrDA key 123, time zone
+        ' UTC+0) as address and value pairs.
         For n = 1 To 256
-            mvarMemoria(DIRECCION_RITMOS + (n - 1) * 72) = n \ 256
-            mvarMemoria(DIRECCION_RITMOS + (n - 1) * 72 + 1) = n Mod 256
+            Dim r As Integer = DIRECCION_RITMOS + (n - 1) * 72
+            mvarMemoria(r) = n \ 256
+            mvarMemoria(r + 1) = n Mod 256
+            If n <= 6 Then
+                Text.Encoding.ASCII.GetBytes("Fl 5s").CopyTo(mvarMemoria, r + 2)
+                mvarMemoria(r + 19) = 100
+                mvarMemoria(r + 20) = 10
+                mvarMemoria(r + 22) = 10
+                mvarMemoria(r + 23) = 2
+                mvarMemoria(r + 25) = 10
+                mvarMemoria(r + 27) = 90
+            End If
+        Next
+        Dim Fabrica() As Integer = {117, 3, 118, 15, 110, 123, 113, 12, 123, 1, 124, 35, 125, 43}
+        For i = 0 To Fabrica.Length - 1 Step 2
+            mvarMemoria(Fabrica(i)) = Fabrica(i + 1)
         Next
         mvarMemoria(DIRECCION_VERSION_TABLA) = 1
         Text.Encoding.ASCII.GetBytes("MF0" & mvarModelo).CopyTo(mvarMemoria, 130)
@@ -90,7 +107,10 @@ Module Lantern
             who(4) = who.Length
             Return PonerCRC(who)
         End If
-        If cabecera <> "MF" & mvarModelo Then Return Nothing
+        If cabecera <> "MF" & mvarModelo Then
+            Console.Error.WriteLine("Trama para " & cabecera & ": sin respuesta")
+            Return Nothing
+        End If
 
         Dim direccion As Integer = trama(7) * 65536 + trama(8) * 256 + trama(9)
         Dim cuenta As Integer = trama(10)
@@ -112,10 +132,11 @@ Module Lantern
                 Console.Error.WriteLine("  guardado: " & BitConverter.ToString(trama, 11, cuenta))
                 Return Respuesta(trama, {})
             Case 2
-                ' FORZAR_NOCHE switches on by command, FORZAR_DIA off, FOTOCELULA back to the photocell.
+                ' FORZAR_NOCHE switches on by command, FORZAR_DIA to the forced (off) state, FOTOCELULA back
+                ' to the photocell.
                 Select Case trama(6)
                     Case 3 : mvarEstadoFotocelula = 3
-                    Case 4 : mvarEstadoFotocelula = 0
+                    Case 4 : mvarEstadoFotocelula = 6
                     Case 5 : mvarEstadoFotocelula = 2
                 End Select
                 Return Respuesta(trama, {})
