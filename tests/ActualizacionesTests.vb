@@ -3,7 +3,7 @@ Imports System.Net.Sockets
 
 Public Class ActualizacionesTests
 
-    ' Serves the given text at http://127.0.0.1:<free port>/smartcom_360.log and returns the URL.
+    ' Serves the given text at http://127.0.0.1:<free port>/cambios.log and returns the URL.
     Private Function Servir(listener As HttpListener, texto As String) As String
         Dim tcp As New TcpListener(IPAddress.Loopback, 0)
         tcp.Start()
@@ -20,7 +20,7 @@ Public Class ActualizacionesTests
                                      Catch ex As Exception
                                      End Try
                                  End Sub, Nothing)
-        Return "http://127.0.0.1:" & puerto & "/smartcom_360.log"
+        Return "http://127.0.0.1:" & puerto & "/cambios.log"
     End Function
 
     <Fact>
@@ -48,7 +48,7 @@ Public Class ActualizacionesTests
         End Using
         ' Nothing listens there any more.
         Dim sw = Stopwatch.StartNew()
-        Assert.Equal("ERROR_CHANGELOG", BuscarActualizaciones("http://127.0.0.1:1/smartcom_360.log", "0.9.181", True))
+        Assert.Equal("ERROR_CHANGELOG", BuscarActualizaciones("http://127.0.0.1:1/cambios.log", "0.9.181", True))
         Assert.True(sw.ElapsedMilliseconds < 5000)
     End Sub
 End Class
