@@ -4,6 +4,15 @@ Partial Module ModControles
 
 #Region "METODOS PARA MONTAR TRAMAS DE ESCRITURA"
 
+    'Solo estos firmwares tienen el bloque Bluetooth: se escribe y se lee con la misma condición
+    Private Function FirmwareConBloqueBluetooth() As Boolean
+        ' AndAlso binds tighter than Or, so each type is paired with its own firmware limit.
+        ' IsNumeric runs first so the string-to-number comparison cannot throw.
+        Return mvarTipoBaliza = 2 AndAlso IsNumeric(mvarFirmwareBaliza) AndAlso mvarFirmwareBaliza >= 1000 _
+            Or mvarTipoBaliza = 3 AndAlso IsNumeric(mvarFirmwareBaliza) AndAlso mvarFirmwareBaliza >= 1000 _
+            Or mvarTipoBaliza = 5 AndAlso IsNumeric(mvarFirmwareBaliza) AndAlso mvarFirmwareBaliza >= 0
+    End Function
+
     ''' <summary>
     ''' Returns the frames in this order: Bluetooth (types 2, 3 and 5 only), alarms, basic settings,
     ''' date. Any conversion or overflow error shows message 555 and returns Nothing, never a
@@ -17,11 +26,7 @@ Partial Module ModControles
             Dim clave() As Byte
 
             Dim mData(3) As Byte
-            ' AndAlso binds tighter than Or, so each type is paired with its own firmware limit.
-            ' IsNumeric runs first so the string-to-number comparison cannot throw.
-            If mvarTipoBaliza = 2 AndAlso IsNumeric(mvarFirmwareBaliza) AndAlso mvarFirmwareBaliza >= 1000 _
-                Or mvarTipoBaliza = 3 AndAlso IsNumeric(mvarFirmwareBaliza) AndAlso mvarFirmwareBaliza >= 1000 _
-                Or mvarTipoBaliza = 5 AndAlso IsNumeric(mvarFirmwareBaliza) AndAlso mvarFirmwareBaliza >= 0 Then
+            If FirmwareConBloqueBluetooth() Then
 
                 Dim ultimoItem As Integer = 0
                 Dim datosAux(6) As Byte

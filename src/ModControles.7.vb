@@ -38,9 +38,7 @@ Partial Module ModControles
                 If mvarTipoBaliza = 5 Then Bloques.AddRange({DIRECCION_MEMORIA_MF09_PRO_BT, 1})
                 ' The Bluetooth block is read under the same firmware condition it is written with,
                 ' after the basic block so that its password text is the one that stays.
-                If mvarTipoBaliza = 2 AndAlso IsNumeric(mvarFirmwareBaliza) AndAlso mvarFirmwareBaliza >= 1000 _
-                    Or mvarTipoBaliza = 3 AndAlso IsNumeric(mvarFirmwareBaliza) AndAlso mvarFirmwareBaliza >= 1000 _
-                    Or mvarTipoBaliza = 5 AndAlso IsNumeric(mvarFirmwareBaliza) AndAlso mvarFirmwareBaliza >= 0 Then
+                If FirmwareConBloqueBluetooth() Then
                     Bloques.AddRange({DireccionBluetooth(), 7})
                 End If
                 Bloques.AddRange({DireccionFechaUltimaConfig(), 3})
