@@ -320,11 +320,12 @@ Module ModComun
                 Case f05Ritmos.Name
                     f05Ritmos.mvarFormularioModificado = True
                     f05Ritmos.mvarTeclaSalvacion = False
-                    ' Verification is reset only for edits inside the main rhythm tab, and only
-                    ' when the calculation tables exist.
+                    ' Verification is reset, and the cursor guard (tmrGetCursor) started, only for
+                    ' edits inside the main rhythm tab, and only when the calculation tables exist.
                     If f05Ritmos.ComprobarExistenciaTablasCalculosRitmos(False) And TabPageIn = f05Ritmos.tabRitmosPrincipal.Name Then
                         f05Ritmos.mvarRitmoVerficado = False
                         ' 19/11/2024
+                        frmMain.tmrGetCursor.Enabled = True
                     End If
                 Case f05Telemandos.Name
                     f05Telemandos.mvarFormularioModificado = True

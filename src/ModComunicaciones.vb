@@ -57,8 +57,8 @@ Module ModComunicaciones
             ListaPuertos.Sort()
             combcoms.DropDownListView.ItemHeight = 23
             combcoms.DataSource = ListaPuertos
-            ' The previous port is reselected only when it sorts at index 1 or later.
-            If ListaPuertos.IndexOf(texto) > 0 Then
+            ' The previous port is reselected when it is still in the list.
+            If ListaPuertos.IndexOf(texto) >= 0 Then
                 combcoms.SelectedIndex = ListaPuertos.IndexOf(texto)
             End If
         Catch ex As Exception

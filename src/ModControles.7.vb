@@ -123,6 +123,7 @@ Partial Module ModControles
                     Rellenar_Control(.nudProTiempoAutoSleep, HL(44))
                     Rellenar_Control(.cmbConfProHwLed, d(46))
                     Rellenar_Control(.txtProPartNumber, BytesToString(d, 47, 20))
+                    Rellenar_Control(f05Informacion.txtInfoPartNumber, BytesToString(d, 47, 20))
                     Rellenar_Control(.lblProPotenciaSolar, BytesToFloat(d, 67, 4))
                     Rellenar_Control(.lblProOrientacion, BytesToFloat(d, 71, 4))
                     Rellenar_Control(.lblProVmpp, BytesToFloat(d, 75, 4))

@@ -287,7 +287,7 @@ Partial Public Class frmMain
     Public Sub ImportarFichero(ByVal RutaFichero As String)
 
         Try
-            If Me.InvokeRequired Then
+            If pnlContenedorFormularios.InvokeRequired Then
                 Dim MyDelegate As New Delegate_ImportarFichero(AddressOf ImportarFichero)
                 Me.BeginInvoke(MyDelegate, New Object() {RutaFichero})
             Else

@@ -171,11 +171,11 @@ Partial Public Class frmMain
                     If InStr(CadenaAscii, "+DISCONNECT") Then
                         'Se ha desconectado el dispositivo. apagado, reset, fuera de rango...
                         Inicializar_BotonBlueTooth()
-                        Call MsgBoxOni(mvarCadenaTraduccion(849), MsgBoxStyle.Exclamation)
+                        BeginInvoke(New MethodInvoker(Sub() MsgBoxOni(mvarCadenaTraduccion(849), MsgBoxStyle.Exclamation)))
                     ElseIf InStr(CadenaAscii, "+JDY-25M-START") > 0 Then
                         'se ha reseteado el dispositivo. Hay que indicárselo al usuario
                         If Not mvarResetRealizadoPorCodigo Then
-                            Call MsgBoxOni(mvarCadenaTraduccion(850), MsgBoxStyle.Exclamation)
+                            BeginInvoke(New MethodInvoker(Sub() MsgBoxOni(mvarCadenaTraduccion(850), MsgBoxStyle.Exclamation)))
                         End If
                         mvarResetRealizadoPorCodigo = False
                     End If

@@ -35,4 +35,17 @@ Public Class ComunicacionesTests
         Assert.True(ok)
     End Sub
 
+    ' Opening the port list fills it again and keeps the chosen port, also the first of the list.
+    <Fact>
+    Public Sub ListaDePuertos_AlRellenarseConservaElElegido()
+        Dim combo = elnevo.My.MyProject.Forms.frmMain.cmbListaPuertos
+        RellenarComboComs_V2(combo)
+        Dim puertos = CType(combo.DataSource, List(Of String))
+        For Each i In {0, puertos.Count - 1}
+            combo.SelectedIndex = i
+            RellenarComboComs_V2(combo)
+            Assert.Equal(puertos(i), combo.Text)
+        Next
+    End Sub
+
 End Class

@@ -14,4 +14,14 @@ Public Class IdiomaTests
         Next
     End Sub
 
+    ' The window's title, which every message box copies, has its own line (not the Information page's
+    ' "Name"); the rhythm-read notices say what the read found: rhythms that differ from the screen.
+    <Fact>
+    Public Sub TituloYAvisosDeRitmosLeidos_TienenSuPropioTexto()
+        Cargar_Lista_Idiomas_General(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "lng", "ENG.lng"))
+        Assert.NotEqual(mvarCadenaTraduccion(131), mvarCadenaTraduccion(cfrase_131_TELSAREX))
+        Assert.Contains("differ", mvarCadenaTraduccion(469))
+        Assert.Contains("differ", mvarCadenaTraduccion(480))
+    End Sub
+
 End Class

@@ -73,6 +73,7 @@ Public Class LecturaTests
             Next
             .nudProAlarmaBateriaOFF.Value = 11.5D
             .txtProNsBaliza.Text = "AB12"
+            .txtProPartNumber.Text = "PN-4711"
             .nudProOffsetLuxes.Value = -5
             .nudConfProFpwm.Value = 12.5D
             .lblProPotenciaSolar.Text = "10.5"
@@ -104,6 +105,8 @@ Public Class LecturaTests
         Assert.Equal("FARO1", f05Informacion.txtInfoNombre.Text)
         Assert.Equal(11.5D, f05Configuracion.nudProAlarmaBateriaOFF.Value)
         Assert.Equal("AB12", f05Configuracion.txtProNsBaliza.Text)
+        ' The Information page shows the part number read, as it shows the serial number.
+        Assert.Equal("PN-4711", f05Informacion.txtInfoPartNumber.Text)
         Assert.Equal(ioMaxima, f05Configuracion.lblIoMaxima.Text)
         Assert.Equal(-5D, f05Configuracion.nudProOffsetLuxes.Value)
         Assert.Equal(12.5D, f05Configuracion.nudConfProFpwm.Value)

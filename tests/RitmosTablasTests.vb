@@ -18,4 +18,19 @@ Public Class RitmosTablasTests
         Assert.Equal(19D, f05Ritmos.nudRitmoAlcanceMillas.Value)
     End Sub
 
+    ' An edit on the main rhythm tab marks the rhythm unverified and starts the timer that keeps the
+    ' cursor beside "Verify".
+    <Fact>
+    Public Sub EdicionEnLaPestanaPrincipal_ArrancaElAvisoDeVerificar()
+        Dim temporizador = elnevo.My.MyProject.Forms.frmMain.tmrGetCursor
+        mvarRutaDatos = mvarRutaDatosAux.Replace("\TablasDatos\", "\TablasDatos_MF08\") & "LED_A\"
+        f05Ritmos.Inicializar_Formulario()
+        mvarPermitirCambioDeColorControles = True
+        f05Ritmos.mvarRitmoVerficado = True
+        f05Ritmos.nudRitmoAlcanceMillas.Value += 1
+        Assert.False(f05Ritmos.mvarRitmoVerficado)
+        Assert.True(temporizador.Enabled)
+        temporizador.Enabled = False
+    End Sub
+
 End Class

@@ -8,6 +8,13 @@ dotnet build stubs/Lantern/Lantern.vbproj -nologo -v q -clp:ErrorsOnly
 mkdir -p stubs/ptyfix/bin && gcc -shared -fPIC -O2 -o stubs/ptyfix/bin/ptyfix.so stubs/ptyfix/ptyfix.c -ldl
 out=tests/bin/Debug/net48
 cp ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/* "$out/"
+ptyfix=$PWD/stubs/ptyfix/bin/ptyfix.so
 cd "$out"
-export MONO_IOMAP=all
+# Two linked pseudo-terminals are the serial ports the tests list and open (ptyfix lets Mono open them);
+# the tests find their names in PUERTO_PRUEBA (A is the program's end, B the lantern's).
+export PUERTO_PRUEBA=/dev/ttyS_COMPRUEBA$$
+socat pty,raw,echo=0,link=${PUERTO_PRUEBA}A pty,raw,echo=0,link=${PUERTO_PRUEBA}B &
+trap "kill $!" EXIT
+sleep 1
+export MONO_IOMAP=all LD_PRELOAD=$ptyfix
 xvfb-run -a -s "-screen 0 1280x1024x24" mono xunit.console.exe elnevo.Tests.dll -parallel none -noshadow "$@"
