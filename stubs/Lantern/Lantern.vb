@@ -26,9 +26,10 @@ Module Lantern
             Environment.Exit(2)
         End If
         ' A fresh lantern: every rhythm record carries its own number, the six custom rhythms are
-        ' "Fl 5s" (period 5 s, 10 %, one 0.5 s flash), table version 1, a name, and a factory
-        ' setting (range 3 nm / 15 cd, rhythm 1, 3.5 sun hours, latitude 43, IrDA key 123, time zone
-        ' UTC+0) as address and value pairs.
+        ' "Fl 5s" (period 5 s, 10 %, one 0.5 s flash), the base table of the program's shipped
+        ' TablaRitmos1.rtm for its model (records 7 to 256 and the version, see below), a name, and a
+        ' factory setting (range 3 nm / 15 cd, rhythm 1, 3.5 sun hours, latitude 43, IrDA key 123,
+        ' time zone UTC+0) as address and value pairs.
         For n = 1 To 256
             Dim r As Integer = DIRECCION_RITMOS + (n - 1) * 72
             mvarMemoria(r) = n \ 256
@@ -47,7 +48,24 @@ Module Lantern
         For i = 0 To Fabrica.Length - 1 Step 2
             mvarMemoria(Fabrica(i)) = Fabrica(i + 1)
         Next
-        mvarMemoria(DIRECCION_VERSION_TABLA) = 1
+        ' The base table as the program writes it from that file (LineaRitmoToBytes, ModControles.5.vb):
+        ' name in 16 bytes, period, duty, shortest flash, the number of flash and eclipse times, then
+        ' the times; times in twentieths of a second, two bytes high first.
+        Dim tabla() As String = IO.File.ReadAllLines(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "TablasRitmos_MF0" & If(mvarModelo = "7", "7", "8"), "TablaRitmos1.rtm"))
+        mvarMemoria(DIRECCION_VERSION_TABLA) = Val(tabla(0))
+        For Each linea In tabla.Skip(2)
+            Dim campos() As String = linea.Split(vbTab)
+            Dim r As Integer = DIRECCION_RITMOS + (Val(campos(0)) - 1) * 72
+            Text.Encoding.ASCII.GetBytes(campos(1)).CopyTo(mvarMemoria, r + 2)
+            Veinteavos(campos(2), r + 18)
+            mvarMemoria(r + 20) = Val(campos(3))
+            Veinteavos(campos(4), r + 21)
+            Dim tiempos() As String = campos.Skip(5).Where(Function(t) t <> "").ToArray()
+            mvarMemoria(r + 23) = tiempos.Length
+            For i = 0 To tiempos.Length - 1
+                Veinteavos(tiempos(i), r + 24 + 2 * i)
+            Next
+        Next
         Text.Encoding.ASCII.GetBytes("MF0" & mvarModelo).CopyTo(mvarMemoria, 130)
         Console.Error.WriteLine("Baliza MF0" & mvarModelo & " lista")
 
@@ -187,6 +205,12 @@ Module Lantern
         e.AddRange({mvarMemoria(106), 0})       ' Bluetooth, IrDA
         Return e.ToArray()
     End Function
+
+    Private Sub Veinteavos(segundos As String, posicion As Integer)
+        Dim v As Integer = Math.Round(Val(segundos) * 20)
+        mvarMemoria(posicion) = v \ 256
+        mvarMemoria(posicion + 1) = v Mod 256
+    End Sub
 
     Private Function Fecha(f As DateTime) As Byte()
         Return {f.Year - 2000, f.Month, f.Day, f.Hour, f.Minute, f.Second}
