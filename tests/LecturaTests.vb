@@ -16,7 +16,7 @@ Public Class LecturaTests
 
     ' The lantern's answer to a read of the block a write frame wrote: same address, result 1, the
     ' same data (what a lantern that stores what it is sent gives back).
-    Private Shared Function RespuestaDeLectura(escritura As Byte()) As Byte()
+    Friend Shared Function RespuestaDeLectura(escritura As Byte()) As Byte()
         Dim r As Byte() = CType(escritura.Clone(), Byte())
         r(0) = 35
         r(5) = 0

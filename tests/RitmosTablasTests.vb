@@ -18,4 +18,25 @@ Public Class RitmosTablasTests
         Assert.Equal(19D, f05Ritmos.nudRitmoAlcanceMillas.Value)
     End Sub
 
+    ' The base table as "write table" sends it (the version frame, then one frame a rhythm), read
+    ' back from a lantern that answers with what it stored, gives the version and the file's 250
+    ' rows, the rows the grid shows for that version.
+    <Fact>
+    Public Sub TablaBase_EscritaYLeida_DaLasMismasFilas()
+        mvarCabeceraTramaRespuesta = "#MF8"
+        Dim fichero As String = mvarRutaRitmosBaseAux.Replace("\TablasRitmos\", "\TablasRitmos_MF08\").Replace("VVV", "1")
+        f05Ritmos.mvarTablaRitmos_LeidaDeDispositivo = ""
+        Dim version = MontarGrupoTramas_EscrituraDispositivo(SUBCOMANDO_ESCRITURA.VERSION_TABLA_RITMOS, fichero)
+        Assert.True(Completar_FicheroVirtual_Ritmos_versionTabla(LecturaTests.RespuestaDeLectura(version(0))))
+        For Each escritura In MontarGrupoTramas_EscrituraDispositivo(SUBCOMANDO_ESCRITURA.RITMOS, fichero)
+            Assert.True(Completar_FicheroVirtual_Ritmos(LecturaTests.RespuestaDeLectura(escritura)))
+        Next
+
+        Dim leidas() As String = Split(f05Ritmos.mvarTablaRitmos_LeidaDeDispositivo.Replace(",", "."), vbCrLf)
+        Dim filas() As String = IO.File.ReadAllLines(fichero)
+        Assert.Equal(filas(0), leidas(0))
+        Assert.Equal(250, filas.Length - 2)
+        Assert.Equal(filas.Skip(2), leidas.Skip(1).Take(250))
+    End Sub
+
 End Class
