@@ -1,0 +1,56 @@
+Imports System.IO
+
+' Jobs that talk to a lantern: the lantern stand-in of stubs/Lantern answers on a pseudo-terminal, as
+' stubs/Lantern/start.sh starts it (tests/run.sh loads stubs/ptyfix so that Mono opens it as a port).
+Public Class BalizaTests
+    Implements IDisposable
+
+    Private ReadOnly puerto As String = "/dev/ttyS_TBCOM" & Process.GetCurrentProcess().Id
+    Private ReadOnly notas As String = Path.GetTempFileName()
+    Private socat As Process
+
+    ' Starts the stand-in playing model 7, 8 or 9 and chooses its port in the port list; the stand-in
+    ' notes each frame it gets ("Comando 2/1 direccion 0 cuenta 0") in notas.
+    Private Sub Conectar(modelo As String)
+        Dim raiz As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../.."))
+        socat = Process.Start(New ProcessStartInfo("sh", "-c ""exec socat pty,raw,echo=0,link=" & puerto & " EXEC:'mono " & raiz &
+                                                   "/stubs/Lantern/bin/Debug/net48/Lantern.exe " & modelo & "' 2>" & notas & """") With {.UseShellExecute = False})
+        Dim limite = Now.AddSeconds(10)
+        While Not File.ReadAllText(notas).Contains("lista") AndAlso Now < limite
+            Threading.Thread.Sleep(100)
+        End While
+        RellenarComboComs_V2(VentanaPrincipal.cmbListaPuertos)
+        VentanaPrincipal.cmbListaPuertos.SelectedItem = puerto
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        DesconectarCom()
+        Process.Start("kill", CStr(socat.Id)).WaitForExit()
+        socat.WaitForExit(3000)
+        File.Delete(notas)
+    End Sub
+
+    ' Each remote-command button sends command 2 with its subcommand and data count, and shows the
+    ' lantern's acceptance.
+    <Fact>
+    Public Sub Telemandos_CadaBotonEnviaSuOrdenYMuestraLaRespuesta()
+        Conectar("9")
+        Dim mensajes As New List(Of String)
+        Dim respuestas = Responder(mensajes)
+        With f05Telemandos
+            Dim ordenes As New Dictionary(Of Control, String) From {
+                { .btnTelemandoReset, "2/1 direccion 0 cuenta 0"}, { .btnTelemandoFotocelula, "2/5 direccion 0 cuenta 0"},
+                { .btnTelemandoForzarEncendido, "2/3 direccion 0 cuenta 0"}, { .btnTelemandoForzarApagado, "2/4 direccion 0 cuenta 0"},
+                { .btnTeleTestOpticoConfig, "2/2 direccion 0 cuenta 1"}, { .btnTeleTestOpticoPorcentaje, "2/8 direccion 0 cuenta 1"},
+                { .btnPruebaRitmos, "2/10 direccion 0 cuenta 2"}, { .btnTelemandoTempoVerboso, "2/14 direccion 0 cuenta 0"}}
+            For Each orden In ordenes
+                mensajes.Clear()
+                Pulsar(orden.Key)
+                Assert.Equal("Comando " & orden.Value, File.ReadAllLines(notas).Last(Function(l) l.StartsWith("Comando 2/")))
+                Assert.Equal({mvarCadenaTraduccion(520)}, mensajes)
+            Next
+        End With
+        respuestas.Stop()
+    End Sub
+
+End Class

@@ -1,0 +1,34 @@
+' What the tests do in the user's place: click a button, answer the message boxes and the file dialogs.
+Friend Module Usuario
+
+    ' The program's main window (its default instance), built with the language on first use.
+    Public Function VentanaPrincipal() As frmMain
+        Return Global.elnevo.My.MyProject.Forms.frmMain
+    End Function
+
+    ' Raises the button's Click as a click on screen does (PerformClick needs the page on screen).
+    Public Sub Pulsar(boton As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(boton, {EventArgs.Empty})
+    End Sub
+
+    ' While the timer runs, each message box is noted in mensajes and answered (Yes where it asks),
+    ' and a file dialog gets the path fichero.
+    Public Function Responder(mensajes As List(Of String), Optional fichero As String = "") As Timer
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+                                   Dim caja = TryCast(f, frmMsgbox)
+                                   If caja IsNot Nothing Then
+                                       mensajes.Add(caja.mvarCuerpo)
+                                       If caja.btnSi.Visible Then caja.btnSi.PerformClick() Else caja.Close()
+                                   ElseIf f.GetType().Name = "DialogForm" Then
+                                       f.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = fichero
+                                       f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Save" Or b.Text = "Open").PerformClick()
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
+End Module
