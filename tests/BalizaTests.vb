@@ -1,12 +1,13 @@
 Imports System.IO
 
 ' Jobs that talk to a lantern: the lantern stand-in of stubs/Lantern answers on a pseudo-terminal, as
-' stubs/Lantern/start.sh starts it (tests/run.sh loads stubs/ptyfix so that Mono opens it as a port).
+' stubs/Lantern/start.sh starts it (tests/run.sh preloads stubs/ptyfix so that Mono opens it as a port).
 Public Class BalizaTests
     Implements IDisposable
 
     Private ReadOnly puerto As String = "/dev/ttyS_TBCOM" & Process.GetCurrentProcess().Id
-    Private ReadOnly notas As String = Path.GetTempFileName()
+    Private ReadOnly carpeta As String = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "balizatests" & Process.GetCurrentProcess().Id)).FullName
+    Private ReadOnly notas As String = Path.Combine(carpeta, "notas.log")
     Private socat As Process
 
     ' Starts the stand-in playing model 7, 8 or 9 and chooses its port in the port list; the stand-in
@@ -16,7 +17,7 @@ Public Class BalizaTests
         socat = Process.Start(New ProcessStartInfo("sh", "-c ""exec socat pty,raw,echo=0,link=" & puerto & " EXEC:'mono " & raiz &
                                                    "/stubs/Lantern/bin/Debug/net48/Lantern.exe " & modelo & "' 2>" & notas & """") With {.UseShellExecute = False})
         Dim limite = Now.AddSeconds(10)
-        While Not File.ReadAllText(notas).Contains("lista") AndAlso Now < limite
+        While Not (File.Exists(notas) AndAlso File.ReadAllText(notas).Contains("lista")) AndAlso Now < limite
             Threading.Thread.Sleep(100)
         End While
         RellenarComboComs_V2(VentanaPrincipal.cmbListaPuertos)
@@ -27,7 +28,7 @@ Public Class BalizaTests
         DesconectarCom()
         Process.Start("kill", CStr(socat.Id)).WaitForExit()
         socat.WaitForExit(3000)
-        File.Delete(notas)
+        Directory.Delete(carpeta, True)
     End Sub
 
     ' Each remote-command button sends command 2 with its subcommand and data count, and shows the
@@ -51,6 +52,32 @@ Public Class BalizaTests
             Next
         End With
         respuestas.Stop()
+    End Sub
+
+    ' The program starts for MF09 (window on screen); an MF08 lantern answers WHO but not the MF09
+    ' frames. Its answer to the MF08 probe switches the program to MF08, which then reads the lantern.
+    <Fact>
+    Public Sub OtroModelo_SuRespuestaAlSondeoDaElModelo()
+        Conectar("8")
+        Dim mensajes As New List(Of String)
+        Dim respuestas = Responder(mensajes)
+        Dim personales As String = mvarRutaRitmosPersonalesAux
+        mvarRutaRitmosPersonalesAux = carpeta & "\TablasRitmos\rtmP.rtm"
+        Directory.CreateDirectory(Path.Combine(carpeta, "TablasRitmos_MF08"))
+        PRIMER_INTENTO_DE_CONEXION = True
+        VentanaPrincipal.Show()
+        Try
+            Pulsar(VentanaPrincipal.btnLeerBaliza)
+            Assert.Equal(3, mvarTipoBaliza)
+            Assert.Equal("#MF8", mvarCabeceraTramaRespuesta)
+            Assert.Contains(mvarCadenaTraduccion(CTE_CADENA.MENSAJE_LECTURA_CORRECTA), mensajes)
+        Finally
+            respuestas.Stop()
+            VentanaPrincipal.Hide()
+            mvarRutaRitmosPersonalesAux = personales
+            mvarTipoBaliza = CTE_TIPO_BALIZA_MF09
+            VentanaPrincipal.Cargar_Parametros_Segun_TipoBaliza()
+        End Try
     End Sub
 
 End Class
