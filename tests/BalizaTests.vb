@@ -65,15 +65,14 @@ Public Class BalizaTests
         mvarRutaRitmosPersonalesAux = carpeta & "\TablasRitmos\rtmP.rtm"
         Directory.CreateDirectory(Path.Combine(carpeta, "TablasRitmos_MF08"))
         PRIMER_INTENTO_DE_CONEXION = True
-        VentanaPrincipal.Show()
         Try
-            Pulsar(VentanaPrincipal.btnLeerBaliza)
-            Assert.Equal(3, mvarTipoBaliza)
-            Assert.Equal("#MF8", mvarCabeceraTramaRespuesta)
-            Assert.Contains(mvarCadenaTraduccion(CTE_CADENA.MENSAJE_LECTURA_CORRECTA), mensajes)
+            EnPantalla(VentanaPrincipal.btnLeerBaliza, Sub()
+                                                           Assert.Equal(3, mvarTipoBaliza)
+                                                           Assert.Equal("#MF8", mvarCabeceraTramaRespuesta)
+                                                           Assert.Contains(mvarCadenaTraduccion(CTE_CADENA.MENSAJE_LECTURA_CORRECTA), mensajes)
+                                                       End Sub)
         Finally
             respuestas.Stop()
-            VentanaPrincipal.Hide()
             mvarRutaRitmosPersonalesAux = personales
             mvarTipoBaliza = CTE_TIPO_BALIZA_MF09
             VentanaPrincipal.Cargar_Parametros_Segun_TipoBaliza()
@@ -89,40 +88,33 @@ Public Class BalizaTests
         Dim respuestas = Responder(mensajes)
         Dim personales As String = mvarRutaRitmosPersonales
         mvarRutaRitmosPersonales = Path.Combine(carpeta, "rtmP.rtm")
-        VentanaPrincipal.Show()
+        Dim filas = Enumerable.Range(1, 6).Select(Function(n) {CStr(n), "Ritmo " & n, "4.00", n * 10 & "%", FormatNumber(n * 0.25, 2),
+                                                              FormatNumber(n * 0.25, 2), FormatNumber(4 - n * 0.25, 2)}.Concat(Enumerable.Repeat("", 22)).ToArray()).ToList()
         Try
-            Pulsar(VentanaPrincipal.btnRitmos)
-            Pulsar(f05Ritmos.btnRitmosPersonalesEdicion)
-            Dim filas = Enumerable.Range(1, 6).Select(Function(n) {CStr(n), "Ritmo " & n, "4.00", n * 10 & "%", FormatNumber(n * 0.25, 2),
-                                                                  FormatNumber(n * 0.25, 2), FormatNumber(4 - n * 0.25, 2)}.Concat(Enumerable.Repeat("", 22)).ToArray()).ToList()
-            For r = 0 To 5
-                For c = 0 To 28
-                    f05Ritmos.dgvRitmosPersonalesEdicion(c, r).Value = filas(r)(c)
-                Next
-            Next
-            Pulsar(f05Ritmos.btnRitmosRitimosPersonalesEscribirEnDispositivo)
-            Esperar(Function() mensajes.Contains(mvarCadenaTraduccion(461)))
-            f05Ritmos.dgvRitmosPersonalesEdicion(1, 0).Value = "Otro"
-            f05Ritmos.dgvRitmosPersonalesEdicion(5, 3).Value = "9.00"
-            Pulsar(f05Ritmos.btnRitmosRitmosPersonalesLeerDeDispositivo)
-            Esperar(Function() File.ReadAllText(notas).Contains("Comando 0/6 direccion 872"))
-            For r = 0 To 5
-                Assert.Equal(filas(r), Enumerable.Range(0, 29).Select(Function(c) CStr(f05Ritmos.dgvRitmos(c, r).Value)).ToArray())
-            Next
+            EnPantalla(VentanaPrincipal.btnRitmos,
+                       Sub()
+                           With f05Ritmos
+                               Pulsar(.btnRitmosPersonalesEdicion)
+                               For r = 0 To 5
+                                   For c = 0 To 28
+                                       .dgvRitmosPersonalesEdicion(c, r).Value = filas(r)(c)
+                                   Next
+                               Next
+                               Pulsar(.btnRitmosRitimosPersonalesEscribirEnDispositivo)
+                               Esperar(Function() mensajes.Contains(mvarCadenaTraduccion(461)))
+                               .dgvRitmosPersonalesEdicion(1, 0).Value = "Otro"
+                               .dgvRitmosPersonalesEdicion(5, 3).Value = "9.00"
+                               Pulsar(.btnRitmosRitmosPersonalesLeerDeDispositivo)
+                               Esperar(Function() File.ReadAllText(notas).Contains("Comando 0/6 direccion 872"))
+                               For r = 0 To 5
+                                   Assert.Equal(filas(r), Enumerable.Range(0, 29).Select(Function(c) CStr(.dgvRitmos(c, r).Value)).ToArray())
+                               Next
+                           End With
+                       End Sub)
         Finally
             respuestas.Stop()
-            VentanaPrincipal.Hide()
             mvarRutaRitmosPersonales = personales
         End Try
-    End Sub
-
-    ' Lets the window run (the work handed to it) until the condition holds, for up to 20 seconds.
-    Private Shared Sub Esperar(condicion As Func(Of Boolean))
-        Dim limite = Now.AddSeconds(20)
-        Do Until condicion() OrElse Now > limite
-            Application.DoEvents()
-            Threading.Thread.Sleep(20)
-        Loop
     End Sub
 
 End Class

@@ -31,4 +31,24 @@ Friend Module Usuario
         Return t
     End Function
 
+    ' Runs the steps with the main window on screen and the page of the menu button (if any) shown.
+    Public Sub EnPantalla(boton As Control, pasos As Action)
+        VentanaPrincipal.Show()
+        Try
+            If boton IsNot Nothing Then Pulsar(boton)
+            pasos()
+        Finally
+            VentanaPrincipal.Hide()
+        End Try
+    End Sub
+
+    ' Lets the window run (the work handed to it) until the condition holds, for up to 20 seconds.
+    Public Sub Esperar(condicion As Func(Of Boolean))
+        Dim limite = Now.AddSeconds(20)
+        Do Until condicion() OrElse Now > limite
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
 End Module
