@@ -31,23 +31,22 @@ Public Class BalizaTests
         Directory.Delete(carpeta, True)
     End Sub
 
-    ' Each remote-command button sends command 2 with its subcommand and data count, and shows the
-    ' lantern's acceptance.
+    ' Each remote-command button sends command 2 with its subcommand and data count (as the lantern
+    ' notes them), and shows the lantern's acceptance.
     <Fact>
     Public Sub Telemandos_CadaBotonEnviaSuOrdenYMuestraLaRespuesta()
         Conectar("9")
         Dim mensajes As New List(Of String)
         Dim respuestas = Responder(mensajes)
         With f05Telemandos
-            Dim ordenes As New Dictionary(Of Control, String) From {
-                { .btnTelemandoReset, "2/1 direccion 0 cuenta 0"}, { .btnTelemandoFotocelula, "2/5 direccion 0 cuenta 0"},
-                { .btnTelemandoForzarEncendido, "2/3 direccion 0 cuenta 0"}, { .btnTelemandoForzarApagado, "2/4 direccion 0 cuenta 0"},
-                { .btnTeleTestOpticoConfig, "2/2 direccion 0 cuenta 1"}, { .btnTeleTestOpticoPorcentaje, "2/8 direccion 0 cuenta 1"},
-                { .btnPruebaRitmos, "2/10 direccion 0 cuenta 2"}, { .btnTelemandoTempoVerboso, "2/14 direccion 0 cuenta 0"}}
+            Dim ordenes As New Dictionary(Of Control, Integer()) From {
+                { .btnTelemandoReset, {1, 0}}, { .btnTelemandoFotocelula, {5, 0}}, { .btnTelemandoForzarEncendido, {3, 0}},
+                { .btnTelemandoForzarApagado, {4, 0}}, { .btnTeleTestOpticoConfig, {2, 1}}, { .btnTeleTestOpticoPorcentaje, {8, 1}},
+                { .btnPruebaRitmos, {10, 2}}, { .btnTelemandoTempoVerboso, {14, 0}}}
             For Each orden In ordenes
                 mensajes.Clear()
                 Pulsar(orden.Key)
-                Assert.Equal("Comando " & orden.Value, File.ReadAllLines(notas).Last(Function(l) l.StartsWith("Comando 2/")))
+                Assert.Equal("Comando 2/" & orden.Value(0) & " direccion 0 cuenta " & orden.Value(1), File.ReadAllLines(notas).Last(Function(l) l.StartsWith("Comando 2/")))
                 Assert.Equal({mvarCadenaTraduccion(520)}, mensajes)
             Next
         End With

@@ -12,7 +12,7 @@ Friend Module Usuario
     End Sub
 
     ' While the timer runs, each message box is noted in mensajes and answered (Yes where it asks),
-    ' and a file dialog gets the path fichero.
+    ' and a file dialog gets the path fichero (Mono's file dialog: a name box and a Save or Open button).
     Public Function Responder(mensajes As List(Of String), Optional fichero As String = "") As Timer
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
