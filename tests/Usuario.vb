@@ -51,4 +51,21 @@ Friend Module Usuario
         Loop
     End Sub
 
+    ' Handles the window's messages until a message box shows the text (it is then closed) or 15 s
+    ' pass; returns whether the box was shown on the window's thread.
+    Public Function EsperarMensaje(texto As String) As Boolean
+        Dim visto As Boolean? = Nothing
+        Dim cierre As New Timer With {.Interval = 200}
+        AddHandler cierre.Tick, Sub()
+                                    For Each f In Application.OpenForms.OfType(Of frmMsgbox)().ToList()
+                                        If f.mvarCuerpo = texto Then visto = Not f.InvokeRequired
+                                        If Not f.InvokeRequired Then f.Close()
+                                    Next
+                                End Sub
+        cierre.Start()
+        Esperar(Function() visto IsNot Nothing)
+        cierre.Stop()
+        Return visto.GetValueOrDefault()
+    End Function
+
 End Module
