@@ -1,0 +1,81 @@
+Public Class ConLinternaTests
+    Implements IDisposable
+
+    ' The lantern stand-in (stubs/Lantern, MF09) on a pseudo-terminal linked as /dev/ttyS_COM<pid>
+    ' (the program takes only names with COM), chosen in the refilled port list as a user does.
+    Private ReadOnly puerto As String = "/dev/ttyS_COM" & Process.GetCurrentProcess().Id
+    Private ReadOnly socat As Process
+    Private ReadOnly v As frmMain = VentanaPrincipalTests.Ventana()
+
+    Public Sub New()
+        Dim linterna = IO.Path.GetFullPath(IO.Path.Combine(Application.StartupPath, "../../../../stubs/Lantern/bin/Debug/net48/Lantern.exe"))
+        socat = Process.Start("socat", "pty,raw,echo=0,link=" & puerto & " SYSTEM:""mono " & linterna & " 9 2>/dev/null""")
+        Do Until IO.File.Exists(puerto) OrElse socat.HasExited
+            Threading.Thread.Sleep(50)
+        Loop
+        mvarTipoBaliza = CTE_TIPO_BALIZA_MF09
+        mvarCabeceraTramaRespuesta = "#MF9"
+        RellenarComboComs_V2(v.cmbListaPuertos)
+        v.cmbListaPuertos.Text = puerto
+    End Sub
+
+    ' A close that went ahead has disposed the window (and the port with it): then only the
+    ' stand-in is stopped.
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Not v.IsDisposed Then DesconectarCom()
+        socat.Kill()
+        socat.WaitForExit()
+        IO.File.Delete(puerto)
+        If v.IsDisposed Then Return
+        RellenarComboComs_V2(v.cmbListaPuertos)
+        v.Hide()
+    End Sub
+
+    ' "Refrescar estado" fills the status summary from the lantern's status reply (photocell
+    ' waiting for darkness, GPS, Bluetooth and IrDA off, 12.6 V), then says so.
+    <Fact>
+    Public Sub RefrescarEstado_RellenaElResumen()
+        Dim avisos As New List(Of String)
+        Using VentanaPrincipalTests.AlAbrirse(Of frmMsgbox)(Sub(f)
+                                                                 avisos.Add(f.lblCuerpo.Text)
+                                                                 f.Close()
+                                                             End Sub)
+            v.btnRefrescarEstado.PerformClick()
+        End Using
+        Assert.Equal({mvarCadenaTraduccion(446)}, avisos)
+        Assert.Equal(mvarCadenaTraduccion(369), v.txtMainModoFotocelula.Text)
+        Assert.Equal(mvarCadenaTraduccion(282), v.txtMainGpsActivo.Text)
+        Assert.Equal(mvarCadenaTraduccion(282), v.txtMainBluetoothActivado.Text)
+        Assert.Equal(mvarCadenaTraduccion(282), v.txtMainIrdaActivado.Text)
+        Assert.Equal(12.6.ToString("0.00") & " V", v.txtMainVbat.Text)
+    End Sub
+
+    ' Closing the window with the port open asks first; "No" keeps the window and the port open.
+    <Fact>
+    Public Sub Cerrar_ConPuertoAbierto_PreguntaYNoLoDeja()
+        Assert.True(ConectarCom())
+        Dim pregunta As String = Nothing
+        Using VentanaPrincipalTests.AlAbrirse(Of frmMsgbox)(Sub(f)
+                                                                 pregunta = f.lblCuerpo.Text
+                                                                 f.btnNo.PerformClick()
+                                                             End Sub)
+            v.btnCerrar2.PerformClick()
+        End Using
+        Assert.Equal(mvarCadenaTraduccion(413), pregunta)
+        Assert.True(v.comActivo.IsOpen)
+        Assert.False(v.IsDisposed)
+    End Sub
+
+    ' With the trace console open, a frame sent and the lantern's reply appear in it.
+    <Fact>
+    Public Sub Consola_MuestraLaTramaEnviadaYLaRecibida()
+        VentanaPrincipalTests.Lanzar(f05Configuracion.btnShowConsola, "Click")
+        Dim trama = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, 2, 0, 0)
+        Dim respuesta = EnviarTrama_EsperarRespuesta(trama, "")
+        Dim lineas = elnevo.My.MyProject.Forms.frmConsola.rtbConsola.Lines
+        elnevo.My.MyProject.Forms.frmConsola.Close()
+        Assert.Contains(lineas, Function(l) l.StartsWith("TX #") AndAlso l.EndsWith(":  " & String.Join(" ", trama)))
+        Assert.Contains(lineas, Function(l) l.StartsWith("RX #") AndAlso l.EndsWith(":  " & String.Join(", ", respuesta)))
+    End Sub
+
+End Class
