@@ -10,24 +10,16 @@ Public Class BalizaTests
     Private ReadOnly notas As String = Path.Combine(carpeta, "notas.log")
     Private socat As Process
 
-    ' Starts the stand-in playing model 7, 8 or 9 and chooses its port in the port list; the stand-in
-    ' notes each frame it gets ("Comando 2/1 direccion 0 cuenta 0") in notas.
+    ' Starts the stand-in playing model 7, 8 or 9 and chooses its port in the port list.
     Private Sub Conectar(modelo As String)
-        Dim raiz As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../.."))
-        socat = Process.Start(New ProcessStartInfo("sh", "-c ""exec socat pty,raw,echo=0,link=" & puerto & " EXEC:'mono " & raiz &
-                                                   "/stubs/Lantern/bin/Debug/net48/Lantern.exe " & modelo & "' 2>" & notas & """") With {.UseShellExecute = False})
-        Dim limite = Now.AddSeconds(10)
-        While Not (File.Exists(notas) AndAlso File.ReadAllText(notas).Contains("lista")) AndAlso Now < limite
-            Threading.Thread.Sleep(100)
-        End While
+        socat = ArrancarLinterna(modelo, puerto, notas)
         RellenarComboComs_V2(VentanaPrincipal.cmbListaPuertos)
         VentanaPrincipal.cmbListaPuertos.SelectedItem = puerto
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         DesconectarCom()
-        Process.Start("kill", CStr(socat.Id)).WaitForExit()
-        socat.WaitForExit(3000)
+        PararLinterna(socat)
         Directory.Delete(carpeta, True)
     End Sub
 

@@ -38,7 +38,7 @@ Public Class ComunicacionesTests
     ' Opening the port list fills it again and keeps the chosen port, also the first of the list.
     <Fact>
     Public Sub ListaDePuertos_AlRellenarseConservaElElegido()
-        Dim combo = elnevo.My.MyProject.Forms.frmMain.cmbListaPuertos
+        Dim combo = VentanaPrincipal.cmbListaPuertos
         RellenarComboComs_V2(combo)
         Dim puertos = CType(combo.DataSource, List(Of String))
         For Each i In {0, puertos.Count - 1}

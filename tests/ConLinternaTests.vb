@@ -4,15 +4,12 @@ Public Class ConLinternaTests
     ' The lantern stand-in (stubs/Lantern, MF09) on a pseudo-terminal linked as /dev/ttyS_COM<pid>
     ' (the program takes only names with COM), chosen in the refilled port list as a user does.
     Private ReadOnly puerto As String = "/dev/ttyS_COM" & Process.GetCurrentProcess().Id
+    Private ReadOnly notas As String = IO.Path.GetTempFileName()
     Private ReadOnly socat As Process
-    Private ReadOnly v As frmMain = VentanaPrincipalTests.Ventana()
+    Private ReadOnly v As frmMain = VentanaMostrada()
 
     Public Sub New()
-        Dim linterna = IO.Path.GetFullPath(IO.Path.Combine(Application.StartupPath, "../../../../stubs/Lantern/bin/Debug/net48/Lantern.exe"))
-        socat = Process.Start("socat", "pty,raw,echo=0,link=" & puerto & " SYSTEM:""mono " & linterna & " 9 2>/dev/null""")
-        Do Until IO.File.Exists(puerto) OrElse socat.HasExited
-            Threading.Thread.Sleep(50)
-        Loop
+        socat = ArrancarLinterna("9", puerto, notas)
         mvarTipoBaliza = CTE_TIPO_BALIZA_MF09
         mvarCabeceraTramaRespuesta = "#MF9"
         RellenarComboComs_V2(v.cmbListaPuertos)
@@ -23,9 +20,8 @@ Public Class ConLinternaTests
     ' stand-in is stopped.
     Public Sub Dispose() Implements IDisposable.Dispose
         If Not v.IsDisposed Then DesconectarCom()
-        socat.Kill()
-        socat.WaitForExit()
-        IO.File.Delete(puerto)
+        PararLinterna(socat)
+        IO.File.Delete(notas)
         If v.IsDisposed Then Return
         RellenarComboComs_V2(v.cmbListaPuertos)
         v.Hide()
@@ -36,7 +32,7 @@ Public Class ConLinternaTests
     <Fact>
     Public Sub RefrescarEstado_RellenaElResumen()
         Dim avisos As New List(Of String)
-        Using VentanaPrincipalTests.AlAbrirse(Of frmMsgbox)(Sub(f)
+        Using AlAbrirse(Of frmMsgbox)(Sub(f)
                                                                  avisos.Add(f.lblCuerpo.Text)
                                                                  f.Close()
                                                              End Sub)
@@ -55,7 +51,7 @@ Public Class ConLinternaTests
     Public Sub Cerrar_ConPuertoAbierto_PreguntaYNoLoDeja()
         Assert.True(ConectarCom())
         Dim pregunta As String = Nothing
-        Using VentanaPrincipalTests.AlAbrirse(Of frmMsgbox)(Sub(f)
+        Using AlAbrirse(Of frmMsgbox)(Sub(f)
                                                                  pregunta = f.lblCuerpo.Text
                                                                  f.btnNo.PerformClick()
                                                              End Sub)
@@ -69,7 +65,7 @@ Public Class ConLinternaTests
     ' With the trace console open, a frame sent and the lantern's reply appear in it.
     <Fact>
     Public Sub Consola_MuestraLaTramaEnviadaYLaRecibida()
-        VentanaPrincipalTests.Lanzar(f05Configuracion.btnShowConsola, "Click")
+        Pulsar(f05Configuracion.btnShowConsola)
         Dim trama = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, 2, 0, 0)
         Dim respuesta = EnviarTrama_EsperarRespuesta(trama, "")
         Dim lineas = elnevo.My.MyProject.Forms.frmConsola.rtbConsola.Lines

@@ -2,18 +2,18 @@ Public Class DialogosTests
     Implements IDisposable
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        elnevo.My.MyProject.Forms.frmMain.Hide()
+        VentanaPrincipal.Hide()
     End Sub
 
     ' The help button opens the About window with the version after its caption.
     <Fact>
     Public Sub AcercaDe_MuestraLaVersion()
         Dim version As String = Nothing
-        Using VentanaPrincipalTests.AlAbrirse(Of frmAcercaDe)(Sub(f)
+        Using AlAbrirse(Of frmAcercaDe)(Sub(f)
                                                                    version = f.lblVersionSw.Text
                                                                    f.Close()
                                                                End Sub)
-            VentanaPrincipalTests.Ventana().btnAyuda.PerformClick()
+            VentanaMostrada().btnAyuda.PerformClick()
         End Using
         Assert.Equal(mvarCadenaTraduccion(3) & " " & CTE_VERSION, version)
     End Sub
@@ -24,7 +24,7 @@ Public Class DialogosTests
     <InlineData(MsgBoxStyle.YesNo, "btnNo", MsgBoxResult.No)>
     <InlineData(MsgBoxStyle.OkOnly, "btnAceptar", MsgBoxResult.Ok)>
     Public Sub Mensaje_DevuelveElBotonPulsado(botones As MsgBoxStyle, boton As String, respuesta As MsgBoxResult)
-        Using VentanaPrincipalTests.AlAbrirse(Of frmMsgbox)(Sub(f) CType(f.Controls.Find(boton, True)(0), Button).PerformClick())
+        Using AlAbrirse(Of frmMsgbox)(Sub(f) CType(f.Controls.Find(boton, True)(0), Button).PerformClick())
             Assert.Equal(respuesta, MsgBoxOni("?", MsgBoxStyle.Question, botones))
         End Using
     End Sub

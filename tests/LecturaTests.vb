@@ -1,19 +1,5 @@
 Public Class LecturaTests
 
-    ' A message box of the program would wait for a click: close it, so the test goes on.
-    Private Shared Function CerrarMensajes() As Timer
-        Dim cierre As New Timer With {.Interval = 2000}
-        AddHandler cierre.Tick, Sub() Application.OpenForms.OfType(Of frmMsgbox)().ToList().ForEach(Sub(f) f.Close())
-        cierre.Start()
-        Return cierre
-    End Function
-
-    ' Filling a numeric box looks it up on the main window, which builds the main window (and
-    ' through it the pages' start-up values) before the test sets its own.
-    Private Shared Sub CrearVentanaPrincipal()
-        Rellenar_Control(f05Fotocelula.nudFotoUmbralNoche, "0")
-    End Sub
-
     ' The lantern's answer to a read of the block a write frame wrote: same address, result 1, the
     ' same data (what a lantern that stores what it is sent gives back).
     Friend Shared Function RespuestaDeLectura(escritura As Byte()) As Byte()
@@ -42,8 +28,9 @@ Public Class LecturaTests
     ' lantern answers the reads of "Leer baliza" with the stored bytes.
     <Fact>
     Public Sub Configuracion_EscritaYLeida_VuelveALosControles()
-        Dim cierre = CerrarMensajes()
-        CrearVentanaPrincipal()
+        ' A message box of the program would wait for a click: close it, so the test goes on.
+        Dim cierre = AlAbrirse(Of frmMsgbox)(Sub(f) f.Close())
+        VentanaPrincipal()
         mvarTipoBaliza = CTE_TIPO_BALIZA_MF09
         mvarCabeceraTramaRespuesta = "#MF9"
         mvarFirmwareBaliza = "1100"
@@ -143,8 +130,9 @@ Public Class LecturaTests
     ' main file is told from a PRO file; a section saved to file and loaded back is restored.
     <Fact>
     Public Sub ListasDeControles_PorSeccion_YFicheroDeIdaYVuelta()
-        Dim cierre = CerrarMensajes()
-        CrearVentanaPrincipal()
+        ' A message box of the program would wait for a click: close it, so the test goes on.
+        Dim cierre = AlAbrirse(Of frmMsgbox)(Sub(f) f.Close())
+        VentanaPrincipal()
         Dim paginas As Form() = {f05Comunicacion, f05Fotocelula, f05GPS, f05Ritmos, f05Configuracion, f05Informacion, f05Telemandos}
         Dim secciones = {"Comunicacion", "Fotocelula", "Ritmos", "Power1", "Power2", "Power3", "GPS", "EstGPSp1", "EstGPSp2",
                          "EstGPSp3", "EstGPSp4", "ConfigPro", "Calculos", "Rtm23", "NomBaliza", "VtblRitmos", "vSist", "Test",

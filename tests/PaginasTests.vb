@@ -5,9 +5,7 @@ Public Class PaginasTests
     <Fact>
     Public Sub TramaBasica_LlevaLosValoresDeFotocelulaYGps()
         ' A message box of the program would wait for a click: close it, so the test fails instead.
-        Dim cierre As New Timer With {.Interval = 3000}
-        AddHandler cierre.Tick, Sub() Application.OpenForms.OfType(Of frmMsgbox)().ToList().ForEach(Sub(f) f.Close())
-        cierre.Start()
+        Dim cierre = AlAbrirse(Of frmMsgbox)(Sub(f) f.Close())
 
         ' The program starts for MF09 unless TIPO= says otherwise (frmMain.New).
         mvarTipoBaliza = CTE_TIPO_BALIZA_MF09

@@ -22,7 +22,7 @@ Public Class RitmosTablasTests
     ' cursor beside "Verify".
     <Fact>
     Public Sub EdicionEnLaPestanaPrincipal_ArrancaElAvisoDeVerificar()
-        Dim temporizador = elnevo.My.MyProject.Forms.frmMain.tmrGetCursor
+        Dim temporizador = VentanaPrincipal.tmrGetCursor
         mvarRutaDatos = mvarRutaDatosAux.Replace("\TablasDatos\", "\TablasDatos_MF08\") & "LED_A\"
         f05Ritmos.Inicializar_Formulario()
         mvarPermitirCambioDeColorControles = True

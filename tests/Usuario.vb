@@ -6,9 +6,46 @@ Friend Module Usuario
         Return Global.elnevo.My.MyProject.Forms.frmMain
     End Function
 
+    ' The main window shown: a button only clicks on a visible window. The tests hide it again.
+    Public Function VentanaMostrada() As frmMain
+        VentanaPrincipal.Show()
+        Application.DoEvents()
+        Return VentanaPrincipal()
+    End Function
+
+    ' Raises a control's event (e.g. "DoubleClick") as a mouse would, so its wired handler runs.
+    Public Sub Lanzar(control As Control, evento As String)
+        GetType(Control).GetMethod("On" & evento, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
+    End Sub
+
     ' Raises the button's Click as a click on screen does (PerformClick needs the page on screen).
     Public Sub Pulsar(boton As Control)
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(boton, {EventArgs.Empty})
+        Lanzar(boton, "Click")
+    End Sub
+
+    ' A modal window would wait for a click: while the timer lives, each visible T goes to accion.
+    Public Function AlAbrirse(Of T As Form)(accion As Action(Of T)) As Timer
+        Dim reloj As New Timer With {.Interval = 300}
+        AddHandler reloj.Tick, Sub() Application.OpenForms.OfType(Of T)().Where(Function(f) f.Visible).ToList().ForEach(accion)
+        reloj.Start()
+        Return reloj
+    End Function
+
+    ' Starts the lantern stand-in (stubs/Lantern) playing model 7, 8 or 9 on a pseudo-terminal linked
+    ' as puerto, as stubs/Lantern/start.sh does; the stand-in notes each frame it gets ("Comando 2/1
+    ' direccion 0 cuenta 0") in notas. Returns socat once the stand-in is ready.
+    Public Function ArrancarLinterna(modelo As String, puerto As String, notas As String) As Process
+        Dim raiz As String = IO.Path.GetFullPath(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../.."))
+        Dim socat = Process.Start(New ProcessStartInfo("sh", "-c ""exec socat pty,raw,echo=0,link=" & puerto & " EXEC:'mono " & raiz &
+                                                       "/stubs/Lantern/bin/Debug/net48/Lantern.exe " & modelo & "' 2>" & notas & """") With {.UseShellExecute = False})
+        Esperar(Function() IO.File.Exists(notas) AndAlso IO.File.ReadAllText(notas).Contains("lista"))
+        Return socat
+    End Function
+
+    ' Stops the stand-in that ArrancarLinterna started; socat removes the link.
+    Public Sub PararLinterna(socat As Process)
+        Process.Start("kill", CStr(socat.Id)).WaitForExit()
+        socat.WaitForExit(3000)
     End Sub
 
     ' While the timer runs, each message box is noted in mensajes and answered (Yes where it asks),

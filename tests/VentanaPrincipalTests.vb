@@ -1,29 +1,8 @@
 Public Class VentanaPrincipalTests
     Implements IDisposable
 
-    ' The main window as the program uses it (its default instance), shown: a button only clicks
-    ' on a visible window. Each test hides it again.
-    Friend Shared Function Ventana() As frmMain
-        elnevo.My.MyProject.Forms.frmMain.Show()
-        Application.DoEvents()
-        Return elnevo.My.MyProject.Forms.frmMain
-    End Function
-
     Public Sub Dispose() Implements IDisposable.Dispose
-        elnevo.My.MyProject.Forms.frmMain.Hide()
-    End Sub
-
-    ' A modal window would wait for a click: while the timer lives, each visible T goes to accion.
-    Friend Shared Function AlAbrirse(Of T As Form)(accion As Action(Of T)) As Timer
-        Dim reloj As New Timer With {.Interval = 300}
-        AddHandler reloj.Tick, Sub() Application.OpenForms.OfType(Of T)().Where(Function(f) f.Visible).ToList().ForEach(accion)
-        reloj.Start()
-        Return reloj
-    End Function
-
-    ' Raises a control's event (e.g. "DoubleClick") as a mouse would, so its wired handler runs.
-    Friend Shared Sub Lanzar(control As Control, evento As String)
-        GetType(Control).GetMethod("On" & evento, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(control, {EventArgs.Empty})
+        VentanaPrincipal.Hide()
     End Sub
 
     ' Built, the main window holds the saved language's texts, the seven pages docked in its
@@ -31,7 +10,7 @@ Public Class VentanaPrincipalTests
     ' which port tests make and remove while tests run, are left out of the comparison).
     <Fact>
     Public Sub Arranque_TextosPaginasYPuertos()
-        Dim v = elnevo.My.MyProject.Forms.frmMain
+        Dim v = VentanaPrincipal()
         Dim lineas = IO.File.ReadAllLines(IO.Path.Combine(Application.StartupPath, "lng", MySettings.Idioma & ".lng"))
         Assert.Equal(lineas(102), f05Informacion.lblTitulo.Text)
         For Each pagina In New Form() {f05Informacion, f05Comunicacion, f05Ritmos, f05Telemandos, f05Configuracion, f05Fotocelula, f05GPS}
@@ -47,7 +26,7 @@ Public Class VentanaPrincipalTests
     ' A menu button shows its page and hides the one shown before.
     <Fact>
     Public Sub BotonDelMenu_MuestraSuPaginaYOcultaLaAnterior()
-        Dim v = Ventana()
+        Dim v = VentanaMostrada()
         v.btnFotocelula.PerformClick()
         Assert.True(f05Fotocelula.Visible)
         v.btnGPS.PerformClick()
@@ -59,7 +38,7 @@ Public Class VentanaPrincipalTests
     ' notice that follows already comes from its texts; choosing ENG again restores everything.
     <Fact>
     Public Sub OtroFicheroLng_SeGuardaYDaSusTextos()
-        Dim v = Ventana()
+        Dim v = VentanaMostrada()
         Dim avisos As New List(Of String)
         Dim idiomas = CType(v.cmbIdiomas.DataSource, List(Of String))
         Dim guardado As String
@@ -81,7 +60,7 @@ Public Class VentanaPrincipalTests
     ' again leaves it, hides the button and saves that.
     <Fact>
     Public Sub ModoPro_EntraYSale()
-        Dim v = Ventana()
+        Dim v = VentanaMostrada()
         Dim logo = v.pnlLogo.Controls.OfType(Of PictureBox)().Single()
         ' A run stopped halfway may have left PRO mode saved: leave it first.
         If mvarModoUsuario <> MODO_USUARIO.BASICO Then Lanzar(logo, "DoubleClick")
