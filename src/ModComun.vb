@@ -122,11 +122,11 @@ Module ModComun
         Try
             Dim myStartTime As TimeSpan
             Dim MyCurrentTime As TimeSpan
-            myStartTime = New TimeSpan(Now.Day, Now.Hour, Now.Minute, Now.Second, Now.Millisecond)
+            myStartTime = New TimeSpan(Now.Ticks)
             MyCurrentTime = myStartTime.Add(New TimeSpan(0, 0, 0, 0, MiliSegundosIn))
             ' DoEvents keeps the UI thread handling messages during the wait. Clicks and other
             ' events can run inside this call.
-            While New TimeSpan(Now.Day, Now.Hour, Now.Minute, Now.Second, Now.Millisecond) < MyCurrentTime
+            While New TimeSpan(Now.Ticks) < MyCurrentTime
                 Try
                     System.Windows.Forms.Application.DoEvents()
                 Catch ex As Exception
@@ -672,10 +672,11 @@ Module ModComun
             Dim myArrayOut(4) As Byte
             CoordGrados = CoordGrados.Replace("º", "").Replace(" ", "")
             If IsNumeric(CoordGrados) And IsNumeric(CoordMinutos) Then
-                ' The fraction is stored exactly as written, so it must have four digits.
-                ' "21.5000" gives 5000 (bytes 0x13, 0x88), but "21.5" gives 5. Minutes without a
+                ' The fraction is padded with zeros to four digits, so "21.5" and "21.5000" both
+                ' give 5000 (bytes 0x13, 0x88). Minutes without a
                 ' fraction fail and return five zeros.
                 Dim splitFecha() As String = Split(CoordMinutos.Replace(",", "."), ".")
+                splitFecha(1) = splitFecha(1).PadRight(4, "0"c)
                 myArrayOut(0) = CByte(CoordGrados)
                 myArrayOut(1) = CByte(splitFecha(0))
                 myArrayOut(2) = CLng(splitFecha(1)) \ &H100
