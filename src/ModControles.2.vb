@@ -104,16 +104,16 @@ Partial Module ModControles
         ' Unlike the fields above, the alarm bytes are read after the offset is advanced, because
         ' the GPS state at offset 63 was read without stepping past it. T0 is at 64, T1 at 65, B0
         ' at 66 and B8 at 67.
-        If datos(mvarDatas) = 1 Then mvarAlarmas &= "- " & mvarCadenaTraduccion(227) & vbCrLf
+        mvarAlarmas &= If(datos(mvarDatas) = 1, "- " & mvarCadenaTraduccion(227) & vbCrLf, "")
         'T1
         mvarDatas = mvarDatas + 1
-        If datos(mvarDatas) = 1 Then mvarAlarmas &= "- " & mvarCadenaTraduccion(233) & vbCrLf
+        mvarAlarmas &= If(datos(mvarDatas) = 1, "- " & mvarCadenaTraduccion(233) & vbCrLf, "")
         'B0
         mvarDatas = mvarDatas + 1
-        If datos(mvarDatas) = 1 Then mvarAlarmas &= "- " & mvarCadenaTraduccion(572) & vbCrLf
+        mvarAlarmas &= If(datos(mvarDatas) = 1, "- " & mvarCadenaTraduccion(572) & vbCrLf, "")
         'B8
         mvarDatas = mvarDatas + 1
-        If datos(mvarDatas) = 1 Then mvarAlarmas &= "- " & mvarCadenaTraduccion(573) & vbCrLf
+        mvarAlarmas &= If(datos(mvarDatas) = 1, "- " & mvarCadenaTraduccion(573) & vbCrLf, "")
 
         'Tensión de la batería
         mvarDatas = mvarDatas + 1
@@ -409,19 +409,17 @@ MsgError:
         'Alarmas
         Dim mvarAlarmas As String = ""
         'T0
-        If datos(mvarDatas) = 1 Then
-            mvarAlarmas &= "- " & mvarCadenaTraduccion(227) & vbCrLf
-        End If
+        mvarAlarmas &= If(datos(mvarDatas) = 1, "- " & mvarCadenaTraduccion(227) & vbCrLf, "")
 
         'T1
         mvarDatas = mvarDatas + 1
-        If datos(mvarDatas) = 1 Then mvarAlarmas &= "- " & mvarCadenaTraduccion(233) & vbCrLf
+        mvarAlarmas &= If(datos(mvarDatas) = 1, "- " & mvarCadenaTraduccion(233) & vbCrLf, "")
         'B0
         mvarDatas = mvarDatas + 1
-        If datos(mvarDatas) = 1 Then mvarAlarmas &= "- " & mvarCadenaTraduccion(572) & vbCrLf
+        mvarAlarmas &= If(datos(mvarDatas) = 1, "- " & mvarCadenaTraduccion(572) & vbCrLf, "")
         'B8
         mvarDatas = mvarDatas + 1
-        If datos(mvarDatas) = 1 Then mvarAlarmas &= "- " & mvarCadenaTraduccion(573) & vbCrLf
+        mvarAlarmas &= If(datos(mvarDatas) = 1, "- " & mvarCadenaTraduccion(573) & vbCrLf, "")
 
 
         'Tensión de la batería

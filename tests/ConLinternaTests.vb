@@ -44,6 +44,13 @@ Public Class ConLinternaTests
         Assert.Equal(mvarCadenaTraduccion(282), v.txtMainBluetoothActivado.Text)
         Assert.Equal(mvarCadenaTraduccion(282), v.txtMainIrdaActivado.Text)
         Assert.Equal(12.6.ToString("0.00") & " V", v.txtMainVbat.Text)
+
+        ' A status reply cut short before the alarm bytes (each missing field gives message 545)
+        ' reports no alarm.
+        Dim respuestas = Responder(avisos)
+        Rellenar_Controles_ESTADO(New Byte(63) {})
+        respuestas.Stop()
+        Assert.Equal(mvarCadenaTraduccion(318) & ": 0" & vbCrLf, f05Telemandos.txtTelemandosAlarmas.Text)
     End Sub
 
     ' Closing the window with the port open asks first; "No" keeps the window and the port open.
