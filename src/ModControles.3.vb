@@ -193,8 +193,7 @@ ErrorControlado:
     End Function
     ''' <summary>
     ''' Puts a received value into a control according to its type. It returns False only for an
-    ''' empty value or an outer error. Once the value is non-empty it returns True even when the
-    ''' inner assignment failed.
+    ''' empty value, a failed inner assignment or an outer error.
     ''' </summary>
     Function Rellenar_Control(ByVal Ctrl As Control, ByVal Valor_Control As String) As Boolean
         'Nombre del control
@@ -212,8 +211,8 @@ ErrorControlado:
             Dim valAnterior, valnuevorecibido As String
             valAnterior = ""
             valnuevorecibido = ""
-            ' Errors in any type branch are swallowed here, so the control keeps whatever state it
-            ' reached.
+            ' Errors in any type branch are caught here and reported as False. The control keeps
+            ' whatever state it reached.
             Try
                 Dim nombreFormulario As String = Ctrl.FindForm.Name
 
@@ -372,10 +371,11 @@ ErrorControlado:
                     End If
                 End If
             Catch ex As Exception
-
+                ModificarFormato_ControlesCasosEspeciales()
+                Return False
             End Try
 
-            ' Runs after every non-empty value, including ones the inner Catch dropped.
+            ' Runs after every value that was set.
             ModificarFormato_ControlesCasosEspeciales()
             Return True
         Catch ex As Exception
