@@ -15,7 +15,7 @@ Partial Module ModControles
 
     ''' <summary>
     ''' Returns the frames in this order: Bluetooth (types 2, 3 and 5 only), alarms, basic settings,
-    ''' date. Any conversion or overflow error shows message 555 and returns Nothing, never a
+    ''' date (types 2, 3 and 5 only). Any conversion or overflow error shows message 555 and returns Nothing, never a
     ''' partial list.
     ''' </summary>
     Public Function MontarTramaEscrituraDispositivo_BASICA() As List(Of Byte())
@@ -249,7 +249,7 @@ Partial Module ModControles
                 buffer = MontarTrama_EscrituraDispositivo_General(Comando:=1, SubComando:=9, datosIn:=buffer,
                                                               PosIni:=166)
             End If
-            LT.Add(ArrayCopy(buffer))
+            If mvarTipoBaliza = 2 Or mvarTipoBaliza = 3 Or mvarTipoBaliza = 5 Then LT.Add(ArrayCopy(buffer))
 
             Return LT
 
@@ -391,7 +391,7 @@ Partial Module ModControles
 
             Dim coordX As Integer
             coordX = CInt(Ariz(0))
-            If coordX > 256 Then
+            If coordX < 1 OrElse coordX > 256 Then
                 Return Nothing
             End If
             Dim Pos_Ptos_Intermed As Integer = 0
