@@ -359,8 +359,8 @@ ErrorControlado:
                         Valor_Control = "0101"
                     End If
                     ' The value is read as DDMM in the current year, e.g. "2512" becomes 25
-                    ' December.
-                    sfdtp.Value = New Date(Now.Year, CInt(Valor_Control.Substring(2, 2)), CInt(Valor_Control.Substring(0, 2)))
+                    ' December; 29 February takes the next leap year.
+                    sfdtp.Value = New Date(AnyoConElDia(Valor_Control.Substring(2, 2), Valor_Control.Substring(0, 2)), CInt(Valor_Control.Substring(2, 2)), CInt(Valor_Control.Substring(0, 2)))
                     valnuevorecibido = sfdtp.Value.Value.Day.ToString().PadLeft(2, "0"c) & sfdtp.Value.Value.Month.ToString().PadLeft(2, "0"c)
 
                     '1.4.106

@@ -166,7 +166,7 @@ Partial Module ModControles
                             _DateTime = CType(frmMain.Controls.Find(ctl.Name, True)(0), Syncfusion.WinForms.Input.SfDateTimeEdit)
                             ' Pattern 1 carries "ddMMyy" with the year counted from 2000, so
                             ' "150324" becomes 15 March 2024. Any other pattern carries "ddMM" in
-                            ' the current year. An invalid date such as day 31 in a 30-day month
+                            ' the current year (29 February: the next leap year). An invalid date such as day 31 in a 30-day month
                             ' throws and the line is skipped.
                             If _DateTime.DateTimePattern = 1 Then
                                 ' The old value is built in the same digit format as the new one,
@@ -180,7 +180,7 @@ Partial Module ModControles
                             Else
                                 strTxtValue = _DateTime.Value.Value.Day.ToString.PadLeft(2, "0"c) & _DateTime.Value.Value.Month.ToString.PadLeft(2, "0"c)
                                 If strValue = "0000" Then strValue = "0101"
-                                _DateTime.Value = New DateTime(Now.Year, strValue.Substring(2, 2), strValue.Substring(0, 2))
+                                _DateTime.Value = New DateTime(AnyoConElDia(strValue.Substring(2, 2), strValue.Substring(0, 2)), strValue.Substring(2, 2), strValue.Substring(0, 2))
                                 strTxtValueOut = _DateTime.Value.Value.Day.ToString.PadLeft(2, "0"c) & _DateTime.Value.Value.Month.ToString.PadLeft(2, "0"c)
                             End If
 

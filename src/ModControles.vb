@@ -193,6 +193,17 @@ Partial Module ModControles
         End Try
 
     End Function
+    ''' <summary>
+    ''' The current year, or the next leap year when the day does not exist in the current one
+    ''' (29 February). A month out of range throws.
+    ''' </summary>
+    Private Function AnyoConElDia(Mes As Integer, Dia As Integer) As Integer
+        Dim pAnyo As Integer = Now.Year
+        Do Until Date.IsLeapYear(pAnyo) OrElse Date.DaysInMonth(pAnyo, Mes) >= Dia
+            pAnyo += 1
+        Loop
+        Return pAnyo
+    End Function
     Private Function Verificar_Limites_Control_Fecha(ValorYear As String, ValorMonth As String, ValorDay As String, Ctrl As Control) As Date
         Dim pMensaje As String = ""
         Try
@@ -203,10 +214,11 @@ Partial Module ModControles
             If TypeOf Ctrl Is SfDateTimeEdit Then
                 Dim ctrlCbo As SfDateTimeEdit = CType(frmMain.Controls.Find(Ctrl.Name, True)(0), SfDateTimeEdit)
                 If ctrlCbo.DateTimePattern = 1 Then
-                    ' Only pattern 1 carries a year. Other patterns take the current year.
+                    ' Only pattern 1 carries a year. Other patterns take the current year, or the
+                    ' next leap year when the day does not exist in the current one.
                     Return New Date(ValorYear, ValorMonth, ValorDay)
                 Else
-                    Return New Date(Now.Year, ValorMonth, ValorDay)
+                    Return New Date(AnyoConElDia(ValorMonth, ValorDay), ValorMonth, ValorDay)
                 End If
             End If
             ' 31 December 2000 is the fallback returned for non-date controls and for any date
