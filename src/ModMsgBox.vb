@@ -42,6 +42,7 @@ Module ModMsgBox
 
             If IsNothing(Cuerpo) Then
                 Cuerpo = "Cadena no encontrada"
+                MiSupermsg.mvarCuerpo = Cuerpo
             End If
 
             ' Long bodies keep the first 100 characters, " [...] " and the last 101 characters. A
@@ -83,6 +84,7 @@ Module ModMsgBox
                 MiSupermsg.ShowDialog()
             End If
 
+            MiSupermsg.Dispose()
             Return mvarRespuestaMsgBoxOni
         Catch ex As Exception
             ' 0 is not a MsgBoxResult member, so callers comparing against Yes, No, OK and so on
