@@ -104,6 +104,7 @@ Partial Public Class frm05Configuracion
 ' Both the normal path and the jump restore the buttons and cursor and close the port here.
 AprovechamosElLogReceptor:
             'finalmente inicializamos los controles
+            frmMain.progBarMain.Visible = False
             mvarFormularioModificado = False
             icoEditedForm.Visible = False
 
@@ -200,19 +201,19 @@ AprovechamosElLogReceptor:
             ' A zero total would divide by zero, so all percentages stay 0. Assigning the division
             ' result to an Integer rounds it. Example: 3600 of 7200 gives 50.
             If TotalSegundos > 0 Then
-                PorcentajeDia = (CInt(BytesToUint32(mvarLecturaLog, 4, 4)) * 100) / TotalSegundos
-                PorcentajeNoche = (CInt(BytesToUint32(mvarLecturaLog, 8, 4)) * 100) / TotalSegundos
+                PorcentajeDia = (CLng(BytesToUint32(mvarLecturaLog, 4, 4)) * 100) / TotalSegundos
+                PorcentajeNoche = (CLng(BytesToUint32(mvarLecturaLog, 8, 4)) * 100) / TotalSegundos
                 ' The printed labels, not the variable names, show how each offset is reported.
                 ' Offset 24 is shown as LED hours and offset 40 as GPS hours.
-                PorcentajeGps = (CInt(BytesToUint32(mvarLecturaLog, 24, 4)) * 100) / TotalSegundos
-                PorcentajePanelSolar = (CInt(BytesToUint32(mvarLecturaLog, 28, 4)) * 100) / TotalSegundos
-                PorcentajeTotal = (CInt(BytesToUint32(mvarLecturaLog, 40, 4)) * 100) / TotalSegundos
+                PorcentajeGps = (CLng(BytesToUint32(mvarLecturaLog, 24, 4)) * 100) / TotalSegundos
+                PorcentajePanelSolar = (CLng(BytesToUint32(mvarLecturaLog, 28, 4)) * 100) / TotalSegundos
+                PorcentajeTotal = (CLng(BytesToUint32(mvarLecturaLog, 40, 4)) * 100) / TotalSegundos
             End If
             ConcatenarLog("")
             ConcatenarLog("* LOG MF09")
-            ' The value passed is TotalSegundos, and it is classed by the minute thresholds of
-            ' Formatear_TiempoServicio.
-            ConcatenarLog(Formatear_TiempoServicio(TotalSegundos))
+            ' The value passed is TotalSegundos converted to minutes, and it is classed by the
+            ' minute thresholds of Formatear_TiempoServicio.
+            ConcatenarLog(Formatear_TiempoServicio(TotalSegundos \ 60))
             ConcatenarLog("  - Porcentaje día: " & PorcentajeDia)
             ConcatenarLog("  - Porcentaje noche: " & PorcentajeNoche)
             ConcatenarLog("  - Cantidad de resets: " & BytesToUint32(mvarLecturaLog, 12, 4))

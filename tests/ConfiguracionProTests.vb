@@ -19,6 +19,24 @@ Public Class ConfiguracionProTests
         Assert.Equal(New Byte() {1, 1, 0, 0, 0, 91, 0, 2, 1, 0, 32}, MontarTramaEscrituraDispositivo_PRO()(0).Skip(5).Take(11).ToArray())
     End Sub
 
+    ' The incident log report of an MF09 in service for 40,000,000 s (463 days), 60 % of them by
+    ' day, gives the service time in days and the day share.
+    <Fact>
+    Public Sub InformeDelLog_TiempoDeServicioYPorcentajeDia()
+        VentanaPrincipal()
+        mvarLecturaLog = New Byte(70) {}
+        BitConverter.GetBytes(40000000).CopyTo(mvarLecturaLog, 0)
+        BitConverter.GetBytes(24000000).CopyTo(mvarLecturaLog, 4)
+        mvarLecturaIncidencias = {}
+        mvarNumIncidenciasTotales = 0
+        mvarNumIncidenciasActuales = 0
+        Using AlAbrirse(Of Form)(Sub(f) If TypeOf f Is frmLog OrElse TypeOf f Is frmMsgbox Then f.Close())
+            f05Configuracion.Montar_Fichero_Log()
+        End Using
+        Assert.Contains("Días en servicio: " & ((40000000 \ 60) / 1440).ToString("0.##") & vbCrLf, mvarResultadoLog)
+        Assert.Contains("Porcentaje día: 60" & vbCrLf, mvarResultadoLog)
+    End Sub
+
     ' "Write file" saves the PRO page to the file chosen in the dialog and "Read file" puts the same
     ' values back. (Divergence 5°: the panel line, read after it, selects the table's first divergence.)
     <Fact>
