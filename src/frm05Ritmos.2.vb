@@ -53,7 +53,7 @@ Partial Public Class frm05Ritmos
                 End If
             End If
         Catch ex As Exception
-
+            MsgBoxOni(ex.Message, MsgBoxStyle.Critical, MsgBoxStyle.OkOnly, "", Nothing)
         End Try
 
     End Sub
