@@ -21,7 +21,9 @@ Partial Public Class frm05Ritmos
                     ComprobarExistenciaTablasCalculosRitmos(True)
                     ' An empty list gives -1, which means no selection. Any exception here is
                     ' swallowed by the empty Catch.
-                    cmbRitmoVersionTabla.SelectedIndex = cmbRitmoVersionTabla.DataSource.count - 1
+                    If Not IsNothing(cmbRitmoVersionTabla.DataSource) Then
+                        cmbRitmoVersionTabla.SelectedIndex = cmbRitmoVersionTabla.DataSource.count - 1
+                    End If
 
                     ' The reload is skipped while the flag is off, and the flag is switched on
                     ' afterwards.
