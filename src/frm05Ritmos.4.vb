@@ -237,6 +237,7 @@ Partial Public Class frm05Ritmos
                     'MAI-529
                     MsgBoxOni(mvarCadenaTraduccion(450), MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, MsgBoxStyle.OkCancel, "", Nothing)
                 End If
+                mvarModificacionUsuario = False
                 Exit Sub
             End If
 
@@ -282,6 +283,7 @@ Partial Public Class frm05Ritmos
                     'MAI-529
                     MsgBoxOni(mvarCadenaTraduccion(450), MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, MsgBoxStyle.OkCancel, "", Nothing)
                 End If
+                mvarModificacionUsuario = False
                 Exit Sub
             End If
 
