@@ -413,6 +413,10 @@ Partial Public Class frm05Ritmos
 
             btnCancelarDescargaRitmos.Visible = False
 
+            If EsRitmoPersonal Then
+                frmMain.mvarResultadoLecturaRitmosPersonales = ModConstantes.RESULTADO_LECTURA.ERROR_NO_OK
+            End If
+
             '//Desconectamos
             DesconectarCom()
             '//Habilito botones
@@ -499,9 +503,9 @@ Partial Public Class frm05Ritmos
             dgvRitmos.Refresh()
             dgvRitmos.CurrentCell = Nothing
 
-            ' The text equals the bare header only when dgvRitmos has no columns, and then the
-            ' backup is left as it was.
-            If Texto <> mvarCadenaCabeceraRitmos Then
+            ' The text is empty when building it failed, and equals the bare header only when
+            ' dgvRitmos has no columns; then the backup is left as it was.
+            If Texto <> "" AndAlso Texto <> mvarCadenaCabeceraRitmos Then
 
                 '//Ya no hay modificaciones pendientes
                 mvarModificacionEnRitmosPersonales = False
