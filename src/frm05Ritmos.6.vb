@@ -160,7 +160,7 @@ Partial Public Class frm05Ritmos
         Try
             If IsNothing(mvarTablaCuerpos) OrElse mvarTablaCuerpos.Length = 0 Then
                 If Not mvarModoLecturaBaliza Then MsgBoxOni(mvarCadenaTraduccion(450), MsgBoxStyle.Exclamation)
-                Return True
+                Return False
             End If
 
             Dim wContenidoLinea() As String
