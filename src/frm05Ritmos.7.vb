@@ -335,10 +335,11 @@ Partial Public Class frm05Ritmos
 
             AddLogRitmos(vbNewLine & "    *******    FASE 1   *********" & vbNewLine & vbNewLine, Color.Brown)
             AddLogRitmos("Alcance (MN): " & nudRitmoAlcanceMillas.Value & " ==> ")
-            AddLogRitmos("I efectiva (Cd): " & nudRitmoAlcanceCandelas.Value & "  Según tabla de Conversión de Alcance: " & ModConstantes.vCandelasEfectivasMin(nudRitmoAlcanceMillas.Value - 1) & vbNewLine & vbNewLine)
-            ' The table is indexed by miles - 1, so miles must be at least 1. At 0 the index is
-            ' -1, which throws, and the catch returns False.
-            If nudRitmoAlcanceCandelas.Value <> ModConstantes.vCandelasEfectivasMin(nudRitmoAlcanceMillas.Value - 1) Then
+            ' The table is indexed by miles - 1. At 0 miles (candelas alone) the table value is 0,
+            ' as 0 miles pairs with 0 cd on the page.
+            Dim CandelasTabla As Integer = If(nudRitmoAlcanceMillas.Value = 0, 0, ModConstantes.vCandelasEfectivasMin(nudRitmoAlcanceMillas.Value - 1))
+            AddLogRitmos("I efectiva (Cd): " & nudRitmoAlcanceCandelas.Value & "  Según tabla de Conversión de Alcance: " & CandelasTabla & vbNewLine & vbNewLine)
+            If nudRitmoAlcanceCandelas.Value <> CandelasTabla Then
                 AddLogRitmos("EL USUARIO HA ESTABLECIDO SU PROPIO VALOR DE CANDELAS!! NO COINCIDE CON EL MÍNIMO!" & vbNewLine & vbNewLine, Color.DarkBlue)
             End If
 
