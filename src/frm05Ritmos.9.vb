@@ -65,6 +65,7 @@ Partial Public Class frm05Ritmos
                             frmMain.btnRitmos_Click(frmMain.btnRitmos, Nothing)
                             frmMain.Cursor = Cursors.WaitCursor
                             cmbRitmoVersionTabla.SelectedIndex = ind
+                            frmMain.Cursor = Cursors.Default
                         End If
                     End If
                 End If
@@ -361,7 +362,7 @@ Partial Public Class frm05Ritmos
             Else
                 ' A name must exist and be at most 15 characters. Otherwise the value saved in
                 ' CellBeginEdit is restored.
-                If Col = 1 And (IsNothing(texto) OrElse (texto.Length > 15)) Then
+                If Col = 1 And (String.IsNullOrEmpty(texto) OrElse (texto.Length > 15)) Then
                     MsgBoxOni(mvarCadenaTraduccion(516), MsgBoxStyle.Exclamation, MsgBoxStyle.OkCancel, "", Nothing)
                     dgvRitmosPersonalesEdicion(Col, Fil).Value = ValorPrevio
                 ElseIf e.ColumnIndex >= 5 Then
@@ -409,10 +410,10 @@ Partial Public Class frm05Ritmos
             If _AvisarUsuarioSalirEditarRitmoSinGrabar = True Then
                 ' The derived cells are rebuilt from the timing cells of the edited row. Every
                 ' timing cell from column 5 on adds to _total. Only the odd columns (5, 7, 9…) add
-                ' to _disparosParciales. _maxima starts at column 5 and keeps the smallest
-                ' odd-column value it meets. Example: 0.50, 1.50, 0.30, 2.70 gives a total of
+                ' to _disparosParciales. _maxima keeps the smallest numeric odd-column value it
+                ' meets, or 0 if there is none. Example: 0.50, 1.50, 0.30, 2.70 gives a total of
                 ' 5.00, partial 0.80, peak 16% and _maxima 0.30.
-                Dim _maxima As Double = CDbl(dgvRitmosPersonalesEdicion.Item(5, e.RowIndex).Value)
+                Dim _maxima As Double = Double.MaxValue
                 Dim _total As Double = 0
                 Dim _disparosParciales As Double = 0
                 Dim _porcPico As Double = 0 ' En %
@@ -430,6 +431,7 @@ Partial Public Class frm05Ritmos
                         End If
                     End If
                 Next
+                If _maxima = Double.MaxValue Then _maxima = 0
                 ' If every timing cell is empty or zero, _total is 0 and this Double division
                 ' gives NaN instead of throwing.
                 _porcPico = _disparosParciales * 100 / _total
