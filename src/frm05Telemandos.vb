@@ -293,7 +293,7 @@ Partial Public Class frm05Telemandos
 	Private Sub BtnTeleTestOpticoPorcentaje_Click(sender As Object, e As EventArgs) Handles btnTeleTestOpticoPorcentaje.Click
 		Try
 			' The spinner allows up to 50000, but {Pwm} is sent as a single Byte. Values above
-			' 255 raise an overflow that the empty Catch swallows, so nothing is sent and the
+			' 255 raise an overflow that the Catch reports, so nothing is sent and the
 			' button texts stay unchanged.
 			Dim Pwm As Integer = Convert.ToInt32(nudTelePWMtest.Value)
 
@@ -314,6 +314,7 @@ Partial Public Class frm05Telemandos
 			End If
 
 		Catch ex As Exception
+			MsgBoxOni(ex.Message, MsgBoxStyle.Critical, MsgBoxStyle.OkCancel, "", Nothing)
 		End Try
 	End Sub
 
@@ -403,7 +404,7 @@ Partial Public Class frm05Telemandos
 	End Function
 	Private Sub TxtTestTensionBateria_Click(sender As Object, e As EventArgs) Handles txtTestTensionBateria.Click
 		Try
-			txtTestTensionBateria.Text = FormatNumber(1 / 0, 2, TriState.False, TriState.False, TriState.True)
+			txtTestTensionBateria.Text = FormatNumber(txtTestTensionBateria.Text, 2, TriState.False, TriState.False, TriState.True)
 		Catch ex As Exception
 		End Try
 	End Sub
