@@ -19,7 +19,7 @@ Partial Class frmMain
     ''' <summary>
     ''' Lets the Bluetooth panel be dragged by its title label or its title bar.
     ''' </summary>
-    Private Sub lblTituloGrid_MouseDown(sender As Object, e As MouseEventArgs) Handles pnlTituloGrid.MouseMove, lblTituloGrid.MouseDown
+    Private Sub lblTituloGrid_MouseDown(sender As Object, e As MouseEventArgs) Handles pnlTituloGrid.MouseDown, lblTituloGrid.MouseDown
         ' Mouse capture must be released first. Otherwise the control under the cursor keeps the
         ' mouse and the system move loop gets no input.
         ReleaseCapture()
