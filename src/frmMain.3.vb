@@ -594,7 +594,9 @@ Partial Public Class frmMain
             '--------------------------------------------
 
             'BUCLE: Buscamos las carpetas de dentro de la ruta con los datos de los HardWard Leds
-            For Each directorio In My.Computer.FileSystem.GetDirectories(mvarRutaDatos)
+            Dim listaDirectorios As System.Collections.ObjectModel.ReadOnlyCollection(Of String) = My.Computer.FileSystem.GetDirectories(mvarRutaDatos)
+            f05Configuracion.lstHwLed.Clear()
+            For Each directorio In listaDirectorios
                 ' The folder name is the text after the last backslash or slash (Mono lists
                 ' folders with slashes). For example, ...\TablasDatos_MF08\LED_A gives LED_A.
                 posInicio = InStrRev(directorio.Replace("/", "\"), "\", -1, vbBinaryCompare)

@@ -60,6 +60,7 @@ Public Class BalizaTests
             EnPantalla(VentanaPrincipal.btnLeerBaliza, Sub()
                                                            Assert.Equal(3, mvarTipoBaliza)
                                                            Assert.Equal("#MF8", mvarCabeceraTramaRespuesta)
+                                                           Assert.Equal({"LED_A"}, f05Configuracion.lstHwLed)
                                                            Assert.Contains(mvarCadenaTraduccion(CTE_CADENA.MENSAJE_LECTURA_CORRECTA), mensajes)
                                                        End Sub)
         Finally
