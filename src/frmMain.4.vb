@@ -153,7 +153,8 @@ Partial Public Class frmMain
                     If miVectorIdioma.Length >= 2 Then
                         Dim miBloqueIdioma As String() = Split(miVectorIdioma(2), "<")
                         Dim miValorIdioma As String = miBloqueIdioma(0)
-                        miContenidoSettings = miContenidoSettings.Replace(miValorIdioma, mIdioma)
+                        Dim miInicioValor As Integer = miContenidoSettings.IndexOf("Idioma", StringComparison.Ordinal) + "Idioma".Length + miVectorIdioma(0).Length + miVectorIdioma(1).Length + 2
+                        miContenidoSettings = miContenidoSettings.Remove(miInicioValor, miValorIdioma.Length).Insert(miInicioValor, mIdioma)
 
                         'Grabamos el ficherooo
                         Dim objStreamWriter As New StreamWriter(miSettings)
