@@ -239,8 +239,8 @@ Partial Public Class frmMain
             Return DatosTxt_TAB1_COMUNICACION & DatosTxt_TAB1_FOTOCELULA & DatosTxt_TAB2_GPS & DatosTxt_TAB5_FREQ & DatosTxt_TAB6_POWER1 & DatosTxt_TAB6_POWER2 & DatosTxt_TAB6_POWER3 & DatosTxt_TAB7_NOMBRE_BALIZA & DatosTxt_TAB1_BLUETOOTH & DatosTxt_TAB2_ESTGPS & DatosTxt_TAB7_LOG & DatosTxt_TAB8_TELEMADOS & DatosTxt_TAB9_DEPURACION1 & DatosTxt_TAB9_DEPURACION2
 
         Catch ex As Exception
-            ' Any failure while collecting yields an empty string instead of partial data.
-            Return ""
+            ' Any failure while collecting is passed to the caller instead of returning partial data.
+            Throw
         End Try
     End Function
 
