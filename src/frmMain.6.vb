@@ -280,6 +280,7 @@ Partial Public Class frmMain
                                 Return False
                             End If
                         Else
+                            frm05Telemandos.Desactivar_Modo_Test(mModoTestForzado)
                             DesconectarCom()
                             Return False
                         End If
@@ -374,6 +375,7 @@ Partial Public Class frmMain
             ' If the port did not open, the button state is restored and nothing else runs.
             If Not comActivo.IsOpen Then
                 ActivarBaliza_Lectura(False)
+                mvarModificandoUsuario = True
                 Exit Sub
             End If
 
@@ -432,10 +434,11 @@ Partial Public Class frmMain
 
                 Call f05Ritmos.Lectura_Ritmos_DesdeDispositivo(True)
 
+                Dim mMensajeRitmos As String
                 If (mvarResultadoLecturaRitmosPersonales = 1) Then
-                    Dim mMensajeRitmos As String = mvarCadenaTraduccion(CTE_CADENA.MENSAJE_LECTURA_RITMOS_CORRECTA)
+                    mMensajeRitmos = mvarCadenaTraduccion(CTE_CADENA.MENSAJE_LECTURA_RITMOS_CORRECTA)
                 Else
-                    Dim mMensajeRitmos As String = mvarCadenaTraduccion(CTE_CADENA.MENSAJE_LECTURA_RITMOS_ERROR)
+                    mMensajeRitmos = mvarCadenaTraduccion(CTE_CADENA.MENSAJE_LECTURA_RITMOS_ERROR)
                 End If
 
                 'Llamada inicial con los cambios aplicados sobre el modelo
@@ -451,7 +454,7 @@ Partial Public Class frmMain
                 'Actualizar datos en el formulario de informacion a partir del modelo de ritmos personales
                 Call f05Ritmos.ActualizarInfoRitmos_Enf05Informacion()
 
-                Call MsgBoxOni(mvarCadenaTraduccion(CTE_CADENA.MENSAJE_LECTURA_CORRECTA), Microsoft.VisualBasic.MsgBoxStyle.Information, , , Me)
+                Call MsgBoxOni(mvarCadenaTraduccion(CTE_CADENA.MENSAJE_LECTURA_CORRECTA) & vbNewLine & vbNewLine & mMensajeRitmos, Microsoft.VisualBasic.MsgBoxStyle.Information, , , Me)
 
             End If
 
@@ -511,9 +514,9 @@ Partial Public Class frmMain
                     Call MsgBoxOni(mvarCadenaTraduccion(CTE_CADENA.ERROR_LECTURA_TRAMAS_TECNICO), vbExclamation)
                     Return False
                 Else
-                    ' The step is 100 / count converted to Integer. With 3 frames each step adds
+                    ' The step is 100 / count rounded down to Integer. With 3 frames each step adds
                     ' 33 for a total of 99, which is why the bar is set to 100 at the end.
-                    Dim mValorsumaBarra As Integer = (100 / mListaTramas.Count)
+                    Dim mValorsumaBarra As Integer = (100 \ mListaTramas.Count)
                     Me.progBarMain.Value = 0
 
                     'FORZAR A VERIFICAR_MODO_TEST
@@ -551,6 +554,8 @@ Partial Public Class frmMain
                                 Me.progBarMain.Value = Me.progBarMain.Value + mValorsumaBarra
                                 Me.progBarMain.Refresh()
                             Else
+                                frm05Telemandos.Desactivar_Modo_Test(mModoTestForzado)
+                                DesconectarCom()
                                 Return False
                             End If
 

@@ -61,7 +61,7 @@ Public Class BalizaTests
                                                            Assert.Equal(3, mvarTipoBaliza)
                                                            Assert.Equal("#MF8", mvarCabeceraTramaRespuesta)
                                                            Assert.Equal({"LED_A"}, f05Configuracion.lstHwLed)
-                                                           Assert.Contains(mvarCadenaTraduccion(CTE_CADENA.MENSAJE_LECTURA_CORRECTA), mensajes)
+                                                           Assert.Contains(mvarCadenaTraduccion(CTE_CADENA.MENSAJE_LECTURA_CORRECTA) & vbNewLine & vbNewLine & mvarCadenaTraduccion(CTE_CADENA.MENSAJE_LECTURA_RITMOS_CORRECTA), mensajes)
                                                        End Sub)
         Finally
             respuestas.Stop()
