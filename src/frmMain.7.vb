@@ -494,7 +494,7 @@ Partial Public Class frmMain
     End Function
     ''' <summary>
     ''' False when this tool's version is older than the minimum the device asks for. Fields are
-    ''' compared left to right as week, year, sequence, revision. Example: tool 12.23.1 against
+    ''' laid out as week, year, sequence, revision and compared as year, week, sequence, revision. Example: tool 12.23.1 against
     ''' required 12.23.2 matches on week and year, then 1 &lt; 2 gives False.
     ''' </summary>
     Private Function VersionValidaSoftware(SwIn As String) As Boolean
@@ -528,9 +528,9 @@ Partial Public Class frmMain
                 End If
                 If Sw.Length >= 3 Then
 
-                    If SemanaVep < Sw(0) Then
+                    If AnioVep < Sw(1) Then
                         Return False
-                    ElseIf SemanaVep = Sw(0) And AnioVep < Sw(1) Then
+                    ElseIf AnioVep = Sw(1) And SemanaVep < Sw(0) Then
                         Return False
                     ElseIf SemanaVep = Sw(0) And AnioVep = Sw(1) And NumeroCorrelativo < Sw(2) Then
                         Return False
