@@ -176,7 +176,7 @@ Partial Module ModControles
         mvarDatas = mvarDatas + 1
         ' Read here but used only after the alarms are shown: 2 hides the unit label, any other
         ' value shows "P".
-        Dim pepeTT As Integer = datos(mvarDatas)
+        Dim intBaliza As Integer = datos(mvarDatas)
 
         'si es CCWW
         If mvarTipoBaliza = 3 Or mvarTipoBaliza = 5 Then
@@ -246,8 +246,8 @@ Partial Module ModControles
         f05Telemandos.txtTelemandosAlarmas.Text = mvarCadenaTraduccion(318) & ": " & (lineasAlarmas.Count - 1) & vbCrLf & mvarAlarmas
         f05Informacion.txtInformacionAlarmas.Text = f05Telemandos.txtTelemandosAlarmas.Text
 
-        'Control del valor de la lectura de Llllll
-        If pepeTT = 2 Then
+        'Control del valor de la lectura de la fotocélula
+        If intBaliza = 2 Then
             'pasa a luxes
             f05Telemandos.lblTipoLuxes.Visible = False
         Else
@@ -520,7 +520,7 @@ MsgError:
         f05Telemandos.txtTelemandosAlarmas.Text = mvarCadenaTraduccion(318) & ": " & (lineasAlarmas.Count - 1) & vbCrLf & mvarAlarmas
         f05Informacion.txtInformacionAlarmas.Text = f05Telemandos.txtTelemandosAlarmas.Text
 
-        'Control del valor de la lectura de Llllll
+        'Control del valor de la lectura de la fotocélula
         If intBaliza = 2 Then
             'pasa a luxes
             f05Telemandos.lblTipoLuxes.Visible = False
