@@ -675,12 +675,12 @@ Module ModComun
                 ' The fraction is padded with zeros to four digits, so "21.5" and "21.5000" both
                 ' give 5000 (bytes 0x13, 0x88). Minutes without a
                 ' fraction fail and return five zeros.
-                Dim splitFecha() As String = Split(CoordMinutos.Replace(",", "."), ".")
-                splitFecha(1) = splitFecha(1).PadRight(4, "0"c)
+                Dim partesMinutos() As String = Split(CoordMinutos.Replace(",", "."), ".")
+                partesMinutos(1) = partesMinutos(1).PadRight(4, "0"c)
                 myArrayOut(0) = CByte(CoordGrados)
-                myArrayOut(1) = CByte(splitFecha(0))
-                myArrayOut(2) = CLng(splitFecha(1)) \ &H100
-                myArrayOut(3) = CDbl(splitFecha(1)) Mod &H100
+                myArrayOut(1) = CByte(partesMinutos(0))
+                myArrayOut(2) = CLng(partesMinutos(1)) \ &H100
+                myArrayOut(3) = CDbl(partesMinutos(1)) Mod &H100
                 myArrayOut(4) = CByte(Asc(CStr(CoordDireccion)))
             Else 'GRADOS-MINUTOS-DIRECCION VACIOS
                 If CoordDireccion = "N" Or CoordDireccion = "S" Then
