@@ -161,10 +161,10 @@ AprovechamosElLogReceptor:
     Public Function Montar_Fichero_Log()
         Dim value As String = ""
         Dim CodIncidencia As Int32
-        Dim PorcentajeTotal As Integer
+        Dim PorcentajeGps As Integer
         Dim PorcentajeNoche As Integer
         Dim PorcentajeDia As Integer
-        Dim PorcentajeGps As Integer
+        Dim PorcentajeLeds As Integer
         Dim PorcentajePanelSolar As Integer
         Dim TotalSegundos As Integer
         Dim NumIncidVisualizadas As Integer
@@ -194,20 +194,18 @@ AprovechamosElLogReceptor:
             'MONTAMOS EL TEXTO MF09
             PorcentajeDia = 0
             PorcentajeNoche = 0
-            PorcentajeGps = 0
+            PorcentajeLeds = 0
             PorcentajePanelSolar = 0
-            PorcentajeTotal = 0
+            PorcentajeGps = 0
             TotalSegundos = BytesToUint32(mvarLecturaLog, 0, 4)
             ' A zero total would divide by zero, so all percentages stay 0. Assigning the division
             ' result to an Integer rounds it. Example: 3600 of 7200 gives 50.
             If TotalSegundos > 0 Then
                 PorcentajeDia = (CLng(BytesToUint32(mvarLecturaLog, 4, 4)) * 100) / TotalSegundos
                 PorcentajeNoche = (CLng(BytesToUint32(mvarLecturaLog, 8, 4)) * 100) / TotalSegundos
-                ' The printed labels, not the variable names, show how each offset is reported.
-                ' Offset 24 is shown as LED hours and offset 40 as GPS hours.
-                PorcentajeGps = (CLng(BytesToUint32(mvarLecturaLog, 24, 4)) * 100) / TotalSegundos
+                PorcentajeLeds = (CLng(BytesToUint32(mvarLecturaLog, 24, 4)) * 100) / TotalSegundos
                 PorcentajePanelSolar = (CLng(BytesToUint32(mvarLecturaLog, 28, 4)) * 100) / TotalSegundos
-                PorcentajeTotal = (CLng(BytesToUint32(mvarLecturaLog, 40, 4)) * 100) / TotalSegundos
+                PorcentajeGps = (CLng(BytesToUint32(mvarLecturaLog, 40, 4)) * 100) / TotalSegundos
             End If
             ConcatenarLog("")
             ConcatenarLog("* LOG MF09")
@@ -219,7 +217,7 @@ AprovechamosElLogReceptor:
             ConcatenarLog("  - Cantidad de resets: " & BytesToUint32(mvarLecturaLog, 12, 4))
             ConcatenarLog("  - Vmax: " & BytesToFloat(mvarLecturaLog, 16, 4))
             ConcatenarLog("  - Vmin: " & BytesToFloat(mvarLecturaLog, 20, 4))
-            ConcatenarLog("  - Porcentaje horas leds encendidos (solo en la noche): " & PorcentajeGps)
+            ConcatenarLog("  - Porcentaje horas leds encendidos (solo en la noche): " & PorcentajeLeds)
             'El log del panel solar
             ConcatenarLog("")
             ConcatenarLog("* LOG PANEL SOLAR")
@@ -229,7 +227,7 @@ AprovechamosElLogReceptor:
             'el Log de GPS
             ConcatenarLog("")
             ConcatenarLog("* LOG GPS")
-            ConcatenarLog("  - Porcentaje horas GPS activo: " & PorcentajeTotal)
+            ConcatenarLog("  - Porcentaje horas GPS activo: " & PorcentajeGps)
             ConcatenarLog("  - Cantidad Media satélites: " & mvarLecturaLog(44))
             ConcatenarLog("  - QGPS Media: " & mvarLecturaLog(45))
             'el Log de Bluetooth
