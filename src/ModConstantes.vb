@@ -336,7 +336,7 @@ Module ModConstantes
     ' Índices de mvarCadenaTraduccion (línea del fichero lng\*.lng) de los textos del formulario principal
     Public Const cFraseVersion As Integer = 3
     Public Const cFrase_130_PuertoCOM As Integer = 130
-    Public Const cfrase_131_TELSAREX As Integer = 948
+    Public Const cFrase_948_TELSAREX As Integer = 948
     Public Const cA_CFR00 As Integer = 900
     Public Const cCFR01 As Integer = 901
     Public Const cCFR02 As Integer = 902

@@ -491,7 +491,7 @@ Partial Public Class frmMain
         lnkVersionSw.Text = mvarCadenaTraduccion(cFraseVersion) & " " & CTE_VERSION
         lnkPuertos.Text = mvarCadenaTraduccion(cFrase_130_PuertoCOM)
 
-        lblTitulo.Text = mvarCadenaTraduccion(cfrase_131_TELSAREX)
+        lblTitulo.Text = mvarCadenaTraduccion(cFrase_948_TELSAREX)
 
         progBarMain.Text = mvarCadenaTraduccion(cA_CFR00)
 

@@ -19,7 +19,7 @@ Public Class IdiomaTests
     <Fact>
     Public Sub TituloYAvisosDeRitmosLeidos_TienenSuPropioTexto()
         Cargar_Lista_Idiomas_General(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "lng", "ENG.lng"))
-        Assert.NotEqual(mvarCadenaTraduccion(131), mvarCadenaTraduccion(cfrase_131_TELSAREX))
+        Assert.NotEqual(mvarCadenaTraduccion(131), mvarCadenaTraduccion(cFrase_948_TELSAREX))
         Assert.Contains("differ", mvarCadenaTraduccion(469))
         Assert.Contains("differ", mvarCadenaTraduccion(480))
     End Sub
