@@ -362,7 +362,7 @@ Module ModConstantes
     Public Const cFrase_TituloResultadoBT As Integer = 915
     Public Const cTextoConexion As Integer = 703
     Public Const cFraseDesconectado As Integer = 698
-    Public Const cFrase_460_ConnectGPRS As Integer = 702
+    Public Const cFrase_702_ConnectGPRS As Integer = 702
     Public Const cFrase_ConfDefecto_Refrescar As Integer = 916
     Public Const cFrase_TerminosConexion As Integer = 917
     Public Const cFrase_CancelarEditar As Integer = 182

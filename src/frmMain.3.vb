@@ -530,7 +530,7 @@ Partial Public Class frmMain
         lblBTEstadoConexion.Text = mvarCadenaTraduccion(cTextoConexion) & ": " & mvarCadenaTraduccion(cFraseDesconectado)
         ' The GPRS connect phrase is reused. If the translation lacks the text GPRS, it is shown
         ' unchanged.
-        btnBTConectarMain.Text = mvarCadenaTraduccion(cFrase_460_ConnectGPRS).Replace("GPRS", "BLUETOOTH")
+        btnBTConectarMain.Text = mvarCadenaTraduccion(cFrase_702_ConnectGPRS).Replace("GPRS", "BLUETOOTH")
         btnBTRefrescar.Text = mvarCadenaTraduccion(cFrase_ConfDefecto_Refrescar)
         btnBTConectar.Text = mvarCadenaTraduccion(cFrase_TerminosConexion)
         btnBTCancelar.Text = mvarCadenaTraduccion(cFrase_CancelarEditar)

@@ -8,7 +8,7 @@ Public Class IdiomaTests
         ' El relleno del cargador llega a 1000; la página de comunicaciones lee hasta 1050.
         Assert.Equal("Bluetooth power", mvarCadenaTraduccion(1050))
         ' El botón Bluetooth cambia GPRS por BLUETOOTH en este texto.
-        Assert.Contains("GPRS", mvarCadenaTraduccion(cFrase_460_ConnectGPRS))
+        Assert.Contains("GPRS", mvarCadenaTraduccion(cFrase_702_ConnectGPRS))
         For Each n As Integer In [Enum].GetValues(GetType(CTE_CADENA))
             Assert.False(String.IsNullOrEmpty(mvarCadenaTraduccion(n)), "CTE_CADENA " & n)
         Next
