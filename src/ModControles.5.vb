@@ -384,13 +384,13 @@ Partial Module ModControles
         Try
             CadenaIn = CorreccionDecimal_EnCadena(CadenaIn)
             Dim LongitudLineaRitmo As Integer = 72
-            Dim Ariz() As String = Split(CadenaIn, vbTab)
-            If Ariz.Length < 7 OrElse Not IsNumeric(Ariz(0)) Then
+            Dim CamposLinea() As String = Split(CadenaIn, vbTab)
+            If CamposLinea.Length < 7 OrElse Not IsNumeric(CamposLinea(0)) Then
                 Return Nothing
             End If
 
             Dim coordX As Integer
-            coordX = CInt(Ariz(0))
+            coordX = CInt(CamposLinea(0))
             If coordX < 1 OrElse coordX > 256 Then
                 Return Nothing
             End If
@@ -406,24 +406,24 @@ Partial Module ModControles
             Dim posi As Integer = -1
             posi = posi + 1
 
-            Tr(posi) = CLng(Ariz(0)) \ 256
+            Tr(posi) = CLng(CamposLinea(0)) \ 256
             posi = posi + 1
 
-            Tr(posi) = CDbl(Ariz(0)) Mod 256
+            Tr(posi) = CDbl(CamposLinea(0)) Mod 256
 
-            If Ariz(1) = "" Then
+            If CamposLinea(1) = "" Then
                 Return Nothing
             End If
 
             ' The percentage may carry a % sign and must not exceed 100, since it is sent as one
             ' byte.
-            If (CDbl(Ariz(3).Replace("%", "")) > 100) Then
+            If (CDbl(CamposLinea(3).Replace("%", "")) > 100) Then
                 Return Nothing
             End If
 
             Dim clave() As Byte
             ' The name column has commas turned into dots and is cut or zero-padded to 16 bytes.
-            clave = System.Text.Encoding.ASCII.GetBytes(Ariz(1).Replace(",", "."))
+            clave = System.Text.Encoding.ASCII.GetBytes(CamposLinea(1).Replace(",", "."))
             ReDim Preserve clave(15)
             If Not IsNothing(clave) Then
                 For i = 0 To 15
@@ -436,17 +436,17 @@ Partial Module ModControles
 
             posi = posi + 1
             ' Times are sent in twentieths as two bytes: 2.5 becomes 50, giving 0 and 50.
-            Tr(posi) = (Math.Round(CDbl(Ariz(2)) * 20) \ 256)
+            Tr(posi) = (Math.Round(CDbl(CamposLinea(2)) * 20) \ 256)
 
 
             posi = posi + 1
-            Tr(posi) = CDbl(Ariz(2)) * 20 Mod 256
+            Tr(posi) = CDbl(CamposLinea(2)) * 20 Mod 256
 
             posi = posi + 1
-            Tr(posi) = CByte(Ariz(3).Replace("%", ""))
+            Tr(posi) = CByte(CamposLinea(3).Replace("%", ""))
 
             ' Values over 1000 are sent as the marker 255, 255 instead of being scaled.
-            If CDbl(CorreccionDecimal(Ariz(4))) > 1000 Then
+            If CDbl(CorreccionDecimal(CamposLinea(4))) > 1000 Then
                 posi = posi + 1
                 Tr(posi) = 255
 
@@ -454,10 +454,10 @@ Partial Module ModControles
                 Tr(posi) = 255
             Else
                 posi = posi + 1
-                Tr(posi) = (Math.Round(CDbl(Ariz(4)) * 20) \ 256)
+                Tr(posi) = (Math.Round(CDbl(CamposLinea(4)) * 20) \ 256)
 
                 posi = posi + 1
-                Tr(posi) = CDbl(Ariz(4)) * 20 Mod 256
+                Tr(posi) = CDbl(CamposLinea(4)) * 20 Mod 256
             End If
 
             posi = posi + 1
@@ -467,25 +467,25 @@ Partial Module ModControles
             ' twentieths as two bytes. An empty first value skips the pair, and an empty second
             ' value is sent as 0. Only 48 bytes remain after byte 23, so a thirteenth pair, or an
             ' unpaired last column, throws and the line is rejected.
-            For i = 5 To Ariz.Length - 1 Step 2
-                If Ariz(i) <> "" Then
-                    If CDbl(Ariz(i)) > 20 Or (Ariz(i + 1) <> "" AndAlso CDbl(Ariz(i + 1)) > 20) Then
+            For i = 5 To CamposLinea.Length - 1 Step 2
+                If CamposLinea(i) <> "" Then
+                    If CDbl(CamposLinea(i)) > 20 Or (CamposLinea(i + 1) <> "" AndAlso CDbl(CamposLinea(i + 1)) > 20) Then
                         Return Nothing
                     End If
                     posi = posi + 1
-                    Tr(posi) = CDbl(Math.Round(CDbl(Ariz(i)) * 20) \ 256)
+                    Tr(posi) = CDbl(Math.Round(CDbl(CamposLinea(i)) * 20) \ 256)
 
                     posi = posi + 1
-                    Tr(posi) = CDbl(Ariz(i)) * 20 Mod 256
+                    Tr(posi) = CDbl(CamposLinea(i)) * 20 Mod 256
 
-                    If Ariz(i + 1) = "" Then
-                        Ariz(i + 1) = 0
+                    If CamposLinea(i + 1) = "" Then
+                        CamposLinea(i + 1) = 0
                     End If
                     posi = posi + 1
-                    Tr(posi) = CDbl(Math.Round(CDbl(Ariz(i + 1)) * 20) \ 256)
+                    Tr(posi) = CDbl(Math.Round(CDbl(CamposLinea(i + 1)) * 20) \ 256)
 
                     posi = posi + 1
-                    Tr(posi) = CDbl(Ariz(i + 1)) * 20 Mod 256
+                    Tr(posi) = CDbl(CamposLinea(i + 1)) * 20 Mod 256
 
                     num_ptos_Intermed = num_ptos_Intermed + 2
                 End If
