@@ -43,9 +43,9 @@ Partial Public Class frm05Ritmos
 
                     ' The list key is the translated prefix, a space, and the version
                     ' right-aligned to four characters, so 37 becomes "  37".
-                    Dim mystring As String = mvarCadenaTraduccion(260) & " " & CStr(txtRitmosVT).PadLeft(4, Space(1))
-                    If lstVersiones.ContainsKey(mystring) Then
-                        Dim ind As Integer = lstVersiones.IndexOfKey(mystring)
+                    Dim claveVersion As String = mvarCadenaTraduccion(260) & " " & CStr(txtRitmosVT).PadLeft(4, Space(1))
+                    If lstVersiones.ContainsKey(claveVersion) Then
+                        Dim ind As Integer = lstVersiones.IndexOfKey(claveVersion)
                         cmbRitmoVersionTabla.SelectedIndex = ind
 
                     Else
@@ -58,9 +58,9 @@ Partial Public Class frm05Ritmos
                     frmMain.Cursor = Cursors.Default
                 ElseIf txtRitmosVT = mvarMaxVersionRitmos Then ' Si no estaba leído...
                     'NOP!
-                    Dim mystring As String = mvarCadenaTraduccion(260) & " " & CStr(txtRitmosVT).PadLeft(4, Space(1))
-                    If lstVersiones.ContainsKey(mystring) Then
-                        Dim ind As Integer = lstVersiones.IndexOfKey(mystring)
+                    Dim claveVersion As String = mvarCadenaTraduccion(260) & " " & CStr(txtRitmosVT).PadLeft(4, Space(1))
+                    If lstVersiones.ContainsKey(claveVersion) Then
+                        Dim ind As Integer = lstVersiones.IndexOfKey(claveVersion)
                         If cmbRitmoVersionTabla.SelectedIndex <> ind Then
                             frmMain.btnRitmos_Click(frmMain.btnRitmos, Nothing)
                             frmMain.Cursor = Cursors.WaitCursor
