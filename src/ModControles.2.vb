@@ -218,7 +218,7 @@ Partial Module ModControles
                 Dim byteIoLimiter As Integer = datos(mvarDatas)     'r95
 
                 'PWM aplicado
-                Dim byteByteTratarComoEntero As Integer = CInt(f05Telemandos.txtPWMAplicadoLeds.Text)
+                Dim PwmAplicadoLeds As Integer = CInt(f05Telemandos.txtPWMAplicadoLeds.Text)
 
                 f05Ritmos.txtPowerPWM.Text = bytePotencia
 
@@ -228,7 +228,7 @@ Partial Module ModControles
                     ' An IO limiter of 0 means PowerPWM calibration, and the LED PWM field then
                     ' shows the conversion factor instead of the applied PWM.
                     f05Telemandos.txtPWMAplicadoLeds.Text = byteConversion
-                    AddNewToolTip(f05Configuracion.lblIoMinPorcentaje, "Internamente: " & vbCrLf & mvarCadenaTraduccion(212) & ": " & byteIntensidad3 & vbCrLf & mvarCadenaTraduccion(219) & ": " & byteByteTratarComoEntero)
+                    AddNewToolTip(f05Configuracion.lblIoMinPorcentaje, "Internamente: " & vbCrLf & mvarCadenaTraduccion(212) & ": " & byteIntensidad3 & vbCrLf & mvarCadenaTraduccion(219) & ": " & PwmAplicadoLeds)
                 Else
                     AddNewToolTip(f05Configuracion.lblIoMinPorcentaje, "Test luminoso = " & byteIoLimiter)
                 End If
@@ -494,7 +494,7 @@ MsgError:
                 Dim byteIoLimiter As Int32 = datos(mvarDatas)     'r95
 
                 'PWM aplicado
-                Dim byteByteTratarComoEntero As Int32 = CInt(f05Telemandos.txtPWMAplicadoLeds.Text)
+                Dim PwmAplicadoLeds As Int32 = CInt(f05Telemandos.txtPWMAplicadoLeds.Text)
 
                 f05Ritmos.txtPowerPWM.Text = bytePotencia
 
@@ -503,7 +503,7 @@ MsgError:
                 If byteIoLimiter = 0 Then
                     f05Telemandos.txtPWMAplicadoLeds.Text = byteConversion
 
-                    AddNewToolTip(f05Configuracion.lblIoMinPorcentaje, "Internamente: " & vbCrLf & mvarCadenaTraduccion(212) & ": " & byteIntensidad3 & vbCrLf & mvarCadenaTraduccion(219) & ": " & byteByteTratarComoEntero)
+                    AddNewToolTip(f05Configuracion.lblIoMinPorcentaje, "Internamente: " & vbCrLf & mvarCadenaTraduccion(212) & ": " & byteIntensidad3 & vbCrLf & mvarCadenaTraduccion(219) & ": " & PwmAplicadoLeds)
 
                 Else
                     AddNewToolTip(f05Configuracion.lblIoMinPorcentaje, "Test luminoso = " & byteIoLimiter)
