@@ -191,18 +191,18 @@ Partial Public Class frm05Configuracion
                 (cmbConfProDivergencia.Text <> "") And (IsNumeric(lblIoMaxima.Text)) AndAlso (CInt(lblIoMaxima.Text) > 0) Then
                 ' Assigning to Integer rounds, and halves go to even. For example, 600 / 1.2 gives
                 ' 500 cd.
-                Dim Ma As Integer = lblIoMaxima.Text / 1.2
+                Dim CandelasEfectivas As Integer = lblIoMaxima.Text / 1.2
                 Dim casoMN As Integer = 0
                 For i = 0 To vCandelasEfectivasMin.Length - 1
                     ' Ranges are inclusive at both ends and the first hit wins. casoMN is that
                     ' range's 1-based position, and 0 means no range matched.
-                    If vCandelasEfectivasMin(i) <= Ma And Ma <= vCandelasEfectivasMax(i) Then
+                    If vCandelasEfectivasMin(i) <= CandelasEfectivas And CandelasEfectivas <= vCandelasEfectivasMax(i) Then
                         casoMN = i + 1
                         Exit For
                     End If
                 Next
                 If casoMN > 0 Then
-                    AddNewToolTip(picRitmo23Info, mvarCadenaTraduccion(767) & vbCrLf & mvarCadenaTraduccion(773) & " " & casoMN & " MN (" & Ma & " Cd). " & mvarCadenaTraduccion(769))
+                    AddNewToolTip(picRitmo23Info, mvarCadenaTraduccion(767) & vbCrLf & mvarCadenaTraduccion(773) & " " & casoMN & " MN (" & CandelasEfectivas & " Cd). " & mvarCadenaTraduccion(769))
                     frmMain.PosicionarCursor(picRitmo23Info)
                 Else
                     AddNewToolTip(picRitmo23Info, mvarCadenaTraduccion(774))
