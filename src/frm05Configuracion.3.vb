@@ -115,15 +115,15 @@ Partial Public Class frm05Configuracion
                             ' Codes 0, 1 and 2 map to A, B and C, and any other code is shown as
                             ' NINGUNO. The combo index is mapped the same way, so the item order
                             ' of cmbConfProTipoDestellador must follow the beacon's codes.
-                            Dim unstring As String = IIf(mvarDatoActual = 0, "A", IIf(mvarDatoActual = 1, "B", IIf(mvarDatoActual = 2, "C", "NINGUNO")))
-                            Dim unStringCombo As String = IIf(cmbConfProTipoDestellador.SelectedIndex = 0, "A", IIf(cmbConfProTipoDestellador.SelectedIndex = 1, "B", IIf(cmbConfProTipoDestellador.SelectedIndex = 2, "C", "NINGUNO")))
+                            Dim tipoDestelladorBaliza As String = IIf(mvarDatoActual = 0, "A", IIf(mvarDatoActual = 1, "B", IIf(mvarDatoActual = 2, "C", "NINGUNO")))
+                            Dim tipoDestelladorCombo As String = IIf(cmbConfProTipoDestellador.SelectedIndex = 0, "A", IIf(cmbConfProTipoDestellador.SelectedIndex = 1, "B", IIf(cmbConfProTipoDestellador.SelectedIndex = 2, "C", "NINGUNO")))
 
                             ' Compares the raw byte with the combo index. For example, if the
                             ' beacon returns 1 (B) and index 2 (C) is selected, the message names
                             ' B and C and writing is cancelled.
                             If mvarDatoActual <> cmbConfProTipoDestellador.SelectedIndex Then
                                 MsgBoxOni(
-                                    mvarCadenaTraduccion(755) & " " & unstring & "." & vbCrLf & vbCrLf & " " & mvarCadenaTraduccion(756) & " " & unstring & " " & mvarCadenaTraduccion(757) & " " & unStringCombo & ". " & vbCrLf & vbCrLf & mvarCadenaTraduccion(758),
+                                    mvarCadenaTraduccion(755) & " " & tipoDestelladorBaliza & "." & vbCrLf & vbCrLf & " " & mvarCadenaTraduccion(756) & " " & tipoDestelladorBaliza & " " & mvarCadenaTraduccion(757) & " " & tipoDestelladorCombo & ". " & vbCrLf & vbCrLf & mvarCadenaTraduccion(758),
                                     MsgBoxStyle.Exclamation, MsgBoxStyle.OkCancel, "", Nothing)
                                 Return False
                             End If
