@@ -239,19 +239,19 @@ Partial Public Class frm05Ritmos
                 Resultado = frmMain.SolicitarConfiguracion_Baliza(6, 1000, 10)
 
                 Dim MiArray() As String
-                Dim MitemTe() As String
+                Dim CamposPrimeraLinea() As String
 
                 MiArray = Split(mvarTablaRitmos_LeidaDeDispositivo, vbCrLf)
 
                 If MiArray.Length > 2 Then
-                    MitemTe = Split(MiArray(1), vbTab)
+                    CamposPrimeraLinea = Split(MiArray(1), vbTab)
 
                     ' A first field of 65535 marks the read as invalid, so the method ends at the
                     ' early return with ERROR_NO_OK. The comparison converts the field to a
                     ' number, so a non-numeric field throws and lands in the Catch.
-                    If MitemTe.Length > 1 Then
+                    If CamposPrimeraLinea.Length > 1 Then
                         '//Ritmo anómalo sin valider significativa
-                        If MitemTe(0) = 65535 Then
+                        If CamposPrimeraLinea(0) = 65535 Then
                             MsgBoxOni(mvarCadenaTraduccion(466), MsgBoxStyle.Information, MsgBoxStyle.OkCancel, "", Nothing)
                             Resultado = False
                         End If
