@@ -681,7 +681,7 @@ Module ModComun
                 myArrayOut(1) = CByte(partesMinutos(0))
                 myArrayOut(2) = CLng(partesMinutos(1)) \ &H100
                 myArrayOut(3) = CDbl(partesMinutos(1)) Mod &H100
-                myArrayOut(4) = CByte(Asc(CStr(CoordDireccion)))
+                myArrayOut(4) = CByte(Asc(CoordDireccion))
             Else 'GRADOS-MINUTOS-DIRECCION VACIOS
                 If CoordDireccion = "N" Or CoordDireccion = "S" Then
                     myArrayOut(0) = CByte("91")
@@ -691,7 +691,7 @@ Module ModComun
                 myArrayOut(1) = CByte(0)
                 myArrayOut(2) = CByte(0)
                 myArrayOut(3) = CByte(0)
-                myArrayOut(4) = CByte(Asc(CStr(CoordDireccion)))
+                myArrayOut(4) = CByte(Asc(CoordDireccion))
             End If
             Return myArrayOut
         Catch ex As Exception

@@ -338,7 +338,7 @@ MsgError:
             mvarOutput = Mid(mvarOutput, 1, mvarOutput.Length - 1) 'Desde el Inicio TO menos uno
 
             ' Rows accumulate in one string, one per line, in the order the frames arrive.
-            f05Ritmos.mvarTablaRitmos_LeidaDeDispositivo = f05Ritmos.mvarTablaRitmos_LeidaDeDispositivo & CStr(mvarOutput) & vbCrLf
+            f05Ritmos.mvarTablaRitmos_LeidaDeDispositivo = f05Ritmos.mvarTablaRitmos_LeidaDeDispositivo & mvarOutput & vbCrLf
             Continuar = True
 
         Catch ex As Exception

@@ -306,7 +306,7 @@ Partial Module ModControles
             ' result at 255 or below.
             bytOrden(iPosArray) = f05Configuracion.nudProCalidadMinGps.Value * 10
             'Valtcon Bateria OFF
-            bytTempo = FloatToBytes(CType(CSng(f05Configuracion.nudProAlarmaBateriaOFF.Value), Single))
+            bytTempo = FloatToBytes(CSng(f05Configuracion.nudProAlarmaBateriaOFF.Value))
             If Not IsNothing(bytTempo) Then
                 iPosArray = iPosArray + 1
                 bytOrden(iPosArray) = bytTempo(0)
@@ -320,7 +320,7 @@ Partial Module ModControles
                 Return Nothing
             End If
             'Valtcon Bateria ON
-            bytTempo = FloatToBytes(CType(CSng(f05Configuracion.nudProAlarmaBateriaON.Value), Single))
+            bytTempo = FloatToBytes(CSng(f05Configuracion.nudProAlarmaBateriaON.Value))
             If Not IsNothing(bytTempo) Then
                 iPosArray = iPosArray + 1
                 bytOrden(iPosArray) = bytTempo(0)
@@ -349,7 +349,7 @@ Partial Module ModControles
             End If
 
             'Tension de Boost
-            bytTempo = FloatToBytes(CType(CSng(f05Configuracion.nudProVboost.Value), Single))
+            bytTempo = FloatToBytes(CSng(f05Configuracion.nudProVboost.Value))
             If Not IsNothing(bytTempo) Then
                 iPosArray = iPosArray + 1
                 bytOrden(iPosArray) = bytTempo(0)
@@ -363,7 +363,7 @@ Partial Module ModControles
                 Return Nothing
             End If
             'Tension de Flotacion
-            bytTempo = FloatToBytes(CType(CSng(f05Configuracion.nudProVflotacion.Value), Single))
+            bytTempo = FloatToBytes(CSng(f05Configuracion.nudProVflotacion.Value))
             If Not IsNothing(bytTempo) Then
                 iPosArray = iPosArray + 1
                 bytOrden(iPosArray) = bytTempo(0)
@@ -377,7 +377,7 @@ Partial Module ModControles
                 Return Nothing
             End If
             'Tension de Recarga
-            bytTempo = FloatToBytes(CType(CSng(f05Configuracion.nudProVrecarga.Value), Single))
+            bytTempo = FloatToBytes(CSng(f05Configuracion.nudProVrecarga.Value))
             If Not IsNothing(bytTempo) Then
                 iPosArray = iPosArray + 1
                 bytOrden(iPosArray) = bytTempo(0)

@@ -363,7 +363,7 @@ Partial Public Class frm05Ritmos
         Try
 
             ' Column 1 of the grid holds the rhythm name.
-            f05Informacion.txtInfoRitmo.Text = CStr(nudRitmoSeleccionado.Value & " - ") & dgvRitmos.Item(1, CInt(nudRitmoSeleccionado.Value - 1)).Value
+            f05Informacion.txtInfoRitmo.Text = nudRitmoSeleccionado.Value & " - " & dgvRitmos.Item(1, CInt(nudRitmoSeleccionado.Value - 1)).Value
 
             ' Rhythms 1 to 6 are the fixed ones and show translated text 337. Higher numbers come
             ' from the loaded table, so its version name is shown instead.

@@ -264,7 +264,7 @@ Partial Public Class frm05Ritmos
                 ' Command 8 is sent first, and its reply becomes the first line of the table. The
                 ' exact reply "255" followed by CRLF stops the read with message 467.
                 If frmMain.SolicitarConfiguracion_Baliza(8, 3000, 10) Then
-                    If CStr(mvarTablaRitmos_LeidaDeDispositivo) <> ("255" & vbCrLf) Then
+                    If mvarTablaRitmos_LeidaDeDispositivo <> ("255" & vbCrLf) Then
                         '//En el caso de leer todos los gtm no cambio la cabecera
                         mvarTablaRitmos_LeidaDeDispositivo = mvarTablaRitmos_LeidaDeDispositivo & mvarCadenaCabeceraRitmos
                         Resultado = frmMain.SolicitarConfiguracion_Baliza(7, 1000, 10)
