@@ -603,11 +603,8 @@ Module ModComun
 
     Public Function FloatToBytes(ValorIn As Single) As Byte()
         Try
-            Dim returnBytes(0 To 3) As Byte
-            ' Same machine byte order as Uint32ToBytes. The array declared above is replaced by
-            ' the four bytes returned.
-            returnBytes = BitConverter.GetBytes(ValorIn)
-            Return returnBytes
+            ' Same machine byte order as Uint32ToBytes.
+            Return BitConverter.GetBytes(ValorIn)
         Catch ex As Exception
             Return Nothing
         End Try
@@ -631,8 +628,7 @@ Module ModComun
             Array.Copy(vectorIn, posIni, vectorOut, 0, numBytes)
             ' ASCII decoding turns bytes above 127 into "?". NUL padding is removed and spaces
             ' trimmed: "AB" followed by two zero bytes gives "AB".
-            Dim Cadena As String = Trim(((System.Text.Encoding.ASCII.GetString(vectorOut))).Replace(ChrW(0), ""))
-            Return Cadena
+            Return Trim(((System.Text.Encoding.ASCII.GetString(vectorOut))).Replace(ChrW(0), ""))
         Catch ex As Exception
             Return Nothing
         End Try
@@ -736,12 +732,9 @@ Module ModComun
 
     Public Function Uint32ToBytes(ValorIn As UInt32) As Byte()
         Try
-            Dim myArray() As Byte
-            ReDim Preserve myArray(3)
             ' BitConverter uses the machine byte order, little-endian on x86/x64 Windows. That
-            ' matches BytesToUint32, and the earlier ReDim is replaced.
-            myArray = BitConverter.GetBytes(ValorIn)
-            Return myArray
+            ' matches BytesToUint32.
+            Return BitConverter.GetBytes(ValorIn)
         Catch ex As Exception
             Return Nothing
         End Try
