@@ -234,7 +234,6 @@ Partial Public Class frm05Ritmos
 
             If IsNothing(vCandelasEfectivasMin) OrElse vCandelasEfectivasMin.Length = 0 Then
                 If mvarModoLecturaBaliza = False Then
-                    'MAI-529
                     MsgBoxOni(mvarCadenaTraduccion(450), MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, MsgBoxStyle.OkCancel, "", Nothing)
                 End If
                 mvarModificacionUsuario = False
@@ -280,7 +279,6 @@ Partial Public Class frm05Ritmos
 
             If IsNothing(vCandelasEfectivasMin) OrElse vCandelasEfectivasMin.Length = 0 Then
                 If mvarModoLecturaBaliza = False Then
-                    'MAI-529
                     MsgBoxOni(mvarCadenaTraduccion(450), MsgBoxStyle.Exclamation + MsgBoxStyle.OkOnly, MsgBoxStyle.OkCancel, "", Nothing)
                 End If
                 mvarModificacionUsuario = False
