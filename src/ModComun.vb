@@ -603,11 +603,8 @@ Module ModComun
 
     Public Function FloatToBytes(ValorIn As Single) As Byte()
         Try
-            Dim returnBytes(0 To 3) As Byte
-            ' Same machine byte order as Uint32ToBytes. The array declared above is replaced by
-            ' the four bytes returned.
-            returnBytes = BitConverter.GetBytes(ValorIn)
-            Return returnBytes
+            ' Same machine byte order as Uint32ToBytes.
+            Return BitConverter.GetBytes(ValorIn)
         Catch ex As Exception
             Return Nothing
         End Try
@@ -631,8 +628,7 @@ Module ModComun
             Array.Copy(vectorIn, posIni, vectorOut, 0, numBytes)
             ' ASCII decoding turns bytes above 127 into "?". NUL padding is removed and spaces
             ' trimmed: "AB" followed by two zero bytes gives "AB".
-            Dim Cadena As String = Trim(((System.Text.Encoding.ASCII.GetString(vectorOut))).Replace(ChrW(0), ""))
-            Return Cadena
+            Return Trim(((System.Text.Encoding.ASCII.GetString(vectorOut))).Replace(ChrW(0), ""))
         Catch ex As Exception
             Return Nothing
         End Try
@@ -675,13 +671,13 @@ Module ModComun
                 ' The fraction is padded with zeros to four digits, so "21.5" and "21.5000" both
                 ' give 5000 (bytes 0x13, 0x88). Minutes without a
                 ' fraction fail and return five zeros.
-                Dim splitFecha() As String = Split(CoordMinutos.Replace(",", "."), ".")
-                splitFecha(1) = splitFecha(1).PadRight(4, "0"c)
+                Dim partesMinutos() As String = Split(CoordMinutos.Replace(",", "."), ".")
+                partesMinutos(1) = partesMinutos(1).PadRight(4, "0"c)
                 myArrayOut(0) = CByte(CoordGrados)
-                myArrayOut(1) = CByte(splitFecha(0))
-                myArrayOut(2) = CLng(splitFecha(1)) \ &H100
-                myArrayOut(3) = CDbl(splitFecha(1)) Mod &H100
-                myArrayOut(4) = CByte(Asc(CStr(CoordDireccion)))
+                myArrayOut(1) = CByte(partesMinutos(0))
+                myArrayOut(2) = CLng(partesMinutos(1)) \ &H100
+                myArrayOut(3) = CDbl(partesMinutos(1)) Mod &H100
+                myArrayOut(4) = CByte(Asc(CoordDireccion))
             Else 'GRADOS-MINUTOS-DIRECCION VACIOS
                 If CoordDireccion = "N" Or CoordDireccion = "S" Then
                     myArrayOut(0) = CByte("91")
@@ -691,7 +687,7 @@ Module ModComun
                 myArrayOut(1) = CByte(0)
                 myArrayOut(2) = CByte(0)
                 myArrayOut(3) = CByte(0)
-                myArrayOut(4) = CByte(Asc(CStr(CoordDireccion)))
+                myArrayOut(4) = CByte(Asc(CoordDireccion))
             End If
             Return myArrayOut
         Catch ex As Exception
@@ -736,12 +732,9 @@ Module ModComun
 
     Public Function Uint32ToBytes(ValorIn As UInt32) As Byte()
         Try
-            Dim myArray() As Byte
-            ReDim Preserve myArray(3)
             ' BitConverter uses the machine byte order, little-endian on x86/x64 Windows. That
-            ' matches BytesToUint32, and the earlier ReDim is replaced.
-            myArray = BitConverter.GetBytes(ValorIn)
-            Return myArray
+            ' matches BytesToUint32.
+            Return BitConverter.GetBytes(ValorIn)
         Catch ex As Exception
             Return Nothing
         End Try

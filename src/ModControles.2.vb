@@ -176,7 +176,7 @@ Partial Module ModControles
         mvarDatas = mvarDatas + 1
         ' Read here but used only after the alarms are shown: 2 hides the unit label, any other
         ' value shows "P".
-        Dim pepeTT As Integer = datos(mvarDatas)
+        Dim intBaliza As Integer = datos(mvarDatas)
 
         'si es CCWW
         If mvarTipoBaliza = 3 Or mvarTipoBaliza = 5 Then
@@ -218,7 +218,7 @@ Partial Module ModControles
                 Dim byteIoLimiter As Integer = datos(mvarDatas)     'r95
 
                 'PWM aplicado
-                Dim byteByteTratarComoEntero As Integer = CInt(f05Telemandos.txtPWMAplicadoLeds.Text)
+                Dim PwmAplicadoLeds As Integer = CInt(f05Telemandos.txtPWMAplicadoLeds.Text)
 
                 f05Ritmos.txtPowerPWM.Text = bytePotencia
 
@@ -228,7 +228,7 @@ Partial Module ModControles
                     ' An IO limiter of 0 means PowerPWM calibration, and the LED PWM field then
                     ' shows the conversion factor instead of the applied PWM.
                     f05Telemandos.txtPWMAplicadoLeds.Text = byteConversion
-                    AddNewToolTip(f05Configuracion.lblIoMinPorcentaje, "Internamente: " & vbCrLf & mvarCadenaTraduccion(212) & ": " & byteIntensidad3 & vbCrLf & mvarCadenaTraduccion(219) & ": " & byteByteTratarComoEntero)
+                    AddNewToolTip(f05Configuracion.lblIoMinPorcentaje, "Internamente: " & vbCrLf & mvarCadenaTraduccion(212) & ": " & byteIntensidad3 & vbCrLf & mvarCadenaTraduccion(219) & ": " & PwmAplicadoLeds)
                 Else
                     AddNewToolTip(f05Configuracion.lblIoMinPorcentaje, "Test luminoso = " & byteIoLimiter)
                 End If
@@ -246,8 +246,8 @@ Partial Module ModControles
         f05Telemandos.txtTelemandosAlarmas.Text = mvarCadenaTraduccion(318) & ": " & (lineasAlarmas.Count - 1) & vbCrLf & mvarAlarmas
         f05Informacion.txtInformacionAlarmas.Text = f05Telemandos.txtTelemandosAlarmas.Text
 
-        'Control del valor de la lectura de Llllll
-        If pepeTT = 2 Then
+        'Control del valor de la lectura de la fotocélula
+        If intBaliza = 2 Then
             'pasa a luxes
             f05Telemandos.lblTipoLuxes.Visible = False
         Else
@@ -338,7 +338,7 @@ MsgError:
             mvarOutput = Mid(mvarOutput, 1, mvarOutput.Length - 1) 'Desde el Inicio TO menos uno
 
             ' Rows accumulate in one string, one per line, in the order the frames arrive.
-            f05Ritmos.mvarTablaRitmos_LeidaDeDispositivo = f05Ritmos.mvarTablaRitmos_LeidaDeDispositivo & CStr(mvarOutput) & vbCrLf
+            f05Ritmos.mvarTablaRitmos_LeidaDeDispositivo = f05Ritmos.mvarTablaRitmos_LeidaDeDispositivo & mvarOutput & vbCrLf
             Continuar = True
 
         Catch ex As Exception
@@ -494,7 +494,7 @@ MsgError:
                 Dim byteIoLimiter As Int32 = datos(mvarDatas)     'r95
 
                 'PWM aplicado
-                Dim byteByteTratarComoEntero As Int32 = CInt(f05Telemandos.txtPWMAplicadoLeds.Text)
+                Dim PwmAplicadoLeds As Int32 = CInt(f05Telemandos.txtPWMAplicadoLeds.Text)
 
                 f05Ritmos.txtPowerPWM.Text = bytePotencia
 
@@ -503,7 +503,7 @@ MsgError:
                 If byteIoLimiter = 0 Then
                     f05Telemandos.txtPWMAplicadoLeds.Text = byteConversion
 
-                    AddNewToolTip(f05Configuracion.lblIoMinPorcentaje, "Internamente: " & vbCrLf & mvarCadenaTraduccion(212) & ": " & byteIntensidad3 & vbCrLf & mvarCadenaTraduccion(219) & ": " & byteByteTratarComoEntero)
+                    AddNewToolTip(f05Configuracion.lblIoMinPorcentaje, "Internamente: " & vbCrLf & mvarCadenaTraduccion(212) & ": " & byteIntensidad3 & vbCrLf & mvarCadenaTraduccion(219) & ": " & PwmAplicadoLeds)
 
                 Else
                     AddNewToolTip(f05Configuracion.lblIoMinPorcentaje, "Test luminoso = " & byteIoLimiter)
@@ -520,7 +520,7 @@ MsgError:
         f05Telemandos.txtTelemandosAlarmas.Text = mvarCadenaTraduccion(318) & ": " & (lineasAlarmas.Count - 1) & vbCrLf & mvarAlarmas
         f05Informacion.txtInformacionAlarmas.Text = f05Telemandos.txtTelemandosAlarmas.Text
 
-        'Control del valor de la lectura de Llllll
+        'Control del valor de la lectura de la fotocélula
         If intBaliza = 2 Then
             'pasa a luxes
             f05Telemandos.lblTipoLuxes.Visible = False

@@ -239,19 +239,19 @@ Partial Public Class frm05Ritmos
                 Resultado = frmMain.SolicitarConfiguracion_Baliza(6, 1000, 10)
 
                 Dim MiArray() As String
-                Dim MitemTe() As String
+                Dim CamposPrimeraLinea() As String
 
                 MiArray = Split(mvarTablaRitmos_LeidaDeDispositivo, vbCrLf)
 
                 If MiArray.Length > 2 Then
-                    MitemTe = Split(MiArray(1), vbTab)
+                    CamposPrimeraLinea = Split(MiArray(1), vbTab)
 
                     ' A first field of 65535 marks the read as invalid, so the method ends at the
                     ' early return with ERROR_NO_OK. The comparison converts the field to a
                     ' number, so a non-numeric field throws and lands in the Catch.
-                    If MitemTe.Length > 1 Then
+                    If CamposPrimeraLinea.Length > 1 Then
                         '//Ritmo anómalo sin valider significativa
-                        If MitemTe(0) = 65535 Then
+                        If CamposPrimeraLinea(0) = 65535 Then
                             MsgBoxOni(mvarCadenaTraduccion(466), MsgBoxStyle.Information, MsgBoxStyle.OkCancel, "", Nothing)
                             Resultado = False
                         End If
@@ -264,7 +264,7 @@ Partial Public Class frm05Ritmos
                 ' Command 8 is sent first, and its reply becomes the first line of the table. The
                 ' exact reply "255" followed by CRLF stops the read with message 467.
                 If frmMain.SolicitarConfiguracion_Baliza(8, 3000, 10) Then
-                    If CStr(mvarTablaRitmos_LeidaDeDispositivo) <> ("255" & vbCrLf) Then
+                    If mvarTablaRitmos_LeidaDeDispositivo <> ("255" & vbCrLf) Then
                         '//En el caso de leer todos los gtm no cambio la cabecera
                         mvarTablaRitmos_LeidaDeDispositivo = mvarTablaRitmos_LeidaDeDispositivo & mvarCadenaCabeceraRitmos
                         Resultado = frmMain.SolicitarConfiguracion_Baliza(7, 1000, 10)
