@@ -382,7 +382,7 @@ Module ModComun
             PRIMER_INTENTO_DE_CONEXION = False
             If MsgBoxOni(mvarCadenaTraduccion(741) + " " + mvarCadenaTraduccion(742), MsgBoxStyle.Question, MsgBoxStyle.YesNo, "", Nothing) = MsgBoxResult.Yes Then
                 DesconectarCom() 'AÑADIDO 02/03/2023
-                mvarTipoBaliza = 5
+                mvarTipoBaliza = CTE_TIPO_BALIZA_MF09
                 ' The executable's presence only gates the in-process reload. Nothing is started
                 ' here.
                 If System.IO.File.Exists(Application.StartupPath + "\" + "smartcomMF07.exe") Then
@@ -410,9 +410,9 @@ Module ModComun
             'Termina el proceso de Cambio de Software.
             '------------------------------------------------------------------
 
-            If mvarTipoBaliza = 5 Then
+            If mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
                 DesconectarCom()
-                mvarTipoBaliza = 3 'SE VUELVE A PONER EN MF-08.
+                mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 'SE VUELVE A PONER EN MF-08.
                 PRIMER_INTENTO_DE_CONEXION = False 'Esta en falso. Sino vuelve a repetirse el mensaje.
                 If IsNumeric(frmMain.cmbListaPuertos.SelectedItem.ToString.Replace("COM", "")) Then PUERTO_COM_SELECCION_ACTUAL = CStr(frmMain.cmbListaPuertos.SelectedItem)
                 frmMain.Cargar_Parametros_Segun_TipoBaliza(True)
@@ -427,7 +427,7 @@ Module ModComun
             PRIMER_INTENTO_DE_CONEXION = False
             If MsgBoxOni(mvarCadenaTraduccion(741) + " " + mvarCadenaTraduccion(742), MsgBoxStyle.Question, MsgBoxStyle.YesNo, "", Nothing) = MsgBoxResult.Yes Then
                 DesconectarCom()
-                mvarTipoBaliza = 3 'SE PONE EN MF-08.
+                mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 'SE PONE EN MF-08.
                 If System.IO.File.Exists(Application.StartupPath + "\" + "smartcomMF07.exe") Then
                     If IsNumeric(frmMain.cmbListaPuertos.SelectedItem.ToString.Replace("COM", "")) Then PUERTO_COM_SELECCION_ACTUAL = CStr(frmMain.cmbListaPuertos.SelectedItem)
 
@@ -450,7 +450,7 @@ Module ModComun
             PRIMER_INTENTO_DE_CONEXION = False
             If MsgBoxOni(mvarCadenaTraduccion(741) + " " + mvarCadenaTraduccion(742), MsgBoxStyle.Question, MsgBoxStyle.YesNo, "", Nothing) = MsgBoxResult.Yes Then
                 DesconectarCom()
-                mvarTipoBaliza = 2 'SE PONE EN MF-07.
+                mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 'SE PONE EN MF-07.
                 If System.IO.File.Exists(Application.StartupPath + "\" + "smartcomMF07.exe") Then
                     If IsNumeric(frmMain.cmbListaPuertos.SelectedItem.ToString.Replace("COM", "")) Then PUERTO_COM_SELECCION_ACTUAL = CStr(frmMain.cmbListaPuertos.SelectedItem)
 

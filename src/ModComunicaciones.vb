@@ -508,7 +508,7 @@ ManejadeoManual_COM_Ocupado:
             TramaMF07 = {64, 77, 70, 55, 13, &H0, &H0, &H0, &H0, &H0, 1, &H9A, &H85} '@MF7
             RespuestaEsperada = {35, 77, 70, 55, 13, 0, 0, 0, 0, 0, 1}
             If EnviarTrama_OtrosDispositivos(TramaMF07, RespuestaEsperada, 1000, 2) Then
-                mvarTipoBaliza = 2 'MF07
+                mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 'MF07
                 mvarCabeceraTramaRespuesta = "#MF7"
                 PRIMER_INTENTO_DE_CONEXION = False
             Else
@@ -516,7 +516,7 @@ ManejadeoManual_COM_Ocupado:
                 TramaMF08 = {64, 77, 70, 56, 13, &H0, &H0, &H0, &H0, &H0, 1, &HDA, &HC5} '@MF8
                 RespuestaEsperada = {35, 77, 70, 56, 13, 0, 0, 0, 0, 0, 1}
                 If EnviarTrama_OtrosDispositivos(TramaMF08, RespuestaEsperada, 1000, 2) Then
-                    mvarTipoBaliza = 3 'MF08
+                    mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 'MF08
                     mvarCabeceraTramaRespuesta = "#MF8"
                     PRIMER_INTENTO_DE_CONEXION = False
                 Else
@@ -524,7 +524,7 @@ ManejadeoManual_COM_Ocupado:
                     TramaMF09 = {64, 77, 70, 57, 13, &H0, &H0, &H0, &H0, &H0, 1, 22, 4} '@MF9
                     RespuestaEsperada = {35, 77, 70, 57, 13, 0, 0, 0, 0, 0, 1}
                     If EnviarTrama_OtrosDispositivos(TramaMF09, RespuestaEsperada, 1000, 2) Then
-                        mvarTipoBaliza = 5 'MF09
+                        mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 'MF09
                         mvarCabeceraTramaRespuesta = "#MF9"
                         PRIMER_INTENTO_DE_CONEXION = False
                     End If
@@ -665,7 +665,7 @@ ManejadeoManual_COM_Ocupado:
 
             ' Models already set in mvarTipoBaliza (2 = MF07, 3 = MF08, 5 = MF09) are not probed
             ' again.
-            If Not mvarTipoBaliza = 2 Then
+            If Not mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 Then
                 If Not frmMain.comActivo.IsOpen Then
                     ConectarCom()      'y conectamos por puerto serie...
                 End If
@@ -678,7 +678,7 @@ ManejadeoManual_COM_Ocupado:
 
             If mvarDetenerManualmente_BusquedaOtrosDispositivos Then Return ""
 
-            If Not mvarTipoBaliza = 3 Then
+            If Not mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Then
                 If Not frmMain.comActivo.IsOpen Then
                     ConectarCom()      'y conectamos por puerto serie...
                 End If
@@ -689,7 +689,7 @@ ManejadeoManual_COM_Ocupado:
                 If EnviarTrama_OtrosDispositivos(TramaMF08, RespuestaEsperada, 4000, 3) Then Return "DISPOSITIVO_MF08"
             End If
 
-            If Not mvarTipoBaliza = 5 Then
+            If Not mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
                 If Not frmMain.comActivo.IsOpen Then
                     ConectarCom()      'y conectamos por puerto serie...
                 End If

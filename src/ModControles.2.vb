@@ -179,7 +179,7 @@ Partial Module ModControles
         Dim intBaliza As Integer = datos(mvarDatas)
 
         'si es CCWW
-        If mvarTipoBaliza = 3 Or mvarTipoBaliza = 5 Then
+        If mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
             'C14:CC-Temperature
             'C15-Temperature (Celsius)
             If datos.Length >= 92 Then  'Comprobación de longitud del dato
@@ -456,7 +456,7 @@ MsgError:
         Dim intBaliza As Integer = datos(mvarDatas)
 
         'si es CCWW
-        If mvarTipoBaliza = 3 Or mvarTipoBaliza = 5 Then
+        If mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
             'C14:CC-Temperature
             'C15-Temperature (Celsius)
 

@@ -544,7 +544,7 @@ Partial Module ModControles
             ReDim bytOrden(0)
             bytOrden(iPosArray) = iTemp
             ' Beacon type 5 adds a second byte with the display rotation flag to this frame.
-            If mvarTipoBaliza = 5 Then
+            If mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
                 ReDim Preserve bytOrden(1)
                 iPosArray += 1
                 bytOrden(iPosArray) = IIf(f05Configuracion.chkRotarDisplay.Checked, 1, 0)
@@ -555,7 +555,7 @@ Partial Module ModControles
             _lstOrdenes.Add(ArrayCopy(bytIn))
 
             ' Only beacon type 5 gets the extra Bluetooth frame.
-            If mvarTipoBaliza = 5 Then
+            If mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
                 ReDim bytOrden(0)
                 bytOrden(0) = IIf(f05Configuracion.chkProBluetoothActivo.Checked, 1, 0)
                 Revision_Size_Trama(bytOrden, 0, 124)

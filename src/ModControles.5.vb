@@ -8,9 +8,9 @@ Partial Module ModControles
     Private Function FirmwareConBloqueBluetooth() As Boolean
         ' AndAlso binds tighter than Or, so each type is paired with its own firmware limit.
         ' IsNumeric runs first so the string-to-number comparison cannot throw.
-        Return mvarTipoBaliza = 2 AndAlso IsNumeric(mvarFirmwareBaliza) AndAlso mvarFirmwareBaliza >= 1000 _
-            Or mvarTipoBaliza = 3 AndAlso IsNumeric(mvarFirmwareBaliza) AndAlso mvarFirmwareBaliza >= 1000 _
-            Or mvarTipoBaliza = 5 AndAlso IsNumeric(mvarFirmwareBaliza) AndAlso mvarFirmwareBaliza >= 0
+        Return mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 AndAlso IsNumeric(mvarFirmwareBaliza) AndAlso mvarFirmwareBaliza >= 1000 _
+            Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 AndAlso IsNumeric(mvarFirmwareBaliza) AndAlso mvarFirmwareBaliza >= 1000 _
+            Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 AndAlso IsNumeric(mvarFirmwareBaliza) AndAlso mvarFirmwareBaliza >= 0
     End Function
 
     ''' <summary>
@@ -47,11 +47,11 @@ Partial Module ModControles
                 End If
 
                 Revision_Size_Trama(datosAux, ultimoItem, 156)
-                If mvarTipoBaliza = 2 Then
+                If mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 Then
                     datosAux = MontarTrama_EscrituraDispositivo_General(Comando:=1, SubComando:=9, datosIn:=datosAux, PosIni:=151)
-                ElseIf mvarTipoBaliza = 3 Then
+                ElseIf mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Then
                     datosAux = MontarTrama_EscrituraDispositivo_General(Comando:=1, SubComando:=9, datosIn:=datosAux, PosIni:=157)
-                ElseIf mvarTipoBaliza = 5 Then
+                ElseIf mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
                     datosAux = MontarTrama_EscrituraDispositivo_General(Comando:=1, SubComando:=9, datosIn:=datosAux, PosIni:=158)
                 End If
                 LT.Add(ArrayCopy(datosAux))
@@ -62,7 +62,7 @@ Partial Module ModControles
             datosAlarmas(0) = f05Ritmos.cmbLatitud.SelectedIndex
             datosAlarmas(1) = f05Fotocelula.cmbFotoModoFuncionamiento.SelectedIndex
             datosAlarmas(2) = f05Fotocelula.nudFotoAtenuacionNocturna.Value
-            If mvarTipoBaliza = 3 Or mvarTipoBaliza = 5 Then
+            If mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
                 mData = FloatToBytes(CSng(f05Ritmos.nudPowerAlarmaTemperatura.Value))
                 If Not IsNothing(mData) Then
                     datosAlarmas(3) = mData(0)
@@ -239,17 +239,17 @@ Partial Module ModControles
             cont = cont + 1
             ' The year is sent as two digits: 2031 becomes 31.
             buffer(cont) = Now.Year - 2000
-            If mvarTipoBaliza = 2 Then
+            If mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 Then
                 buffer = MontarTrama_EscrituraDispositivo_General(Comando:=1, SubComando:=9, datosIn:=buffer,
                                                               PosIni:=158)
-            ElseIf mvarTipoBaliza = 3 Then
+            ElseIf mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Then
                 buffer = MontarTrama_EscrituraDispositivo_General(Comando:=1, SubComando:=9, datosIn:=buffer,
                                                               PosIni:=164)
-            ElseIf mvarTipoBaliza = 5 Then
+            ElseIf mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
                 buffer = MontarTrama_EscrituraDispositivo_General(Comando:=1, SubComando:=9, datosIn:=buffer,
                                                               PosIni:=166)
             End If
-            If mvarTipoBaliza = 2 Or mvarTipoBaliza = 3 Or mvarTipoBaliza = 5 Then LT.Add(ArrayCopy(buffer))
+            If mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then LT.Add(ArrayCopy(buffer))
 
             Return LT
 

@@ -35,13 +35,13 @@ Partial Module ModControles
             f05Informacion.txtInformacionAlarmas.Text = ""
 
             'LIMPIAR GRID COM
-            If mvarTipoBaliza = 3 Then
+            If mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Then
                 ' Bluetooth starts checked only for type 3. Types 2 and 5 start unchecked, and any
                 ' other type leaves the checkbox as it was.
                 f05Comunicacion.chkComBluetoothActivo.Checked = True
-            ElseIf mvarTipoBaliza = 5 Then
+            ElseIf mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
                 f05Comunicacion.chkComBluetoothActivo.Checked = False
-            ElseIf mvarTipoBaliza = 2 Then
+            ElseIf mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 Then
                 f05Comunicacion.chkComBluetoothActivo.Checked = False
             End If
             f05Comunicacion.txtComBluetoothPass.Text = ""

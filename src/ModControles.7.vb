@@ -34,8 +34,8 @@ Partial Module ModControles
             If SubComando = SUBCOMANDO_LECTURA.LECTURA_MODO_PRODUCCION Then
                 ' Address and size pairs, in the order the blocks are filled.
                 Dim Bloques As New List(Of Integer) From {0, 91, 96, 49, 145, 3,
-                    148, IIf(mvarTipoBaliza = 3 Or mvarTipoBaliza = 5, 8, 3), 156, IIf(mvarTipoBaliza = 5, 2, 1)}
-                If mvarTipoBaliza = 5 Then Bloques.AddRange({DIRECCION_MEMORIA_MF09_PRO_BT, 1})
+                    148, IIf(mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF09, 8, 3), 156, IIf(mvarTipoBaliza = CTE_TIPO_BALIZA_MF09, 2, 1)}
+                If mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then Bloques.AddRange({DIRECCION_MEMORIA_MF09_PRO_BT, 1})
                 ' The Bluetooth block is read under the same firmware condition it is written with,
                 ' after the basic block so that its password text is the one that stays.
                 If FirmwareConBloqueBluetooth() Then
@@ -66,14 +66,14 @@ Partial Module ModControles
     End Function
 
     Private Function DireccionBluetooth() As Integer
-        If mvarTipoBaliza = 2 Then Return DIRECCION_MEMORIA_BLUETOOTH_POWER_MF07
-        If mvarTipoBaliza = 3 Then Return DIRECCION_MEMORIA_BLUETOOTH_POWER_MF08
+        If mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 Then Return DIRECCION_MEMORIA_BLUETOOTH_POWER_MF07
+        If mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Then Return DIRECCION_MEMORIA_BLUETOOTH_POWER_MF08
         Return DIRECCION_MEMORIA_BLUETOOTH_POWER_MF09
     End Function
 
     Private Function DireccionFechaUltimaConfig() As Integer
-        If mvarTipoBaliza = 2 Then Return DIRECCION_MEMORIA_MF07_FECHA_ULTIMA_CONF
-        If mvarTipoBaliza = 3 Then Return DIRECCION_MEMORIA_MF08_FECHA_ULTIMA_CONF
+        If mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 Then Return DIRECCION_MEMORIA_MF07_FECHA_ULTIMA_CONF
+        If mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Then Return DIRECCION_MEMORIA_MF08_FECHA_ULTIMA_CONF
         Return DIRECCION_MEMORIA_MF09_FECHA_ULTIMA_CONF
     End Function
 
@@ -176,21 +176,21 @@ Partial Module ModControles
                 Rellenar_Control(f05Configuracion.nudConfProFpwm, HL(1) / 100)
 
             ElseIf Direccion = 148 Then
-                If d.Length < IIf(mvarTipoBaliza = 3 Or mvarTipoBaliza = 5, 8, 3) Then Return False
+                If d.Length < IIf(mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF09, 8, 3) Then Return False
                 Rellenar_Control(f05Ritmos.cmbLatitud, d(0))
                 Rellenar_Control(f05Fotocelula.cmbFotoModoFuncionamiento, d(1))
                 Rellenar_Control(f05Fotocelula.nudFotoAtenuacionNocturna, d(2))
-                If mvarTipoBaliza = 3 Or mvarTipoBaliza = 5 Then
+                If mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
                     Rellenar_Control(f05Ritmos.nudPowerAlarmaTemperatura, BytesToFloat(d, 3, 4))
                     Rellenar_Control(f05Ritmos.nudPowerAlTemp_Atenuacion, d(7))
                 End If
 
             ElseIf Direccion = 156 Then
-                If d.Length < IIf(mvarTipoBaliza = 5, 2, 1) Then Return False
+                If d.Length < IIf(mvarTipoBaliza = CTE_TIPO_BALIZA_MF09, 2, 1) Then Return False
                 Rellenar_Control(f05Configuracion.lblIoMinPorcentaje, d(0))
-                If mvarTipoBaliza = 5 Then Rellenar_Control(f05Configuracion.chkRotarDisplay, d(1) = 1)
+                If mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then Rellenar_Control(f05Configuracion.chkRotarDisplay, d(1) = 1)
 
-            ElseIf Direccion = DIRECCION_MEMORIA_MF09_PRO_BT And mvarTipoBaliza = 5 Then
+            ElseIf Direccion = DIRECCION_MEMORIA_MF09_PRO_BT And mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
                 If d.Length < 1 Then Return False
                 Rellenar_Control(f05Configuracion.chkProBluetoothActivo, d(0) = 1)
 

@@ -53,11 +53,11 @@ Partial Public Class frm05Configuracion
             Dim cmbDataSource_divergencia = New List(Of String)
             ' Only types 2, 3 and 5 get divergences. For any other type the list stays empty, Text
             ' stays "", and the maximum intensity is not filled.
-            If (mvarTipoBaliza = 2) Then
+            If (mvarTipoBaliza = CTE_TIPO_BALIZA_MF07) Then
                 cmbDataSource_divergencia.Add("5")
                 cmbDataSource_divergencia.Add("12")
                 cmbDataSource_divergencia.Add("15")
-            ElseIf (mvarTipoBaliza = 3 Or mvarTipoBaliza = 5) Then
+            ElseIf (mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF09) Then
                 cmbDataSource_divergencia.Add("5")
                 cmbDataSource_divergencia.Add("8")
                 cmbDataSource_divergencia.Add("10")
@@ -165,7 +165,7 @@ Partial Public Class frm05Configuracion
         clrDataSource.Add(mvarCadenaTraduccion(285))
         clrDataSource.Add(mvarCadenaTraduccion(286))
         'Solo los multidestello pueden ser tipo amarilla
-        If mvarTipoBaliza = 2 Then
+        If mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 Then
             clrDataSource.Add(mvarCadenaTraduccion(287))
         End If
 

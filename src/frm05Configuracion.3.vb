@@ -228,7 +228,7 @@ Partial Public Class frm05Configuracion
             ' For beacon types 3 and 5 the picture depends only on colour, and the model is always
             ' MCL360XS. Blue (index 4) reuses the white picture. Panel and divergence are still
             ' required by the check above.
-            If mvarTipoBaliza = 3 Or mvarTipoBaliza = 5 Then
+            If mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
                 Select Case cmbConfProColor.SelectedIndex
                     Case 0, 4 : f05Informacion.picImagenBaliza.Image = My.Resources.MF08_XS_BLANCO
                     Case 1 : f05Informacion.picImagenBaliza.Image = My.Resources.MF08_XS_VERDE
@@ -293,7 +293,7 @@ Partial Public Class frm05Configuracion
 
                 ' Beacon types 3 and 5 always use panel index 0, and the combo is locked before
                 ' the values are recalculated.
-                If mvarTipoBaliza = 3 Or mvarTipoBaliza = 5 Then
+                If mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
                     f05Configuracion.cmbConfProPanelesSolares.SelectedIndex = 0
                     f05Configuracion.cmbConfProPanelesSolares.Enabled = False
                 End If

@@ -64,7 +64,7 @@ Partial Public Class frm05Configuracion
                 f05Ritmos.btnRitmosFiltrarDestellos.Visible = True
                 ' On a colour change the flash image is redrawn only for types 3 and 5. A
                 ' divergence change always redraws it.
-                If mvarTipoBaliza = 3 Or mvarTipoBaliza = 5 Then Actualizar_ImagenDestellador()
+                If mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then Actualizar_ImagenDestellador()
             End If
             Actualizar_Info_Ritmo23()
             Actualizar_CamposExternos_Informativos()
@@ -367,7 +367,7 @@ Partial Public Class frm05Configuracion
             f05Informacion.txtInfoTipoMF05.Text = cmbConfProTipoDestellador.Text
             ' Type 2 with the third flasher option hides the peak-hours and latitude inputs. Every
             ' other combination shows them.
-            If mvarTipoBaliza = 2 AndAlso cmbConfProTipoDestellador.SelectedIndex = 2 Then
+            If mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 AndAlso cmbConfProTipoDestellador.SelectedIndex = 2 Then
                 f05Ritmos.nudRitmoHorasPico.Visible = False
                 f05Ritmos.nudRitmosLatitud.Visible = False
                 f05Ritmos.cmbLatitud.Visible = False

@@ -370,7 +370,7 @@ AprovechamosElLogReceptor:
     ''' </summary>
     Private Sub chkProBluetoothActivo_CheckedChanged(sender As Object, e As EventArgs) Handles chkProBluetoothActivo.CheckedChanged
         'Configuracion Avanzada
-        If mvarTipoBaliza = 5 Then
+        If mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
             'pasamos el estado
             f05Comunicacion.chkComBluetoothActivo.Checked = f05Configuracion.chkProBluetoothActivo.Checked
             f05Comunicacion.gboxComBluetooth.Enabled = f05Configuracion.chkProBluetoothActivo.Checked

@@ -430,7 +430,7 @@ Partial Public Class frm05Ritmos
                 If Calculos_FASE_1(wDutyFases, wPWMFases) Then
 
                     'CONTROLAREMOS SI SE TRATA DE UN MF07 TIPO C PARA SALIR INMEDIATAMENTE DESPUES DE VERIFICAR QUE EL PASO 1 SE HACE DE FORMA VALIDA
-                    If mvarTipoBaliza = 2 AndAlso f05Configuracion.cmbConfProTipoDestellador.SelectedIndex = 2 Then
+                    If mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 AndAlso f05Configuracion.cmbConfProTipoDestellador.SelectedIndex = 2 Then
                         AddLogRitmos("FASE 1 OK + MF07 TIPO C  => HEMOS TERMINADO OK.", Color.DarkViolet)
 
                         mvarMostrarMsgBox = True

@@ -106,7 +106,7 @@ Partial Public Class frm05Ritmos
                 If Calculos_FASE_1(DutyResult, PWMResult) Then
                     ' A type C flasher in this mode only needs phase 1. The energy phases are
                     ' skipped and the pattern is marked verified here.
-                    If mvarTipoBaliza = 2 Then  'Modo Blink y MF07 sinc
+                    If mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 Then  'Modo Blink y MF07 sinc
                         If f05Configuracion.cmbConfProTipoDestellador.SelectedIndex = 2 Then     'Tipo C
                             AddLogRitmos(vbNewLine & vbNewLine & "FASE 1 OK + MF07 TIPO C  => HEMOS TERMINADO OK." & vbNewLine & vbNewLine, Color.DarkViolet)
                             lblPopUpResultado.Top = pnlPopUp.Top

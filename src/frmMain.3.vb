@@ -12,7 +12,7 @@ Partial Public Class frmMain
 
             ' This is the model used when no TIPO= argument is given. TIPO=7 gives 2, TIPO=8 gives
             ' 3 and TIPO=9 gives 5.
-            mvarTipoBaliza = 5
+            mvarTipoBaliza = CTE_TIPO_BALIZA_MF09
 
             'v5.6.2
             Call InitializeComponent()
@@ -57,11 +57,11 @@ Partial Public Class frmMain
                         ' port, and the TIPO and Bluetooth branches are not tried for it.
                         PUERTO_COM_SELECCION_ACTUAL = myCommandLine(indice)
                     ElseIf InStr(myCommandLine(indice), "TIPO=7") > 0 And InStr(myCommandLine(indice), "RutaImp=") = 0 Then
-                        mvarTipoBaliza = 2
+                        mvarTipoBaliza = CTE_TIPO_BALIZA_MF07
                     ElseIf InStr(myCommandLine(indice), "TIPO=8") > 0 And InStr(myCommandLine(indice), "RutaImp=") = 0 Then
-                        mvarTipoBaliza = 3
+                        mvarTipoBaliza = CTE_TIPO_BALIZA_MF08
                     ElseIf InStr(myCommandLine(indice), "TIPO=9") > 0 And InStr(myCommandLine(indice), "RutaImp=") = 0 Then
-                        mvarTipoBaliza = 5
+                        mvarTipoBaliza = CTE_TIPO_BALIZA_MF09
                         '-----------------------
                         '19072023 Fichero XML que nos pasan para realizar un Importar automatico al abrir el programa
                         'guardado en un fichero auxiliar ModComun.mvarRutaFicheroImportadoDesdeFrmSeleccion
@@ -162,7 +162,7 @@ Partial Public Class frmMain
             f05Ritmos.gboxAlarmaBateria.Height = f05Ritmos.gboxPowerInformacion.Height
 
             'Visualizamos columna ROTAR
-            If mvarTipoBaliza = 5 Then
+            If mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
                 f05Configuracion.chkRotarDisplay.Visible = True '31/10/2024
                 f05Configuracion.chkProBluetoothActivo.Visible = True '3/03/2025
 
@@ -212,16 +212,16 @@ Partial Public Class frmMain
 
             'LineaSerieTelemandos_LeerTramaCompleta - If: mvarCabeceraTramaRespuesta = "#MF9"
             'LineaSerieCom_LeerTramaCompleta - If: mvarCabeceraTramaRespuesta = "#MF9"
-            If mvarTipoBaliza = 2 Then
+            If mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 Then
                 ' Any model other than 2, 3 or 5 keeps the previous header and relation.
                 mvarCabeceraTramaRespuesta = "#MF7"
                 RELACION_BALIZA_DESTELLADOR = RELACION_BALIZA_DESTELLADOR_MF07
                 pnlMF07.BackColor = COLOR_TELSAREX_NARANJA
-            ElseIf mvarTipoBaliza = 3 Then
+            ElseIf mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Then
                 mvarCabeceraTramaRespuesta = "#MF8"
                 RELACION_BALIZA_DESTELLADOR = RELACION_BALIZA_DESTELLADOR_MF08
                 pnlMF07.BackColor = Color.Brown
-            ElseIf mvarTipoBaliza = 5 Then
+            ElseIf mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
                 mvarCabeceraTramaRespuesta = "#MF9"
                 'Destellador
                 RELACION_BALIZA_DESTELLADOR = RELACION_BALIZA_DESTELLADOR_MF09
@@ -323,7 +323,7 @@ Partial Public Class frmMain
 
     Private Sub Modificar_Rutas_Ficheros()
         Try
-            If mvarTipoBaliza = 2 Then
+            If mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 Then
 
                 ' Each path is always rebuilt from its Aux copy, so repeated model changes never
                 ' stack suffixes. For example, ...\TablasDatos\ becomes ...\TablasDatos_MF07\. A
@@ -334,7 +334,7 @@ Partial Public Class frmMain
                 mvarRutaRitmosBase = mvarRutaRitmosBaseAux.Replace("\TablasRitmos\", "\TablasRitmos_MF07\")
                 mvarRutaRitmosPersonales = mvarRutaRitmosPersonalesAux.Replace("\TablasRitmos\", "\TablasRitmos_MF07\")
 
-            ElseIf mvarTipoBaliza = 3 Or mvarTipoBaliza = 5 Then
+            ElseIf mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
 
                 'Tabla principal de carpetas de color
                 mvarRutaDatosContenedor = mvarRutaDatosContenedorAux.Replace("\TablasDatos\", "\TablasDatos_MF08\")
@@ -432,7 +432,7 @@ Partial Public Class frmMain
             End If
 
             ' Models 3 and 5 start with the first solar panel option selected.
-            If mvarTipoBaliza = 3 Or mvarTipoBaliza = 5 Then
+            If mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
                 '10/05/2026 - Ponemos por defecto el tab BASE.
                 f05Configuracion.cmbConfProPanelesSolares.SelectedIndex = 0
             End If

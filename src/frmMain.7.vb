@@ -425,7 +425,7 @@ Partial Public Class frmMain
                         ' A type that does not match the selected beacon returns True with no
                         ' version warning. The caller tells this case apart through
                         ' mvarTipoDispositivoSegunTramaWho, which stays empty otherwise.
-                        If (mvarTipoBaliza = 2 And TipoBalizaIn <> "MF07") Or (mvarTipoBaliza = 3 And TipoBalizaIn <> "MF08") Or (mvarTipoBaliza = 5 And TipoBalizaIn <> "MF09") Then
+                        If (mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 And TipoBalizaIn <> "MF07") Or (mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 And TipoBalizaIn <> "MF08") Or (mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 And TipoBalizaIn <> "MF09") Then
                             mvarTipoDispositivoSegunTramaWho = TipoBalizaIn
                             TipoBalizaValidoIn = False
                         End If
@@ -452,7 +452,7 @@ Partial Public Class frmMain
                 Else
                     ResultadoIn = True
                 End If
-                If mvarTipoBaliza = 5 Then
+                If mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
                     f05Configuracion.chkRotarDisplay.Visible = True
                 Else
                     f05Configuracion.chkRotarDisplay.Visible = False
@@ -552,11 +552,11 @@ Partial Public Class frmMain
     Private Function VersionValidaFirmware(FwIn As String) As Boolean
         Try
             Dim CTE_FIRMWARE_MINIMO_VALIDO As String = ""
-            If mvarTipoBaliza = 2 Then
+            If mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 Then
                 CTE_FIRMWARE_MINIMO_VALIDO = CTE_FIRMWARE_MINIMO_VALIDO_MF07
-            ElseIf mvarTipoBaliza = 3 Then
+            ElseIf mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Then
                 CTE_FIRMWARE_MINIMO_VALIDO = CTE_FIRMWARE_MINIMO_VALIDO_MF08
-            ElseIf mvarTipoBaliza = 5 Then
+            ElseIf mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
                 CTE_FIRMWARE_MINIMO_VALIDO = CTE_FIRMWARE_MINIMO_VALIDO_MF09
             End If
             Dim FwRevisado As String = RevisarFw_Numeric(FwIn)

@@ -44,7 +44,7 @@ Partial Public Class frmMain
             f05Configuracion.btnMF09_LeerLog.Visible = False
             ' For types other than 2, 3 and 5, only the log buttons change. Power, password and
             ' schedule controls keep their previous state.
-            If mvarTipoBaliza = 2 Then
+            If mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 Then
                 ' A non-numeric firmware string fails IsNumeric and falls to the Else branch, so
                 ' it gets the 6-character password rule.
                 If IsNumeric(mvarFirmwareBaliza) AndAlso CDbl(mvarFirmwareBaliza) < 1000 Then
@@ -64,7 +64,7 @@ Partial Public Class frmMain
                 End If
 
                 f05Ritmos.btnRitmosEscribirRitimosEnDispositivo.Visible = False
-            ElseIf mvarTipoBaliza = 3 Then
+            ElseIf mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Then
                 If IsNumeric(mvarFirmwareBaliza) AndAlso CDbl(mvarFirmwareBaliza) < 1000 Then
                     f05Comunicacion.cmbComPotenciaBluetooth.Visible = False
                     f05Comunicacion.Label41.Visible = False
@@ -77,7 +77,7 @@ Partial Public Class frmMain
                     f05Comunicacion.txtComBluetoothPass.MaxLength = 6
                 End If
                 f05Ritmos.btnRitmosEscribirRitimosEnDispositivo.Visible = False
-            ElseIf mvarTipoBaliza = 5 Then
+            ElseIf mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
                 ' For type 5 this branch runs only for a negative numeric firmware. Zero, positive
                 ' or non-numeric values take the Else branch.
                 If IsNumeric(mvarFirmwareBaliza) AndAlso CDbl(mvarFirmwareBaliza) < 0 Then

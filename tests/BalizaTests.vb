@@ -58,7 +58,7 @@ Public Class BalizaTests
         PRIMER_INTENTO_DE_CONEXION = True
         Try
             EnPantalla(VentanaPrincipal.btnLeerBaliza, Sub()
-                                                           Assert.Equal(3, mvarTipoBaliza)
+                                                           Assert.Equal(CTE_TIPO_BALIZA_MF08, mvarTipoBaliza)
                                                            Assert.Equal("#MF8", mvarCabeceraTramaRespuesta)
                                                            Assert.Equal({"LED_A"}, f05Configuracion.lstHwLed)
                                                            Assert.Contains(mvarCadenaTraduccion(CTE_CADENA.MENSAJE_LECTURA_CORRECTA) & vbNewLine & vbNewLine & mvarCadenaTraduccion(CTE_CADENA.MENSAJE_LECTURA_RITMOS_CORRECTA), mensajes)
