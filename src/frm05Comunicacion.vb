@@ -73,7 +73,7 @@ Public Class frm05Comunicacion
             If mvarCadenaValidacionBt = "^(6553[0-5]|655[0-2]\d|65[0-4]\d{2}|6[0-4]\d{3}|[1-5]?\d{1,4}|0)$" Then
                 If Not IsNumeric(e.KeyChar) And e.KeyChar <> vbBack Then
                     e.Handled = True
-                    MsgBoxOni(mvarCadenaTraduccion(1047), MsgBoxStyle.Information)
+                    MsgBoxOni(mvarCadenaTraduccion(CTE_CADENA.TEXTO_CONTRASEÑA_BLUETOOTH_REQUERIDO), MsgBoxStyle.Information)
                 End If
             End If
         Catch ex As Exception
@@ -92,7 +92,7 @@ Public Class frm05Comunicacion
                 If cadenaentrada <> "" Then
                     If Not Regex.IsMatch(cadenaentrada, cadenavalida) Then
                         If cadenavalida = "^(6553[0-5]|655[0-2]\d|65[0-4]\d{2}|6[0-4]\d{3}|[1-5]?\d{1,4}|0)$" Then
-                            MsgBoxOni(mvarCadenaTraduccion(1047), MsgBoxStyle.Exclamation, MsgBoxStyle.OkCancel, "Bluetooth")
+                            MsgBoxOni(mvarCadenaTraduccion(CTE_CADENA.TEXTO_CONTRASEÑA_BLUETOOTH_REQUERIDO), MsgBoxStyle.Exclamation, MsgBoxStyle.OkCancel, "Bluetooth")
                             ' 65535 matches the pattern, so the TextChanged raised by this
                             ' assignment passes validation, e.g. typing 65536 leaves 65535.
                             sender.text = 65535
@@ -100,7 +100,7 @@ Public Class frm05Comunicacion
                             ' Under any other pattern, a mismatch is reported only once the text
                             ' reaches 6 characters.
                             If cadenaentrada.Length = 6 Then
-                                MsgBoxOni(mvarCadenaTraduccion(1038), MsgBoxStyle.Exclamation, MsgBoxStyle.OkCancel, "Bluetooth")
+                                MsgBoxOni(mvarCadenaTraduccion(CTE_CADENA.TEXTO_CONTRASEÑA_BLUETOOTH_REQUERIDO_NEW), MsgBoxStyle.Exclamation, MsgBoxStyle.OkCancel, "Bluetooth")
                                 sender.text = txtComBluetoothPass.Text.Substring(0, Math.Min(txtComBluetoothPass.Text.Length, 6))
                             End If
                         End If
