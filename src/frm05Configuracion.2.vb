@@ -160,13 +160,13 @@ Partial Public Class frm05Configuracion
         ' The order matters because cmbConfProColor.SelectedIndex is passed to GetIoMaxBaliza as a
         ' colour index. The fifth entry is appended last, so the first four indices are the same
         ' for every type.
-        clrDataSource.Add(mvarCadenaTraduccion(283))
-        clrDataSource.Add(mvarCadenaTraduccion(284))
-        clrDataSource.Add(mvarCadenaTraduccion(285))
-        clrDataSource.Add(mvarCadenaTraduccion(286))
+        clrDataSource.Add(mvarCadenaTraduccion(Registro.f07_Blanca))
+        clrDataSource.Add(mvarCadenaTraduccion(Registro.f07_Verde))
+        clrDataSource.Add(mvarCadenaTraduccion(Registro.f07_Roja))
+        clrDataSource.Add(mvarCadenaTraduccion(Registro.f07_Amarilla))
         'Solo los multidestello pueden ser tipo amarilla
         If mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 Then
-            clrDataSource.Add(mvarCadenaTraduccion(287))
+            clrDataSource.Add(mvarCadenaTraduccion(Registro.f07_Azul))
         End If
 
         cmbConfProColor.DropDownListView.ItemHeight = 23
