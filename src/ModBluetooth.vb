@@ -159,7 +159,7 @@ Module ModBluetooth
                 f.EscribirLogBT(Nombre & " (" & Mac & ")")
                 f.BeginInvoke(Sub()
                                   f.btnBTConectarMain.Tag = "CONECTADO"
-                                  f.lblBTEstadoConexion.Text = mvarCadenaTraduccion(703) & ": " & Nombre
+                                  f.lblBTEstadoConexion.Text = mvarCadenaTraduccion(cTextoConexion) & ": " & Nombre
                                   f.pboxConBTEstadoConexion.BackgroundImage = My.Resources.iBT_Verde
                                   f.chkMainBluetooth.Enabled = False
                                   f.pnlGridBluetooth.Visible = False

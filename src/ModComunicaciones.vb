@@ -551,7 +551,7 @@ ManejadeoManual_COM_Ocupado:
 
             If Not PRIMER_INTENTO_DE_CONEXION Then Return ""
 
-            frmMain.lblOtrosDispositivos.Text = mvarCadenaTraduccion(747)
+            frmMain.lblOtrosDispositivos.Text = mvarCadenaTraduccion(cFrase_OtrosDispositivosBT)
             frmMain.lblOtrosDispositivos.Visible = True
             Mi_Sleep(500)
             frmMain.lblOtrosDispositivos.Visible = False
@@ -735,10 +735,10 @@ ManejadeoManual_COM_Ocupado:
                 Dim TimeEspera As DateTime
                 TimeEspera = Now.AddMilliseconds(MAX_RETARDO_COMUNICACIONES)
                 If NUM_MAX_REINTENTOS > 1 Then
-                    frmMain.lblOtrosDispositivos.Text = mvarCadenaTraduccion(747) & "  (" & (reintento + 1) & "/" & NUM_MAX_REINTENTOS & ")"
+                    frmMain.lblOtrosDispositivos.Text = mvarCadenaTraduccion(cFrase_OtrosDispositivosBT) & "  (" & (reintento + 1) & "/" & NUM_MAX_REINTENTOS & ")"
                     frmMain.lblOtrosDispositivos.Refresh()
                 Else
-                    frmMain.lblOtrosDispositivos.Text = mvarCadenaTraduccion(747)
+                    frmMain.lblOtrosDispositivos.Text = mvarCadenaTraduccion(cFrase_OtrosDispositivosBT)
                     frmMain.lblOtrosDispositivos.Refresh()
                 End If
                 Do

@@ -243,7 +243,7 @@ Partial Module ModControles
         ' Every alarm line ends in vbCrLf, so Split leaves one trailing empty element and
         ' subtracting one gives the count. Two alarms give three elements and a count of 2; no
         ' alarms give one empty element and 0.
-        f05Telemandos.txtTelemandosAlarmas.Text = mvarCadenaTraduccion(318) & ": " & (lineasAlarmas.Count - 1) & vbCrLf & mvarAlarmas
+        f05Telemandos.txtTelemandosAlarmas.Text = mvarCadenaTraduccion(cFrase_Alarmas) & ": " & (lineasAlarmas.Count - 1) & vbCrLf & mvarAlarmas
         f05Informacion.txtInformacionAlarmas.Text = f05Telemandos.txtTelemandosAlarmas.Text
 
         'Control del valor de la lectura de la fotocélula
@@ -517,7 +517,7 @@ MsgError:
 
         '-Errores
         Dim lineasAlarmas As String() = Split(mvarAlarmas, vbCrLf)
-        f05Telemandos.txtTelemandosAlarmas.Text = mvarCadenaTraduccion(318) & ": " & (lineasAlarmas.Count - 1) & vbCrLf & mvarAlarmas
+        f05Telemandos.txtTelemandosAlarmas.Text = mvarCadenaTraduccion(cFrase_Alarmas) & ": " & (lineasAlarmas.Count - 1) & vbCrLf & mvarAlarmas
         f05Informacion.txtInformacionAlarmas.Text = f05Telemandos.txtTelemandosAlarmas.Text
 
         'Control del valor de la lectura de la fotocélula

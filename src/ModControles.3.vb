@@ -127,7 +127,7 @@ ErrorControlado:
         resultado = Split(Total, vbCrLf)
         ' Every alarm line ends in vbCrLf, so Split gives one extra empty element. Two alarms give
         ' 3 pieces and a count of 2. No alarms give one empty piece and a count of 0.
-        f05Telemandos.txtTelemandosAlarmas.Text = mvarCadenaTraduccion(318) & ": " & resultado.Count - 1 & vbCrLf & Total
+        f05Telemandos.txtTelemandosAlarmas.Text = mvarCadenaTraduccion(cFrase_Alarmas) & ": " & resultado.Count - 1 & vbCrLf & Total
         ' The information screen gets exactly the same text as the remote-control screen.
         f05Informacion.txtInformacionAlarmas.Text = f05Telemandos.txtTelemandosAlarmas.Text
 

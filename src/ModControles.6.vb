@@ -306,8 +306,8 @@ Partial Module ModControles
             ' names, Add throws and the outer Catch skips the remaining entries. Colons are
             ' stripped from the translated labels.
             lstCtrlGeneral.Add("lblEmergencia", {mvarCadenaTraduccion(160).Replace(":", "")})
-            lstCtrlGeneral.Add("txtMainModoFotocelula", {mvarCadenaTraduccion(155).Replace(":", "")})
-            lstCtrlGeneral.Add("txtMainGpsActivo", {mvarCadenaTraduccion(154).Replace(":", "")})
+            lstCtrlGeneral.Add("txtMainModoFotocelula", {mvarCadenaTraduccion(cCFR10).Replace(":", "")})
+            lstCtrlGeneral.Add("txtMainGpsActivo", {mvarCadenaTraduccion(cCFR09).Replace(":", "")})
             lstCtrlGeneral.Add("txtMainVbat", {"Vbat"})
 
 

@@ -374,9 +374,9 @@ Partial Module ModControles
                 Lista.Add("txtTestTemperatura", {T(223)})
                 Lista.Add("txtTestEstadoCarga", {T(669)})
             Case CTE_TIPO_ALARMAS_TEST
-                Lista.Add("txtTelemandosAlarmas", {T(318)})
+                Lista.Add("txtTelemandosAlarmas", {T(cFrase_Alarmas)})
             Case CTE_TIPO_ALARMAS_INFO
-                Lista.Add("txtInformacionAlarmas", {T(318)})
+                Lista.Add("txtInformacionAlarmas", {T(cFrase_Alarmas)})
             Case CTE_TIPO_ESTADO_ACTUAL
                 ' The main window's status summary, which the status parsers fill.
                 Lista.Add("txtMainModoFotocelula", {T(cCFR10).Replace(":", "")})

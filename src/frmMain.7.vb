@@ -341,8 +341,8 @@ Partial Public Class frmMain
             mvarEstableciendoConexionBT = False
             btnBTConectarMain.Enabled = True
             btnBTConectarMain.Tag = "START"
-            btnBTConectarMain.Text = mvarCadenaTraduccion(702).Replace("GPRS", "BLUETOOTH")
-            lblBTEstadoConexion.Text = mvarCadenaTraduccion(703) & ": " & mvarCadenaTraduccion(698)
+            btnBTConectarMain.Text = mvarCadenaTraduccion(cFrase_702_ConnectGPRS).Replace("GPRS", "BLUETOOTH")
+            lblBTEstadoConexion.Text = mvarCadenaTraduccion(cTextoConexion) & ": " & mvarCadenaTraduccion(cFraseDesconectado)
             pboxConBTEstadoConexion.BackgroundImage = My.Resources.Rojo
             txtLogBT.Text = ""
             chkMainBluetooth.Enabled = True

@@ -201,7 +201,7 @@ Module ModToolTip
         frmAcercaDe.lblTitulo.Text = mvarCadenaTraduccion(0)
         frmAcercaDe.lnkCondicionesUso.Text = mvarCadenaTraduccion(1)
         frmAcercaDe.Label4.Text = mvarCadenaTraduccion(2)
-        frmAcercaDe.lblVersionSw.Text = mvarCadenaTraduccion(3)
+        frmAcercaDe.lblVersionSw.Text = mvarCadenaTraduccion(cFraseVersion)
         frmAcercaDe.Label3.Text = mvarCadenaTraduccion(4)
         frmAcercaDe.Label2.Text = mvarCadenaTraduccion(5)
 

@@ -50,7 +50,7 @@ Public Class ConLinternaTests
         Dim respuestas = Responder(avisos)
         Rellenar_Controles_ESTADO(New Byte(63) {})
         respuestas.Stop()
-        Assert.Equal(mvarCadenaTraduccion(318) & ": 0" & vbCrLf, f05Telemandos.txtTelemandosAlarmas.Text)
+        Assert.Equal(mvarCadenaTraduccion(cFrase_Alarmas) & ": 0" & vbCrLf, f05Telemandos.txtTelemandosAlarmas.Text)
     End Sub
 
     ' Closing the window with the port open asks first; "No" keeps the window and the port open.

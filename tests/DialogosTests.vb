@@ -15,7 +15,7 @@ Public Class DialogosTests
                                                                End Sub)
             VentanaMostrada().btnAyuda.PerformClick()
         End Using
-        Assert.Equal(mvarCadenaTraduccion(3) & " " & CTE_VERSION, version)
+        Assert.Equal(mvarCadenaTraduccion(cFraseVersion) & " " & CTE_VERSION, version)
     End Sub
 
     ' The program's message box returns the button pressed: Yes, No or OK.
