@@ -15,7 +15,7 @@ Module ModSettings
     Private Function DefaultSettingsValues()
         Try
             MySettings.Idioma = "ENG"
-            MySettings.TipoUsuario = 0
+            MySettings.TipoUsuario = MODO_USUARIO.BASICO
             MySettings.PuertoCOM = ""
             MySettings.ConexionIP_IP = ""
             MySettings.ConexionIP_Puerto = ""

@@ -211,7 +211,7 @@ Partial Public Class frmMain
 
             ' User type 1 switches to the PRO configuration; the backup and erase buttons are
             ' hidden for every user.
-            If MySettings.TipoUsuario = 1 Then
+            If MySettings.TipoUsuario = MODO_USUARIO.TELSAREX Then
                 mvarModoUsuario = MODO_USUARIO.TELSAREX
                 Call Habilitar_Configuracion_PRO()
             End If

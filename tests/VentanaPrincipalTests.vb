@@ -69,12 +69,12 @@ Public Class VentanaPrincipalTests
         End Using
         Assert.True(v.btnConfiguracion.Visible)
         Establecer_Fichero_Configuracion()
-        Assert.Equal(1, MySettings.TipoUsuario)
+        Assert.Equal(CInt(MODO_USUARIO.TELSAREX), MySettings.TipoUsuario)
 
         Lanzar(logo, "DoubleClick")
         Assert.False(v.btnConfiguracion.Visible)
         Establecer_Fichero_Configuracion()
-        Assert.Equal(0, MySettings.TipoUsuario)
+        Assert.Equal(CInt(MODO_USUARIO.BASICO), MySettings.TipoUsuario)
     End Sub
 
 End Class
