@@ -166,7 +166,7 @@ Partial Public Class frm05Telemandos
 			'Envía el telemando
 			Me.Cursor = Cursors.WaitCursor
 			HabilitarBotones(False)
-			Dim Rx = EnviarTrama_EsperarRespuesta(MontarTrama_EscrituraDispositivo_General(2, SubComando, datosIn, 0), Respuesta, 2000, 2)
+			Dim Rx = EnviarTrama_EsperarRespuesta(MontarTrama_EscrituraDispositivo_General(COMANDO.TELEMADOS, SubComando, datosIn, 0), Respuesta, 2000, 2)
 
 			' If the response is not valid, no message is shown here and the function returns
 			' False.

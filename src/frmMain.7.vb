@@ -79,7 +79,7 @@ Partial Public Class frmMain
             ' returning early.
             If TramaIn(10) = &H1S Then
                 Select Case Tipo
-                    Case &H0S
+                    Case COMANDO.LECTURA
                         Select Case SubTipo
                             Case &H0S
                                 Return Rellenar_Controles_CONFIGURACION(TramaIn)
@@ -100,12 +100,12 @@ Partial Public Class frmMain
                             Case &H8S
                                 Call Completar_FicheroVirtual_Ritmos_versionTabla(TramaIn)
                         End Select
-                    Case &H1S
+                    Case COMANDO.ESCRITURA
                         Select Case SubTipo
                             Case &H0S
                             Case &H1S
                         End Select
-                    Case &H2S
+                    Case COMANDO.TELEMADOS
                 End Select
                 Return True
             Else

@@ -5,7 +5,7 @@ Public Class LecturaTests
     Friend Shared Function RespuestaDeLectura(escritura As Byte()) As Byte()
         Dim r As Byte() = CType(escritura.Clone(), Byte())
         r(0) = 35
-        r(5) = 0
+        r(5) = COMANDO.LECTURA
         r(6) = 0
         r(10) = 1
         CalcularCRC16(r, r.Length - 3, True)
@@ -110,7 +110,7 @@ Public Class LecturaTests
         mvarTipoBaliza = CTE_TIPO_BALIZA_MF09
         mvarCabeceraTramaRespuesta = "#MF9"
         Dim Respuesta = Function(direccion As Integer, datos As Byte())
-                            Return RespuestaDeLectura(MontarTrama_EscrituraDispositivo_General(1, 0, datos, direccion))
+                            Return RespuestaDeLectura(MontarTrama_EscrituraDispositivo_General(COMANDO.ESCRITURA, 0, datos, direccion))
                         End Function
         Assert.False(Rellenar_Controles_CONFIGURACION(Respuesta(300, {1, 2, 3})))
         Assert.False(Rellenar_Controles_CONFIGURACION(Respuesta(96, {1, 2, 3})))
