@@ -48,11 +48,11 @@ Partial Module ModControles
 
                 Revision_Size_Trama(datosAux, ultimoItem, 156)
                 If mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 Then
-                    datosAux = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=9, datosIn:=datosAux, PosIni:=151)
+                    datosAux = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=SUBCOMANDO_ESCRITURA.CONFIGURACION_NO_BASICA, datosIn:=datosAux, PosIni:=151)
                 ElseIf mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Then
-                    datosAux = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=9, datosIn:=datosAux, PosIni:=157)
+                    datosAux = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=SUBCOMANDO_ESCRITURA.CONFIGURACION_NO_BASICA, datosIn:=datosAux, PosIni:=157)
                 ElseIf mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
-                    datosAux = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=9, datosIn:=datosAux, PosIni:=158)
+                    datosAux = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=SUBCOMANDO_ESCRITURA.CONFIGURACION_NO_BASICA, datosIn:=datosAux, PosIni:=158)
                 End If
                 LT.Add(ArrayCopy(datosAux))
             End If
@@ -78,7 +78,7 @@ Partial Module ModControles
                 ' temperature float.
                 ReDim Preserve datosAlarmas(2)
             End If
-            TramaaGuardar = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=9, datosIn:=datosAlarmas,
+            TramaaGuardar = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=SUBCOMANDO_ESCRITURA.CONFIGURACION_NO_BASICA, datosIn:=datosAlarmas,
                          PosIni:=148)
             LT.Add(ArrayCopy(TramaaGuardar))
 
@@ -225,7 +225,7 @@ Partial Module ModControles
             End If
 
             Revision_Size_Trama(buffer, cont, 3)
-            TramaaGuardar = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=0, datosIn:=buffer,
+            TramaaGuardar = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=SUBCOMANDO_ESCRITURA.CONFIGURACION_BASICA, datosIn:=buffer,
                          PosIni:=96)
             LT.Add(ArrayCopy(TramaaGuardar))
 
@@ -240,13 +240,13 @@ Partial Module ModControles
             ' The year is sent as two digits: 2031 becomes 31.
             buffer(cont) = Now.Year - 2000
             If mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 Then
-                buffer = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=9, datosIn:=buffer,
+                buffer = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=SUBCOMANDO_ESCRITURA.CONFIGURACION_NO_BASICA, datosIn:=buffer,
                                                               PosIni:=158)
             ElseIf mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Then
-                buffer = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=9, datosIn:=buffer,
+                buffer = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=SUBCOMANDO_ESCRITURA.CONFIGURACION_NO_BASICA, datosIn:=buffer,
                                                               PosIni:=164)
             ElseIf mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
-                buffer = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=9, datosIn:=buffer,
+                buffer = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=SUBCOMANDO_ESCRITURA.CONFIGURACION_NO_BASICA, datosIn:=buffer,
                                                               PosIni:=166)
             End If
             If mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then LT.Add(ArrayCopy(buffer))
@@ -283,7 +283,7 @@ Partial Module ModControles
             ReDim buffer(ultimaPos - 1)
             buffer(0) = VersionMapa
             Revision_Size_Trama(TramaIn:=buffer, ultimaPos:=0, Referencia:=4)
-            buffer = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=4, datosIn:=buffer,
+            buffer = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=SUBCOMANDO_ESCRITURA.VERSION_TABLA_RITMOS, datosIn:=buffer,
                          PosIni:=18944)
             LT.Add(ArrayCopy(buffer))
             Return LT
@@ -323,13 +323,13 @@ Partial Module ModControles
             End If
             Revision_Size_Trama(buffer, 69, 5)
 
-            buffer = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=9, datosIn:=buffer,
+            buffer = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=SUBCOMANDO_ESCRITURA.CONFIGURACION_NO_BASICA, datosIn:=buffer,
                                                               PosIni:=20000)
             LT.Add(ArrayCopy(buffer))
 
             ' Second frame: three zero bytes written at address 20097.
             ReDim buffer(2)
-            buffer = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=9, datosIn:=buffer,
+            buffer = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=SUBCOMANDO_ESCRITURA.CONFIGURACION_NO_BASICA, datosIn:=buffer,
                                                           PosIni:=20097)
             LT.Add(ArrayCopy(buffer))
             Return LT
@@ -502,7 +502,7 @@ Partial Module ModControles
             Next
             GuardarFichero = GuardarFichero & vbCrLf
 
-            Tr = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=3, datosIn:=Tr,
+            Tr = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=SUBCOMANDO_ESCRITURA.RITMOS, datosIn:=Tr,
                                                           PosIni:=PosIni)
             Return Tr
         Catch ex As Exception

@@ -254,7 +254,7 @@ Partial Public Class frm05Configuracion
         Try
             Cursor = Cursors.WaitCursor
             HabilitarBotones(False)
-            If frmMain.EnviarConfiguracion_Baliza(6, "") Then
+            If frmMain.EnviarConfiguracion_Baliza(SUBCOMANDO_ESCRITURA.NOTA_PRO, "") Then
                 MsgBoxOni(mvarCadenaTraduccion(422), MsgBoxStyle.Information, MsgBoxStyle.OkCancel, "", Nothing)
             End If
             Controles_ForeColor_Black(False)
@@ -432,7 +432,7 @@ Partial Public Class frm05Configuracion
             End If
             HabilitarBotones(False)
             Cursor = Cursors.WaitCursor
-            If frmMain.EnviarConfiguracion_Baliza(10, "") Then MsgBoxOni("Log inicializado correctamente.", MsgBoxStyle.Information, MsgBoxStyle.OkCancel, "", Nothing)
+            If frmMain.EnviarConfiguracion_Baliza(SUBCOMANDO_ESCRITURA.INICIALIZAR_LOGS_MF09, "") Then MsgBoxOni("Log inicializado correctamente.", MsgBoxStyle.Information, MsgBoxStyle.OkCancel, "", Nothing)
 
             ' These resets run whether or not the reset command reported success.
             mvarFormularioModificado = False

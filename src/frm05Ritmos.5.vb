@@ -108,7 +108,7 @@ Partial Public Class frm05Ritmos
 
                 ' The personal table is sent from the backup file path, which
                 ' Save_RitmosPersonales_FicheroRespaldo has just rewritten from the screen.
-                If frmMain.EnviarConfiguracion_Baliza(2, RutaArchivo) Then
+                If frmMain.EnviarConfiguracion_Baliza(SUBCOMANDO_ESCRITURA.RITMOS_PERSONALES, RutaArchivo) Then
                     '//OK
                     MsgBoxOni(mvarCadenaTraduccion(461), MsgBoxStyle.Information, MsgBoxStyle.OkCancel, "", Nothing)
                 End If
@@ -117,8 +117,8 @@ Partial Public Class frm05Ritmos
 
                 ' Command 3 is sent only after command 4 succeeds. If either fails, message 462 is
                 ' skipped and no other message is shown.
-                If frmMain.EnviarConfiguracion_Baliza(4, RutaArchivo) Then
-                    If frmMain.EnviarConfiguracion_Baliza(3, RutaArchivo) Then
+                If frmMain.EnviarConfiguracion_Baliza(SUBCOMANDO_ESCRITURA.VERSION_TABLA_RITMOS, RutaArchivo) Then
+                    If frmMain.EnviarConfiguracion_Baliza(SUBCOMANDO_ESCRITURA.RITMOS, RutaArchivo) Then
                         '//OK
                         MsgBoxOni(mvarCadenaTraduccion(462), MsgBoxStyle.Information, MsgBoxStyle.OkCancel, "", Me)
                     End If

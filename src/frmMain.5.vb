@@ -445,7 +445,7 @@ Partial Public Class frmMain
             ModComun.HabilitarBotones(False)
 
             'SI TODO OK
-            If EnviarConfiguracion_Baliza(0, "") Then
+            If EnviarConfiguracion_Baliza(SUBCOMANDO_ESCRITURA.CONFIGURACION_BASICA, "") Then
 
                 ' Adds 100 to the bar's current value.
                 progBarMain.Value = progBarMain.Value + 100

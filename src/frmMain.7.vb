@@ -102,8 +102,8 @@ Partial Public Class frmMain
                         End Select
                     Case COMANDO.ESCRITURA
                         Select Case SubTipo
-                            Case &H0S
-                            Case &H1S
+                            Case SUBCOMANDO_ESCRITURA.CONFIGURACION_BASICA
+                            Case SUBCOMANDO_ESCRITURA.CONFIGURACION_PRO
                         End Select
                     Case COMANDO.TELEMADOS
                 End Select

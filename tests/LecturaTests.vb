@@ -110,7 +110,7 @@ Public Class LecturaTests
         mvarTipoBaliza = CTE_TIPO_BALIZA_MF09
         mvarCabeceraTramaRespuesta = "#MF9"
         Dim Respuesta = Function(direccion As Integer, datos As Byte())
-                            Return RespuestaDeLectura(MontarTrama_EscrituraDispositivo_General(COMANDO.ESCRITURA, 0, datos, direccion))
+                            Return RespuestaDeLectura(MontarTrama_EscrituraDispositivo_General(COMANDO.ESCRITURA, SUBCOMANDO_ESCRITURA.CONFIGURACION_BASICA, datos, direccion))
                         End Function
         Assert.False(Rellenar_Controles_CONFIGURACION(Respuesta(300, {1, 2, 3})))
         Assert.False(Rellenar_Controles_CONFIGURACION(Respuesta(96, {1, 2, 3})))

@@ -34,7 +34,7 @@ Public Class PaginasTests
         Dim tramas = MontarTramaEscrituraDispositivo_BASICA()
         cierre.Stop()
 
-        Dim t = tramas.Single(Function(x) x(5) = COMANDO.ESCRITURA AndAlso x(6) = 0 AndAlso x(9) = 96)
+        Dim t = tramas.Single(Function(x) x(5) = COMANDO.ESCRITURA AndAlso x(6) = SUBCOMANDO_ESCRITURA.CONFIGURACION_BASICA AndAlso x(9) = 96)
         ' Thresholds, delay, hibernation on with 15/03 to 01/10 (month, day), astronomical clock, offset.
         Assert.Equal(New Byte() {20, 40, 3, 1, 3, 15, 10, 1, 1, 30}, t.Skip(11).Take(10).ToArray())
         ' GPS from address 111: sync on, 1.5 in tenths, UTC -03:30 as hour + 12 and minutes, summer months.
