@@ -236,7 +236,7 @@ Partial Public Class frm05Ritmos
                 ' The buffer was seeded with the header before command 6. That is the same prefix
                 ' MontarTexto_FicheroRitmosPersonales writes, so MiArray(1) below is the line
                 ' after the header.
-                Resultado = frmMain.SolicitarConfiguracion_Baliza(6, 1000, 10)
+                Resultado = frmMain.SolicitarConfiguracion_Baliza(SUBCOMANDO_LECTURA.RITMOS_PERSONALES, 1000, 10)
 
                 Dim MiArray() As String
                 Dim CamposPrimeraLinea() As String
@@ -263,11 +263,11 @@ Partial Public Class frm05Ritmos
 
                 ' Command 8 is sent first, and its reply becomes the first line of the table. The
                 ' exact reply "255" followed by CRLF stops the read with message 467.
-                If frmMain.SolicitarConfiguracion_Baliza(8, 3000, 10) Then
+                If frmMain.SolicitarConfiguracion_Baliza(SUBCOMANDO_LECTURA.VERSION_TABLA_RITMOS, 3000, 10) Then
                     If mvarTablaRitmos_LeidaDeDispositivo <> ("255" & vbCrLf) Then
                         '//En el caso de leer todos los gtm no cambio la cabecera
                         mvarTablaRitmos_LeidaDeDispositivo = mvarTablaRitmos_LeidaDeDispositivo & mvarCadenaCabeceraRitmos
-                        Resultado = frmMain.SolicitarConfiguracion_Baliza(7, 1000, 10)
+                        Resultado = frmMain.SolicitarConfiguracion_Baliza(SUBCOMANDO_LECTURA.RITMOS, 1000, 10)
                     Else
                         MsgBoxOni(mvarCadenaTraduccion(467), MsgBoxStyle.Information, MsgBoxStyle.OkCancel, "", Nothing)
                         Resultado = False

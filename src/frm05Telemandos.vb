@@ -177,7 +177,7 @@ Partial Public Class frm05Telemandos
 					If ActualizarEstado Then
 						' Only after a confirmed command, and only for callers passing True
 						' (force on/off and photocell), is the beacon state read again.
-						frmMain.SolicitarConfiguracion_Baliza(2, 2000, 2)
+						frmMain.SolicitarConfiguracion_Baliza(SUBCOMANDO_LECTURA.ESTADO_EXTRAS, 2000, 2)
 					End If
 
 					Resultado = True
@@ -234,8 +234,8 @@ Partial Public Class frm05Telemandos
 
 			' The second request is sent only if the first succeeds. On failure the updating
 			' label stays visible and shows string 568 instead.
-			If frmMain.SolicitarConfiguracion_Baliza(3, 2000, 2) Then
-				frmMain.SolicitarConfiguracion_Baliza(2, 2000, 2)
+			If frmMain.SolicitarConfiguracion_Baliza(SUBCOMANDO_LECTURA.PARAM_TEST, 2000, 2) Then
+				frmMain.SolicitarConfiguracion_Baliza(SUBCOMANDO_LECTURA.ESTADO_EXTRAS, 2000, 2)
 
 				lblTelemandoActualizando.Text = ""
 				lblTelemandoActualizando.Visible = False

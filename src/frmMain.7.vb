@@ -34,7 +34,7 @@ Partial Public Class frmMain
             txtMainIrdaActivado.Text = ""
             txtMainVbat.Text = ""
             picMainColor.Text = ""
-            If SolicitarConfiguracion_Baliza(2, 2000, 2) = True Then
+            If SolicitarConfiguracion_Baliza(SUBCOMANDO_LECTURA.ESTADO_EXTRAS, 2000, 2) = True Then
                 Call MsgBoxOni(mvarCadenaTraduccion(446), MsgBoxStyle.Information)
             End If
             ' Any selected port name containing "COM" shows the Bluetooth checkbox.
@@ -81,23 +81,23 @@ Partial Public Class frmMain
                 Select Case Tipo
                     Case COMANDO.LECTURA
                         Select Case SubTipo
-                            Case &H0S
+                            Case SUBCOMANDO_LECTURA.CONFIGURACION
                                 Return Rellenar_Controles_CONFIGURACION(TramaIn)
-                            Case &H1S
+                            Case SUBCOMANDO_LECTURA.ESTADO
                                 Call Rellenar_Controles_ESTADO(TramaIn)
-                            Case &H2S
+                            Case SUBCOMANDO_LECTURA.ESTADO_EXTRAS
                                 Call Rellenar_Controles_ESTADO_EXTRAS(TramaIn)
-                            Case &H4S
+                            Case SUBCOMANDO_LECTURA.ALARMAS
                                 Call Rellenar_Controles_ALARMAS(TramaIn)
-                            Case &H5S
+                            Case SUBCOMANDO_LECTURA.POSICION_GPS
                                 Call Rellenar_Controles_GPS(TramaIn)
-                            Case &H3S
+                            Case SUBCOMANDO_LECTURA.PARAM_TEST
                                 Call Rellenar_Controles_TEST(TramaIn)
-                            Case &H6S
+                            Case SUBCOMANDO_LECTURA.RITMOS_PERSONALES
                                 Call Completar_FicheroVirtual_Ritmos(TramaIn)
-                            Case &H7S
+                            Case SUBCOMANDO_LECTURA.RITMOS
                                 Call Completar_FicheroVirtual_Ritmos(TramaIn)
-                            Case &H8S
+                            Case SUBCOMANDO_LECTURA.VERSION_TABLA_RITMOS
                                 Call Completar_FicheroVirtual_Ritmos_versionTabla(TramaIn)
                         End Select
                     Case COMANDO.ESCRITURA
@@ -374,7 +374,7 @@ Partial Public Class frmMain
                 'Hay que probar Lectura, por si es un M218DC
                 Dim TramasLectura As List(Of Byte()) = New List(Of Byte())
 
-                Dim mTrama_Lectura As Byte() = MontarTrama_SolicitudGeneral(ModConstantes.COMANDO.LECTURA, 1, 0, 0)
+                Dim mTrama_Lectura As Byte() = MontarTrama_SolicitudGeneral(ModConstantes.COMANDO.LECTURA, ModConstantes.SUBCOMANDO_LECTURA.ESTADO, 0, 0)
                 TramasLectura.Add(ArrayCopy(mTrama_Lectura))
                 Dim RespuestaLectura As String = ""
                 Dim EstadoLecturaDC_TEST As Byte() = EnviarTrama_EsperarRespuesta(TramasLectura(0), RespuestaLectura, 2000, 2)
@@ -383,7 +383,7 @@ Partial Public Class frmMain
                 If InStr(RespuestaLectura, "DISPOSITIVO_") > 0 Then
                     TramasLectura.Clear()
                     'Petición datos
-                    mTrama_Lectura = MontarTrama_SolicitudGeneral(ModConstantes.COMANDO.LECTURA, 1, 0, 0)
+                    mTrama_Lectura = MontarTrama_SolicitudGeneral(ModConstantes.COMANDO.LECTURA, ModConstantes.SUBCOMANDO_LECTURA.ESTADO, 0, 0)
                     TramasLectura.Add(ArrayCopy(mTrama_Lectura))
                     EstadoLecturaDC_TEST = EnviarTrama_EsperarRespuesta(TramasLectura(0), RespuestaLectura, 2000, 2)
                 End If

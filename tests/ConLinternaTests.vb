@@ -73,7 +73,7 @@ Public Class ConLinternaTests
     <Fact>
     Public Sub Consola_MuestraLaTramaEnviadaYLaRecibida()
         Pulsar(f05Configuracion.btnShowConsola)
-        Dim trama = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, 2, 0, 0)
+        Dim trama = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, SUBCOMANDO_LECTURA.ESTADO_EXTRAS, 0, 0)
         Dim respuesta = EnviarTrama_EsperarRespuesta(trama, "")
         Dim lineas = elnevo.My.MyProject.Forms.frmConsola.rtbConsola.Lines
         elnevo.My.MyProject.Forms.frmConsola.Close()

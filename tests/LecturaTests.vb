@@ -6,7 +6,7 @@ Public Class LecturaTests
         Dim r As Byte() = CType(escritura.Clone(), Byte())
         r(0) = 35
         r(5) = COMANDO.LECTURA
-        r(6) = 0
+        r(6) = SUBCOMANDO_LECTURA.CONFIGURACION
         r(10) = 1
         CalcularCRC16(r, r.Length - 3, True)
         Return r
@@ -17,7 +17,7 @@ Public Class LecturaTests
     <Fact>
     Public Sub SolicitudGeneral_EsLaTramaDeSondeo()
         mvarCabeceraTramaRespuesta = "#MF9"
-        Assert.Equal(New Byte() {64, 77, 70, 57, 13, 0, 0, 0, 0, 0, 1, 22, 4}, MontarTrama_SolicitudGeneral(COMANDO.LECTURA, 0, 0, 1))
+        Assert.Equal(New Byte() {64, 77, 70, 57, 13, 0, 0, 0, 0, 0, 1, 22, 4}, MontarTrama_SolicitudGeneral(COMANDO.LECTURA, SUBCOMANDO_LECTURA.CONFIGURACION, 0, 1))
 
         Dim ritmos = MontarGrupoTramas_LecturaDispositivo(SUBCOMANDO_LECTURA.RITMOS_PERSONALES)
         Assert.Equal(6, ritmos.Count)
