@@ -1,7 +1,7 @@
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Public mvarResultadoLecturaRitmosPersonales As Integer = 2
+    Public mvarResultadoLecturaRitmosPersonales As Integer = RESULTADO_LECTURA.ERROR_NO_OK
 
     Sub New()
         Try

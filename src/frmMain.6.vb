@@ -429,13 +429,13 @@ Partial Public Class frmMain
 
                 ' After the rhythm read, any value other than 1 counts as failure. Presetting 2
                 ' makes failure the result unless the value becomes 1.
-                mvarResultadoLecturaRitmosPersonales = 2
+                mvarResultadoLecturaRitmosPersonales = RESULTADO_LECTURA.ERROR_NO_OK
                 f05Ritmos.mvarModificacionEnRitmosPersonales = False
 
                 Call f05Ritmos.Lectura_Ritmos_DesdeDispositivo(True)
 
                 Dim mMensajeRitmos As String
-                If (mvarResultadoLecturaRitmosPersonales = 1) Then
+                If (mvarResultadoLecturaRitmosPersonales = RESULTADO_LECTURA.OK) Then
                     mMensajeRitmos = mvarCadenaTraduccion(CTE_CADENA.MENSAJE_LECTURA_RITMOS_CORRECTA)
                 Else
                     mMensajeRitmos = mvarCadenaTraduccion(CTE_CADENA.MENSAJE_LECTURA_RITMOS_ERROR)
