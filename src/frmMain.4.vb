@@ -476,7 +476,7 @@ Partial Public Class frmMain
     Private Sub btnInformacion_Click(sender As Object, e As EventArgs) Handles btnInformacion.Click
 
         Try
-            mvarUltimoBotonPulsado = 0
+            mvarUltimoBotonPulsado = CTE_BOTON_INFORMACION
             ActivateButton(sender)
             OpenChildForm(Opciones_Controles.Informacion)
 
@@ -489,7 +489,7 @@ Partial Public Class frmMain
     Private Sub btnComunicaciones_Click(sender As Object, e As EventArgs) Handles btnComunicacion.Click
 
         Try
-            mvarUltimoBotonPulsado = 2
+            mvarUltimoBotonPulsado = CTE_BOTON_COMUNICACIONES
             ActivateButton(sender)
             OpenChildForm(Opciones_Controles.Comunicacion)
 
@@ -527,7 +527,7 @@ Partial Public Class frmMain
             ' Only a real click records the choice. VolverAlUltimo_FormularioSeleccionado passes
             ' Nothing for e, so replaying this panel does not overwrite mvarUltimoBotonPulsado.
             If Not IsNothing(e) Then
-                mvarUltimoBotonPulsado = 4
+                mvarUltimoBotonPulsado = CTE_BOTON_RITMOS
             End If
             ActivateButton(sender)
             OpenChildForm(Opciones_Controles.Ritmos)
@@ -542,7 +542,7 @@ Partial Public Class frmMain
     Private Sub btnConfiguracion_Click(sender As Object, e As EventArgs) Handles btnConfiguracion.Click
 
         Try
-            mvarUltimoBotonPulsado = 6
+            mvarUltimoBotonPulsado = CTE_BOTON_PRO
             ActivateButton(sender)
             OpenChildForm(Opciones_Controles.Configuracion)
 
@@ -555,7 +555,7 @@ Partial Public Class frmMain
     Private Sub btnTelemandos_Click(sender As Object, e As EventArgs) Handles btnTelemandos.Click
 
         Try
-            mvarUltimoBotonPulsado = 5
+            mvarUltimoBotonPulsado = CTE_BOTON_TELEMANDOS
             ActivateButton(sender)
             OpenChildForm(Opciones_Controles.Telemandos)
 
@@ -569,7 +569,7 @@ Partial Public Class frmMain
     Private Sub btnFotocelula_Click(sender As Object, e As EventArgs) Handles btnFotocelula.Click
 
         Try
-            mvarUltimoBotonPulsado = 1
+            mvarUltimoBotonPulsado = CTE_BOTON_FOTOCELULA
             ActivateButton(sender)
             OpenChildForm(Opciones_Controles.Fotocelula)
 
@@ -581,7 +581,7 @@ Partial Public Class frmMain
     Private Sub btnGPS_Click(sender As Object, e As EventArgs) Handles btnGPS.Click
 
         Try
-            mvarUltimoBotonPulsado = 3
+            mvarUltimoBotonPulsado = CTE_BOTON_GPS
             ActivateButton(sender)
             OpenChildForm(Opciones_Controles.GPS)
 
@@ -612,19 +612,19 @@ Partial Public Class frmMain
 
         Try
             Select Case mvarUltimoBotonPulsado
-                Case 0
+                Case CTE_BOTON_INFORMACION
                     btnInformacion_Click(btnInformacion, Nothing)
-                Case 1
+                Case CTE_BOTON_FOTOCELULA
                     btnFotocelula_Click(btnFotocelula, Nothing)
-                Case 2
+                Case CTE_BOTON_COMUNICACIONES
                     btnComunicaciones_Click(btnComunicacion, Nothing)
-                Case 3
+                Case CTE_BOTON_GPS
                     btnGPS_Click(btnGPS, Nothing)
-                Case 6
+                Case CTE_BOTON_PRO
                     btnConfiguracion_Click(btnConfiguracion, Nothing)
-                Case 5
+                Case CTE_BOTON_TELEMANDOS
                     btnTelemandos_Click(btnTelemandos, Nothing)
-                Case 4
+                Case CTE_BOTON_RITMOS
                     btnRitmos_Click(btnRitmos, Nothing)
 
             End Select
