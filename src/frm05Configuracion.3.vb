@@ -192,19 +192,19 @@ Partial Public Class frm05Configuracion
     Public Function Actualizar_ImagenColor(ByRef PicBoxIn As PictureBox, ByRef LabelIn As Control, Index As Integer) As Object
         Try
             Select Case Index
-                Case 0
+                Case COLOR_DESTELLADOR.BLANCO
                     PicBoxIn.Image = My.Resources.icoLuzBlanca.GetThumbnailImage(40, 40, Nothing, IntPtr.Zero)
                     LabelIn.Text = mvarCadenaTraduccion(Registro.f07_Blanca)
-                Case 1
+                Case COLOR_DESTELLADOR.VERDE
                     PicBoxIn.Image = My.Resources.icoLuzVerde.GetThumbnailImage(40, 40, Nothing, IntPtr.Zero)
                     LabelIn.Text = mvarCadenaTraduccion(Registro.f07_Verde)
-                Case 2
+                Case COLOR_DESTELLADOR.ROJO
                     PicBoxIn.Image = My.Resources.icoLuzRoja.GetThumbnailImage(40, 40, Nothing, IntPtr.Zero)
                     LabelIn.Text = mvarCadenaTraduccion(Registro.f07_Roja)
-                Case 3
+                Case COLOR_DESTELLADOR.AMBAR
                     PicBoxIn.Image = My.Resources.icoLuzAmbar.GetThumbnailImage(40, 40, Nothing, IntPtr.Zero)
                     LabelIn.Text = mvarCadenaTraduccion(Registro.f07_Amarilla)
-                Case 4
+                Case COLOR_DESTELLADOR.AZUL
                     PicBoxIn.Image = My.Resources.icoLuzAzul.GetThumbnailImage(40, 40, Nothing, IntPtr.Zero)
                     LabelIn.Text = mvarCadenaTraduccion(Registro.f07_Azul)
             End Select
@@ -230,10 +230,10 @@ Partial Public Class frm05Configuracion
             ' required by the check above.
             If mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
                 Select Case cmbConfProColor.SelectedIndex
-                    Case 0, 4 : f05Informacion.picImagenBaliza.Image = My.Resources.MF08_XS_BLANCO
-                    Case 1 : f05Informacion.picImagenBaliza.Image = My.Resources.MF08_XS_VERDE
-                    Case 2 : f05Informacion.picImagenBaliza.Image = My.Resources.MF08_XS_ROJO
-                    Case 3 : f05Informacion.picImagenBaliza.Image = My.Resources.MF08_XS_AMARILLO
+                    Case COLOR_DESTELLADOR.BLANCO, COLOR_DESTELLADOR.AZUL : f05Informacion.picImagenBaliza.Image = My.Resources.MF08_XS_BLANCO
+                    Case COLOR_DESTELLADOR.VERDE : f05Informacion.picImagenBaliza.Image = My.Resources.MF08_XS_VERDE
+                    Case COLOR_DESTELLADOR.ROJO : f05Informacion.picImagenBaliza.Image = My.Resources.MF08_XS_ROJO
+                    Case COLOR_DESTELLADOR.AMBAR : f05Informacion.picImagenBaliza.Image = My.Resources.MF08_XS_AMARILLO
                 End Select
                 f05Informacion.lblInfoModelo.Text = "MCL360XS"
                 Exit Sub

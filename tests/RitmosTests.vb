@@ -10,7 +10,7 @@ Public Class RitmosTests
         VentanaPrincipal()
         With f05Configuracion
             .cmbConfProPanelesSolares.SelectedIndex = 0
-            .cmbConfProColor.SelectedIndex = 0
+            .cmbConfProColor.SelectedIndex = COLOR_DESTELLADOR.BLANCO
             .cmbConfProDivergencia.SelectedIndex = 0
             .nudConfProFpwm.Value = 1
         End With
