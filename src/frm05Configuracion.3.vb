@@ -171,7 +171,7 @@ Partial Public Class frm05Configuracion
             f05Informacion.txtInfoRefModSolar.Text = cmbConfProPanelesSolares.SelectedItem
 
             ' For MF07C with panel index 3, no battery capacity is shown, only "-".
-            If mvarTipoBaliza = TiposBaliza.MF07C AndAlso cmbConfProPanelesSolares.SelectedIndex = 3 Then
+            If mvarTipoBaliza = TiposBaliza.MF07C AndAlso cmbConfProPanelesSolares.SelectedIndex = TAM_PANELES_MF07.MBL120 Then
                 f05Ritmos.txtPowerBateriaAh.Text = "-"
                 f05Informacion.txtInfoBateriaAh.Text = "-"
             Else
@@ -240,19 +240,19 @@ Partial Public Class frm05Configuracion
             End If
 
             ' En el caso de ser la Baliza efectivamente MF07 XL o XL+
-            If cmbConfProPanelesSolares.SelectedIndex = 0 Then
+            If cmbConfProPanelesSolares.SelectedIndex = TAM_PANELES_MF07.MCL100 Then
                 Select Case cmbConfProDivergencia.SelectedIndex
                     Case 2
                         f05Informacion.picImagenBaliza.Image = My.Resources.MCL100_15
                         f05Informacion.lblInfoModelo.Text = "MCL100"
                 End Select
-            ElseIf cmbConfProPanelesSolares.SelectedIndex = 1 Then
+            ElseIf cmbConfProPanelesSolares.SelectedIndex = TAM_PANELES_MF07.MCL120 Then
                 Select Case cmbConfProDivergencia.SelectedIndex
                     Case 1
                         f05Informacion.picImagenBaliza.Image = My.Resources.MCL120_12
                         f05Informacion.lblInfoModelo.Text = "MCL120"
                 End Select
-            ElseIf cmbConfProPanelesSolares.SelectedIndex = 2 Then
+            ElseIf cmbConfProPanelesSolares.SelectedIndex = TAM_PANELES_MF07.MCL180 Then
                 Select Case cmbConfProDivergencia.SelectedIndex
                     Case 0
                         f05Informacion.picImagenBaliza.Image = My.Resources.MCL180_5
@@ -261,7 +261,7 @@ Partial Public Class frm05Configuracion
                         f05Informacion.picImagenBaliza.Image = My.Resources.MCL180_12
                         f05Informacion.lblInfoModelo.Text = "MCL180"
                 End Select
-            ElseIf cmbConfProPanelesSolares.SelectedIndex = 3 Then
+            ElseIf cmbConfProPanelesSolares.SelectedIndex = TAM_PANELES_MF07.MBL120 Then
                 Select Case cmbConfProDivergencia.SelectedIndex
                     Case 0
                         f05Informacion.picImagenBaliza.Image = My.Resources.MBL120_5
@@ -294,7 +294,7 @@ Partial Public Class frm05Configuracion
                 ' Beacon types 3 and 5 always use panel index 0, and the combo is locked before
                 ' the values are recalculated.
                 If mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
-                    f05Configuracion.cmbConfProPanelesSolares.SelectedIndex = 0
+                    f05Configuracion.cmbConfProPanelesSolares.SelectedIndex = TAM_PANELES_MF08.MCL360XS
                     f05Configuracion.cmbConfProPanelesSolares.Enabled = False
                 End If
 

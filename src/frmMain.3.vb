@@ -434,7 +434,7 @@ Partial Public Class frmMain
             ' Models 3 and 5 start with the first solar panel option selected.
             If mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
                 '10/05/2026 - Ponemos por defecto el tab BASE.
-                f05Configuracion.cmbConfProPanelesSolares.SelectedIndex = 0
+                f05Configuracion.cmbConfProPanelesSolares.SelectedIndex = TAM_PANELES_MF08.MCL360XS
             End If
 
         Catch ex As Exception

@@ -417,7 +417,7 @@ Partial Public Class frmMain
                 If (mvarTipoBaliza = TIPO_BALIZA.PRODUCCION_BLUETOOTH Or mvarTipoBaliza = TIPO_BALIZA.PRODUCCION_CABLE) Then
                     ' Production models always get index 0 in the solar panel combo, locked
                     ' against change.
-                    f05Configuracion.cmbConfProPanelesSolares.SelectedIndex = 0
+                    f05Configuracion.cmbConfProPanelesSolares.SelectedIndex = TAM_PANELES_MF08.MCL360XS
                     f05Configuracion.cmbConfProPanelesSolares.Enabled = False
                 End If
 

@@ -7,7 +7,7 @@ Public Class ConfiguracionProTests
     Public Sub ColorYDivergencia_DanIoMaximaDeLaTabla_YLaTramaProLaLleva()
         VentanaPrincipal()
         With f05Configuracion
-            .cmbConfProPanelesSolares.SelectedIndex = 0
+            .cmbConfProPanelesSolares.SelectedIndex = TAM_PANELES_MF08.MCL360XS
             .cmbConfProColor.SelectedIndex = COLOR_DESTELLADOR.BLANCO
             .cmbConfProDivergencia.SelectedIndex = 0
             Assert.Equal("130", .lblIoMaxima.Text)
@@ -48,7 +48,7 @@ Public Class ConfiguracionProTests
         mvarCabeceraTramaRespuesta = "#MF9"
         Try
             With f05Configuracion
-                .cmbConfProPanelesSolares.SelectedIndex = 0
+                .cmbConfProPanelesSolares.SelectedIndex = TAM_PANELES_MF08.MCL360XS
                 .cmbConfProColor.SelectedIndex = COLOR_DESTELLADOR.VERDE
                 .cmbConfProDivergencia.SelectedItem = "5"
                 .nudProAlarmaBateriaOFF.Value = 11.5D

@@ -9,7 +9,7 @@ Public Class RitmosTests
         Dim respuestas = Responder(mensajes)
         VentanaPrincipal()
         With f05Configuracion
-            .cmbConfProPanelesSolares.SelectedIndex = 0
+            .cmbConfProPanelesSolares.SelectedIndex = TAM_PANELES_MF08.MCL360XS
             .cmbConfProColor.SelectedIndex = COLOR_DESTELLADOR.BLANCO
             .cmbConfProDivergencia.SelectedIndex = 0
             .nudConfProFpwm.Value = 1
