@@ -547,7 +547,7 @@ Partial Module ModControles
             If mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
                 ReDim Preserve bytOrden(1)
                 iPosArray += 1
-                bytOrden(iPosArray) = IIf(f05Configuracion.chkRotarDisplay.Checked, 1, 0)
+                bytOrden(iPosArray) = IIf(f05Configuracion.chkRotarDisplay.Checked, SI, NO)
             End If
             Revision_Size_Trama(bytOrden, iPosArray, 123)
 
@@ -557,7 +557,7 @@ Partial Module ModControles
             ' Only beacon type 5 gets the extra Bluetooth frame.
             If mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
                 ReDim bytOrden(0)
-                bytOrden(0) = IIf(f05Configuracion.chkProBluetoothActivo.Checked, 1, 0)
+                bytOrden(0) = IIf(f05Configuracion.chkProBluetoothActivo.Checked, SI, NO)
                 Revision_Size_Trama(bytOrden, 0, 124)
 
                 bytIn = MontarTrama_EscrituraDispositivo_General(COMANDO.ESCRITURA, SUBCOMANDO_ESCRITURA.CONFIGURACION_PRO, bytOrden, 165)

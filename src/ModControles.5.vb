@@ -97,7 +97,7 @@ Partial Module ModControles
             buffer(cont) = f05Fotocelula.nudFotoRetardoFotocelula.Value
 
             cont = cont + 1
-            buffer(cont) = IIf(f05Fotocelula.chkFotoHibernacion.Checked, 1, 0)
+            buffer(cont) = IIf(f05Fotocelula.chkFotoHibernacion.Checked, SI, NO)
 
             cont = cont + 1
             buffer(cont) = f05Fotocelula.dtpFotoHibernacion_FechaIni.Value.Value.Month
@@ -112,13 +112,13 @@ Partial Module ModControles
             buffer(cont) = f05Fotocelula.dtpFotoHibernacion_FechaFin.Value.Value.Day
 
             cont = cont + 1
-            buffer(cont) = IIf(f05Fotocelula.chkFotoRelojAstronomico.Checked, 1, 0)
+            buffer(cont) = IIf(f05Fotocelula.chkFotoRelojAstronomico.Checked, SI, NO)
 
             cont = cont + 1
             buffer(cont) = f05Fotocelula.nudFotoOffsetSeguridad.Value
 
             cont = cont + 1
-            buffer(cont) = IIf(f05Comunicacion.chkComBluetoothActivo.Checked, 1, 0)
+            buffer(cont) = IIf(f05Comunicacion.chkComBluetoothActivo.Checked, SI, NO)
 
             ' The same password text is sent here as a 16-bit number, high byte first; 1234 gives
             ' 4 and 210. A non-numeric or too large value sends 255, 255.
@@ -145,7 +145,7 @@ Partial Module ModControles
             buffer(cont) = CDbl(f05Comunicacion.txtComIrdaPass.Text) Mod 256
 
             cont = cont + 1
-            buffer(cont) = IIf(f05GPS.chkGpsActivarSincro.Checked, 1, 0)
+            buffer(cont) = IIf(f05GPS.chkGpsActivarSincro.Checked, SI, NO)
 
             cont = cont + 1
             ' Sent in tenths: 1.5 becomes 15, so values up to 25.5 fit.
@@ -206,10 +206,10 @@ Partial Module ModControles
             buffer(cont) = f05Ritmos.nudPowerAlBat_Atenuacion.Value
 
             cont = cont + 1
-            buffer(cont) = IIf(f05Ritmos.chkPowerAlBat_BT.Checked, 1, 0)
+            buffer(cont) = IIf(f05Ritmos.chkPowerAlBat_BT.Checked, SI, NO)
 
             cont = cont + 1
-            buffer(cont) = IIf(f05Ritmos.chkPowerAlBat_GPS.Checked, 1, 0)
+            buffer(cont) = IIf(f05Ritmos.chkPowerAlBat_GPS.Checked, SI, NO)
 
 
             ' The name is cut or zero-padded to exactly 15 bytes, filling positions 34 to 48.

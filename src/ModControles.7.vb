@@ -137,17 +137,17 @@ Partial Module ModControles
                 Rellenar_Control(f05Fotocelula.nudFotoUmbralNoche, d(0))
                 Rellenar_Control(f05Fotocelula.nudFotoUmbralDia, d(1))
                 Rellenar_Control(f05Fotocelula.nudFotoRetardoFotocelula, d(2))
-                Rellenar_Control(f05Fotocelula.chkFotoHibernacion, d(3) = 1)
+                Rellenar_Control(f05Fotocelula.chkFotoHibernacion, d(3) = SI)
                 Rellenar_Fecha(f05Fotocelula.dtpFotoHibernacion_FechaIni, d(4), d(5))
                 Rellenar_Fecha(f05Fotocelula.dtpFotoHibernacion_FechaFin, d(6), d(7))
-                Rellenar_Control(f05Fotocelula.chkFotoRelojAstronomico, d(8) = 1)
+                Rellenar_Control(f05Fotocelula.chkFotoRelojAstronomico, d(8) = SI)
                 Rellenar_Control(f05Fotocelula.nudFotoOffsetSeguridad, d(9))
-                Rellenar_Control(f05Comunicacion.chkComBluetoothActivo, d(10) = 1)
+                Rellenar_Control(f05Comunicacion.chkComBluetoothActivo, d(10) = SI)
                 ' 255, 255 stands for a password that is not a number; the Bluetooth block holds
                 ' its text.
                 If Not (d(11) = 255 And d(12) = 255) Then Rellenar_Control(f05Comunicacion.txtComBluetoothPass, HL(11))
                 Rellenar_Control(f05Comunicacion.txtComIrdaPass, HL(13))
-                Rellenar_Control(f05GPS.chkGpsActivarSincro, d(15) = 1)
+                Rellenar_Control(f05GPS.chkGpsActivarSincro, d(15) = SI)
                 Rellenar_Control(f05GPS.nudGpsOffsetSincronismo, d(16) / 10)
                 ' The zone is the list entry whose hour (+12) and minutes were sent.
                 Dim Zonas = f05GPS.cmbGpsZonasHorarias.DataSource
@@ -165,8 +165,8 @@ Partial Module ModControles
                 Rellenar_Control(f05Ritmos.nudRitmoHorasPico, d(28) / 10)
                 Rellenar_Control(f05Ritmos.nudRitmosLatitud, d(29))
                 Rellenar_Control(f05Ritmos.nudPowerAlBat_Atenuacion, d(31))
-                Rellenar_Control(f05Ritmos.chkPowerAlBat_BT, d(32) = 1)
-                Rellenar_Control(f05Ritmos.chkPowerAlBat_GPS, d(33) = 1)
+                Rellenar_Control(f05Ritmos.chkPowerAlBat_BT, d(32) = SI)
+                Rellenar_Control(f05Ritmos.chkPowerAlBat_GPS, d(33) = SI)
                 Rellenar_Control(f05Informacion.txtInfoNombre, BytesToString(d, 34, 15))
 
             ElseIf Direccion = 145 Then
@@ -188,11 +188,11 @@ Partial Module ModControles
             ElseIf Direccion = 156 Then
                 If d.Length < IIf(mvarTipoBaliza = CTE_TIPO_BALIZA_MF09, 2, 1) Then Return False
                 Rellenar_Control(f05Configuracion.lblIoMinPorcentaje, d(0))
-                If mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then Rellenar_Control(f05Configuracion.chkRotarDisplay, d(1) = 1)
+                If mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then Rellenar_Control(f05Configuracion.chkRotarDisplay, d(1) = SI)
 
             ElseIf Direccion = DIRECCION_MEMORIA_MF09_PRO_BT And mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
                 If d.Length < 1 Then Return False
-                Rellenar_Control(f05Configuracion.chkProBluetoothActivo, d(0) = 1)
+                Rellenar_Control(f05Configuracion.chkProBluetoothActivo, d(0) = SI)
 
             ElseIf Direccion = DireccionBluetooth() Then
                 If d.Length < 7 Then Return False
