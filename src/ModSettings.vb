@@ -23,7 +23,7 @@ Module ModSettings
             MySettings.ConexionGPRS_Puerto = ""
             MySettings.ActualizacionAuto = True
             MySettings.frmSeleccion_Modelo = ""
-            MySettings.TipoComunicacion = 0
+            MySettings.TipoComunicacion = CTE_TIPO_COM_COM
             MySettings.NombreBalizaBT = ""
             MySettings.MacBalizaBT = ""
             MySettings.ConexionMQTT_IP = ""

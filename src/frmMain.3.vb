@@ -446,7 +446,7 @@ Partial Public Class frmMain
 
         Try
 
-            If mvarTipoComunicacion = 1 Then
+            If mvarTipoComunicacion = CTE_TIPO_COM_BT Then
                 chkMainBluetooth.Checked = True
 
                 '10/11/2023: Para que aparezca bien todo el UPDATE de BT
