@@ -250,22 +250,22 @@ Partial Public Class frmMain
         If btnBTConectarMain.Tag = "START" Then
             Call ActualizarColumnasGridBluetooth()
             If dgvDispBT.Rows.Count = 0 Then
-                Call ConexionBluetooth(1, False)
+                Call ConexionBluetooth(CONEXION.BUSCAR, False)
             Else
                 pnlGridBluetooth.BringToFront()
                 pnlGridBluetooth.Visible = True
             End If
         Else
-            Call ConexionBluetooth(3, False)
+            Call ConexionBluetooth(CONEXION.DESCONECTAR, False)
         End If
     End Sub
 
 #Region "Panel BlueTooth"
     Private Sub BtnConectarBT_Click(sender As Object, e As EventArgs) Handles btnBTConectar.Click
-        Call ConexionBluetooth(2, False)
+        Call ConexionBluetooth(CONEXION.CONECTAR, False)
     End Sub
     Private Sub BtnRefrescarBT_Click(sender As Object, e As EventArgs) Handles btnBTRefrescar.Click
-        Call ConexionBluetooth(1, False)
+        Call ConexionBluetooth(CONEXION.BUSCAR, False)
     End Sub
     Private Sub BtnCancelarBT_Click(sender As Object, e As EventArgs) Handles btnBTCancelar.Click
         Try
