@@ -510,7 +510,7 @@ Partial Module ModControles
 
             Revision_Size_Trama(bytOrden, iPosArray, 1)
 
-            Dim bytIn As Byte() = MontarTrama_EscrituraDispositivo_General(COMANDO.ESCRITURA, SUBCOMANDO_ESCRITURA.CONFIGURACION_PRO, bytOrden, 0)
+            Dim bytIn As Byte() = MontarTrama_EscrituraDispositivo_General(COMANDO.ESCRITURA, SUBCOMANDO_ESCRITURA.CONFIGURACION_PRO, bytOrden, DIRECCION_MF05_MEMORIA_PRO_PANELES)
             _lstOrdenes.Add(ArrayCopy(bytIn))
 
             'Offset Lectura Luxes
@@ -533,7 +533,7 @@ Partial Module ModControles
             bytOrden(iPosArray) = ((f05Configuracion.nudConfProFpwm.Value * 100) Mod 256)
             Revision_Size_Trama(bytOrden, iPosArray, 2)
 
-            bytIn = MontarTrama_EscrituraDispositivo_General(COMANDO.ESCRITURA, SUBCOMANDO_ESCRITURA.CONFIGURACION_PRO, bytOrden, 145)
+            bytIn = MontarTrama_EscrituraDispositivo_General(COMANDO.ESCRITURA, SUBCOMANDO_ESCRITURA.CONFIGURACION_PRO, bytOrden, DIRECCION_MF05_MEMORIA_PRO_OFFSET_LUXES)
             _lstOrdenes.Add(ArrayCopy(bytIn))
 
             'Ioff % 
@@ -551,7 +551,7 @@ Partial Module ModControles
             End If
             Revision_Size_Trama(bytOrden, iPosArray, 123)
 
-            bytIn = MontarTrama_EscrituraDispositivo_General(COMANDO.ESCRITURA, SUBCOMANDO_ESCRITURA.CONFIGURACION_PRO, bytOrden, 156)
+            bytIn = MontarTrama_EscrituraDispositivo_General(COMANDO.ESCRITURA, SUBCOMANDO_ESCRITURA.CONFIGURACION_PRO, bytOrden, DIRECCION_MF05_MEMORIA_PRO_PWM_MINIMO)
             _lstOrdenes.Add(ArrayCopy(bytIn))
 
             ' Only beacon type 5 gets the extra Bluetooth frame.
@@ -560,7 +560,7 @@ Partial Module ModControles
                 bytOrden(0) = IIf(f05Configuracion.chkProBluetoothActivo.Checked, SI, NO)
                 Revision_Size_Trama(bytOrden, 0, 124)
 
-                bytIn = MontarTrama_EscrituraDispositivo_General(COMANDO.ESCRITURA, SUBCOMANDO_ESCRITURA.CONFIGURACION_PRO, bytOrden, 165)
+                bytIn = MontarTrama_EscrituraDispositivo_General(COMANDO.ESCRITURA, SUBCOMANDO_ESCRITURA.CONFIGURACION_PRO, bytOrden, DIRECCION_MEMORIA_MF09_PRO_BT)
                 _lstOrdenes.Add(ArrayCopy(bytIn))
             End If
             Return _lstOrdenes

@@ -48,11 +48,11 @@ Partial Module ModControles
 
                 Revision_Size_Trama(datosAux, ultimoItem, 156)
                 If mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 Then
-                    datosAux = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=SUBCOMANDO_ESCRITURA.CONFIGURACION_NO_BASICA, datosIn:=datosAux, PosIni:=151)
+                    datosAux = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=SUBCOMANDO_ESCRITURA.CONFIGURACION_NO_BASICA, datosIn:=datosAux, PosIni:=DIRECCION_MEMORIA_BLUETOOTH_POWER_MF07)
                 ElseIf mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Then
-                    datosAux = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=SUBCOMANDO_ESCRITURA.CONFIGURACION_NO_BASICA, datosIn:=datosAux, PosIni:=157)
+                    datosAux = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=SUBCOMANDO_ESCRITURA.CONFIGURACION_NO_BASICA, datosIn:=datosAux, PosIni:=DIRECCION_MEMORIA_BLUETOOTH_POWER_MF08)
                 ElseIf mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
-                    datosAux = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=SUBCOMANDO_ESCRITURA.CONFIGURACION_NO_BASICA, datosIn:=datosAux, PosIni:=158)
+                    datosAux = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=SUBCOMANDO_ESCRITURA.CONFIGURACION_NO_BASICA, datosIn:=datosAux, PosIni:=DIRECCION_MEMORIA_BLUETOOTH_POWER_MF09)
                 End If
                 LT.Add(ArrayCopy(datosAux))
             End If
@@ -79,7 +79,7 @@ Partial Module ModControles
                 ReDim Preserve datosAlarmas(2)
             End If
             TramaaGuardar = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=SUBCOMANDO_ESCRITURA.CONFIGURACION_NO_BASICA, datosIn:=datosAlarmas,
-                         PosIni:=148)
+                         PosIni:=DIRECCION_MF05_MEMORIA_RITMOS_LATITUD_NS)
             LT.Add(ArrayCopy(TramaaGuardar))
 
             Dim cont As Integer
@@ -226,7 +226,7 @@ Partial Module ModControles
 
             Revision_Size_Trama(buffer, cont, 3)
             TramaaGuardar = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=SUBCOMANDO_ESCRITURA.CONFIGURACION_BASICA, datosIn:=buffer,
-                         PosIni:=96)
+                         PosIni:=DIRECCION_MF05_MEMORIA_FOTOCELULA_UMBRAL_NOCHE)
             LT.Add(ArrayCopy(TramaaGuardar))
 
 
@@ -241,13 +241,13 @@ Partial Module ModControles
             buffer(cont) = Now.Year - 2000
             If mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 Then
                 buffer = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=SUBCOMANDO_ESCRITURA.CONFIGURACION_NO_BASICA, datosIn:=buffer,
-                                                              PosIni:=158)
+                                                              PosIni:=DIRECCION_MEMORIA_MF07_FECHA_ULTIMA_CONF)
             ElseIf mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Then
                 buffer = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=SUBCOMANDO_ESCRITURA.CONFIGURACION_NO_BASICA, datosIn:=buffer,
-                                                              PosIni:=164)
+                                                              PosIni:=DIRECCION_MEMORIA_MF08_FECHA_ULTIMA_CONF)
             ElseIf mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
                 buffer = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=SUBCOMANDO_ESCRITURA.CONFIGURACION_NO_BASICA, datosIn:=buffer,
-                                                              PosIni:=166)
+                                                              PosIni:=DIRECCION_MEMORIA_MF09_FECHA_ULTIMA_CONF)
             End If
             If mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then LT.Add(ArrayCopy(buffer))
 

@@ -33,8 +33,8 @@ Partial Module ModControles
             Dim LT As New List(Of Byte())
             If SubComando = SUBCOMANDO_LECTURA.LECTURA_MODO_PRODUCCION Then
                 ' Address and size pairs, in the order the blocks are filled.
-                Dim Bloques As New List(Of Integer) From {0, 91, 96, 49, 145, 3,
-                    148, IIf(mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF09, 8, 3), 156, IIf(mvarTipoBaliza = CTE_TIPO_BALIZA_MF09, 2, 1)}
+                Dim Bloques As New List(Of Integer) From {DIRECCION_MF05_MEMORIA_PRO_PANELES, 91, DIRECCION_MF05_MEMORIA_FOTOCELULA_UMBRAL_NOCHE, 49, DIRECCION_MF05_MEMORIA_PRO_OFFSET_LUXES, 3,
+                    DIRECCION_MF05_MEMORIA_RITMOS_LATITUD_NS, IIf(mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF09, 8, 3), DIRECCION_MF05_MEMORIA_PRO_PWM_MINIMO, IIf(mvarTipoBaliza = CTE_TIPO_BALIZA_MF09, 2, 1)}
                 If mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then Bloques.AddRange({DIRECCION_MEMORIA_MF09_PRO_BT, 1})
                 ' The Bluetooth block is read under the same firmware condition it is written with,
                 ' after the basic block so that its password text is the one that stays.
@@ -96,7 +96,7 @@ Partial Module ModControles
             ' 16-bit values are high byte first.
             Dim HL = Function(i As Integer) d(i) * 256 + d(i + 1)
 
-            If Direccion = 0 Then
+            If Direccion = DIRECCION_MF05_MEMORIA_PRO_PANELES Then
                 If d.Length < 91 Then Return False
                 With f05Configuracion
                     Rellenar_Control(.cmbConfProPanelesSolares, d(0))
@@ -132,7 +132,7 @@ Partial Module ModControles
                     Rellenar_Control(.nudProFenvejecimiento, BytesToFloat(d, 87, 4))
                 End With
 
-            ElseIf Direccion = 96 Then
+            ElseIf Direccion = DIRECCION_MF05_MEMORIA_FOTOCELULA_UMBRAL_NOCHE Then
                 If d.Length < 49 Then Return False
                 Rellenar_Control(f05Fotocelula.nudFotoUmbralNoche, d(0))
                 Rellenar_Control(f05Fotocelula.nudFotoUmbralDia, d(1))
@@ -169,13 +169,13 @@ Partial Module ModControles
                 Rellenar_Control(f05Ritmos.chkPowerAlBat_GPS, d(33) = SI)
                 Rellenar_Control(f05Informacion.txtInfoNombre, BytesToString(d, 34, 15))
 
-            ElseIf Direccion = 145 Then
+            ElseIf Direccion = DIRECCION_MF05_MEMORIA_PRO_OFFSET_LUXES Then
                 If d.Length < 3 Then Return False
                 ' Bit 7 is the sign of the lux offset; FPWM is sent in hundredths.
                 Rellenar_Control(f05Configuracion.nudProOffsetLuxes, IIf(d(0) >= 128, 128 - d(0), d(0)))
                 Rellenar_Control(f05Configuracion.nudConfProFpwm, HL(1) / 100)
 
-            ElseIf Direccion = 148 Then
+            ElseIf Direccion = DIRECCION_MF05_MEMORIA_RITMOS_LATITUD_NS Then
                 If d.Length < IIf(mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF09, 8, 3) Then Return False
                 Rellenar_Control(f05Ritmos.cmbLatitud, d(0))
                 Rellenar_Control(f05Fotocelula.cmbFotoModoFuncionamiento, d(1))
@@ -185,7 +185,7 @@ Partial Module ModControles
                     Rellenar_Control(f05Ritmos.nudPowerAlTemp_Atenuacion, d(7))
                 End If
 
-            ElseIf Direccion = 156 Then
+            ElseIf Direccion = DIRECCION_MF05_MEMORIA_PRO_PWM_MINIMO Then
                 If d.Length < IIf(mvarTipoBaliza = CTE_TIPO_BALIZA_MF09, 2, 1) Then Return False
                 Rellenar_Control(f05Configuracion.lblIoMinPorcentaje, d(0))
                 If mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then Rellenar_Control(f05Configuracion.chkRotarDisplay, d(1) = SI)

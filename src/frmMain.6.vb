@@ -106,7 +106,7 @@ Partial Public Class frmMain
                         'Trama respuesta Here I Am
 
                         'Solicitar la lectura del tipo de alimentacion
-                        mTramaLecturaAlimentacion = EnviarTrama_EsperarRespuesta(MontarTrama_SolicitudGeneral(COMANDO.LECTURA, SUBCOMANDO_LECTURA.CONFIGURACION, 5, 1), TramaRespuesta, 1000, 2)
+                        mTramaLecturaAlimentacion = EnviarTrama_EsperarRespuesta(MontarTrama_SolicitudGeneral(COMANDO.LECTURA, SUBCOMANDO_LECTURA.CONFIGURACION, DIRECCION_MF05_MEMORIA_PRO_TIPO, 1), TramaRespuesta, 1000, 2)
                         DesconectarCom()
 
                         If ProcesadoComun_RespuestaValorada(TramaRespuesta) Then

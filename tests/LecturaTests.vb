@@ -113,7 +113,7 @@ Public Class LecturaTests
                             Return RespuestaDeLectura(MontarTrama_EscrituraDispositivo_General(COMANDO.ESCRITURA, SUBCOMANDO_ESCRITURA.CONFIGURACION_BASICA, datos, direccion))
                         End Function
         Assert.False(Rellenar_Controles_CONFIGURACION(Respuesta(300, {1, 2, 3})))
-        Assert.False(Rellenar_Controles_CONFIGURACION(Respuesta(96, {1, 2, 3})))
+        Assert.False(Rellenar_Controles_CONFIGURACION(Respuesta(DIRECCION_MF05_MEMORIA_FOTOCELULA_UMBRAL_NOCHE, {1, 2, 3})))
 
         mvarLecturaIncidencias = {}
         Assert.True(Rellenar_Controles_CONFIGURACION(Respuesta(20097, {1, 44, 12})))
