@@ -284,7 +284,7 @@ Partial Module ModControles
             buffer(0) = VersionMapa
             Revision_Size_Trama(TramaIn:=buffer, ultimaPos:=0, Referencia:=4)
             buffer = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=SUBCOMANDO_ESCRITURA.VERSION_TABLA_RITMOS, datosIn:=buffer,
-                         PosIni:=18944)
+                         PosIni:=DIRECCION_MEMORIA_RITMOS_VERSION)
             LT.Add(ArrayCopy(buffer))
             Return LT
         Catch ex As Exception
@@ -324,13 +324,13 @@ Partial Module ModControles
             Revision_Size_Trama(buffer, 69, 5)
 
             buffer = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=SUBCOMANDO_ESCRITURA.CONFIGURACION_NO_BASICA, datosIn:=buffer,
-                                                              PosIni:=20000)
+                                                              PosIni:=DIRECCION_MEMORIA_MF09_LOG)
             LT.Add(ArrayCopy(buffer))
 
             ' Second frame: three zero bytes written at address 20097.
             ReDim buffer(2)
             buffer = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=SUBCOMANDO_ESCRITURA.CONFIGURACION_NO_BASICA, datosIn:=buffer,
-                                                          PosIni:=20097)
+                                                          PosIni:=DIRECCION_MEMORIA_MF09_INCIDENCIAS_TOTALES)
             LT.Add(ArrayCopy(buffer))
             Return LT
         Catch ex As Exception
@@ -401,7 +401,7 @@ Partial Module ModControles
             Dim PosIni As Integer
             ' Each rhythm has a fixed 72-byte slot from address 512. For example, coordX 1 is
             ' written at 512 and coordX 3 at 656.
-            PosIni = 512 + ((coordX) - 1) * 72
+            PosIni = DIRECCION_MEMORIA_RITMOS + ((coordX) - 1) * 72
 
             Dim posi As Integer = -1
             posi = posi + 1

@@ -51,7 +51,7 @@ Partial Public Class frm05Configuracion
             frmMain.progBarMain.Visible = True
 
             'Preguntamos el numero de Incidencias presentes en la baliza Y leemos los primeros bytes del Log
-            ByteaEnviar = EnviarTrama_EsperarRespuesta(MontarTrama_SolicitudGeneral(COMANDO.LECTURA, SUBCOMANDO_LECTURA.CONFIGURACION, 20097, 3), RespuestaPuerto, 5000, 2)
+            ByteaEnviar = EnviarTrama_EsperarRespuesta(MontarTrama_SolicitudGeneral(COMANDO.LECTURA, SUBCOMANDO_LECTURA.CONFIGURACION, DIRECCION_MEMORIA_MF09_INCIDENCIAS_TOTALES, 3), RespuestaPuerto, 5000, 2)
             If ProcesadoComun_RespuestaValorada(RespuestaPuerto) Then
                 'decodificamos la trama
                 If frmMain.Procesar_Trama_Respuesta(ByteaEnviar) = True Then
@@ -66,7 +66,7 @@ Partial Public Class frm05Configuracion
                         If (NumElementos * 8) Mod 80 > 0 Then FinBucle += 1
                         For Contador = 1 To FinBucle
                             'Leemos las incidencias
-                            ByteaEnviar = EnviarTrama_EsperarRespuesta(MontarTrama_SolicitudGeneral(COMANDO.LECTURA, SUBCOMANDO_LECTURA.CONFIGURACION, 20100 + (Contador - 1) * 8 * 10, 8 * 10), RespuestaPuerto, 2000, 2)
+                            ByteaEnviar = EnviarTrama_EsperarRespuesta(MontarTrama_SolicitudGeneral(COMANDO.LECTURA, SUBCOMANDO_LECTURA.CONFIGURACION, DIRECCION_MEMORIA_MF09_INCIDENCIAS_MIN + (Contador - 1) * 8 * 10, 8 * 10), RespuestaPuerto, 2000, 2)
                             If ProcesadoComun_RespuestaValorada(RespuestaPuerto) Then
                                 'decodificamos la trama
                                 If frmMain.Procesar_Trama_Respuesta(ByteaEnviar) = False Then GoTo AprovechamosElLogReceptor
@@ -87,7 +87,7 @@ Partial Public Class frm05Configuracion
             End If
 
             'leemos los bytes del Log
-            ByteaEnviar = EnviarTrama_EsperarRespuesta(MontarTrama_SolicitudGeneral(COMANDO.LECTURA, SUBCOMANDO_LECTURA.CONFIGURACION, 20000, 71), RespuestaPuerto, 2000, 2)
+            ByteaEnviar = EnviarTrama_EsperarRespuesta(MontarTrama_SolicitudGeneral(COMANDO.LECTURA, SUBCOMANDO_LECTURA.CONFIGURACION, DIRECCION_MEMORIA_MF09_LOG, 71), RespuestaPuerto, 2000, 2)
             If ProcesadoComun_RespuestaValorada(RespuestaPuerto) Then
                 'decodificamos la trama
                 frmMain.Procesar_Trama_Respuesta(ByteaEnviar)

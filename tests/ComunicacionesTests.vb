@@ -5,7 +5,7 @@ Public Class ComunicacionesTests
     <Fact>
     Public Sub TramaEscritura_SigueElFormatoDelDispositivo()
         mvarCabeceraTramaRespuesta = "#MF9"
-        Dim t() As Byte = MontarTrama_EscrituraDispositivo_General(COMANDO.ESCRITURA, SUBCOMANDO_ESCRITURA.VERSION_TABLA_RITMOS, {7}, 18944)
+        Dim t() As Byte = MontarTrama_EscrituraDispositivo_General(COMANDO.ESCRITURA, SUBCOMANDO_ESCRITURA.VERSION_TABLA_RITMOS, {7}, DIRECCION_MEMORIA_RITMOS_VERSION)
         Assert.Equal(New Byte() {64, 77, 70, 57, 14, 1, 4, 0, 74, 0, 1, 7, 72, 17}, t)
     End Sub
 

@@ -116,8 +116,8 @@ Public Class LecturaTests
         Assert.False(Rellenar_Controles_CONFIGURACION(Respuesta(DIRECCION_MF05_MEMORIA_FOTOCELULA_UMBRAL_NOCHE, {1, 2, 3})))
 
         mvarLecturaIncidencias = {}
-        Assert.True(Rellenar_Controles_CONFIGURACION(Respuesta(20097, {1, 44, 12})))
-        Assert.True(Rellenar_Controles_CONFIGURACION(Respuesta(20100, Enumerable.Repeat(CByte(7), 80).ToArray())))
+        Assert.True(Rellenar_Controles_CONFIGURACION(Respuesta(DIRECCION_MEMORIA_MF09_INCIDENCIAS_TOTALES, {1, 44, 12})))
+        Assert.True(Rellenar_Controles_CONFIGURACION(Respuesta(DIRECCION_MEMORIA_MF09_INCIDENCIAS_MIN, Enumerable.Repeat(CByte(7), 80).ToArray())))
         Assert.True(Rellenar_Controles_CONFIGURACION(Respuesta(20180, Enumerable.Repeat(CByte(8), 80).ToArray())))
         Assert.Equal(300, mvarNumIncidenciasTotales)
         Assert.Equal(12, mvarNumIncidenciasActuales)
