@@ -383,7 +383,7 @@ Partial Module ModControles
     Private Function LineaRitmoToBytes(ByVal CadenaIn As String) As Byte()
         Try
             CadenaIn = CorreccionDecimal_EnCadena(CadenaIn)
-            Dim LongitudLineaRitmo As Integer = 72
+            Dim LongitudLineaRitmo As Integer = CTE_RITMOS_LEN
             Dim CamposLinea() As String = Split(CadenaIn, vbTab)
             If CamposLinea.Length < 7 OrElse Not IsNumeric(CamposLinea(0)) Then
                 Return Nothing
@@ -401,7 +401,7 @@ Partial Module ModControles
             Dim PosIni As Integer
             ' Each rhythm has a fixed 72-byte slot from address 512. For example, coordX 1 is
             ' written at 512 and coordX 3 at 656.
-            PosIni = DIRECCION_MEMORIA_RITMOS + ((coordX) - 1) * 72
+            PosIni = DIRECCION_MEMORIA_RITMOS + ((coordX) - 1) * CTE_RITMOS_LEN
 
             Dim posi As Integer = -1
             posi = posi + 1

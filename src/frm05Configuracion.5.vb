@@ -87,7 +87,7 @@ Partial Public Class frm05Configuracion
             End If
 
             'leemos los bytes del Log
-            ByteaEnviar = EnviarTrama_EsperarRespuesta(MontarTrama_SolicitudGeneral(COMANDO.LECTURA, SUBCOMANDO_LECTURA.CONFIGURACION, DIRECCION_MEMORIA_MF09_LOG, 71), RespuestaPuerto, 2000, 2)
+            ByteaEnviar = EnviarTrama_EsperarRespuesta(MontarTrama_SolicitudGeneral(COMANDO.LECTURA, SUBCOMANDO_LECTURA.CONFIGURACION, DIRECCION_MEMORIA_MF09_LOG, CTE_NUM_BYTES_LOG), RespuestaPuerto, 2000, 2)
             If ProcesadoComun_RespuestaValorada(RespuestaPuerto) Then
                 'decodificamos la trama
                 frmMain.Procesar_Trama_Respuesta(ByteaEnviar)
