@@ -8,9 +8,9 @@ Partial Module ModControles
     Private Function FirmwareConBloqueBluetooth() As Boolean
         ' AndAlso binds tighter than Or, so each type is paired with its own firmware limit.
         ' IsNumeric runs first so the string-to-number comparison cannot throw.
-        Return mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 AndAlso IsNumeric(mvarFirmwareBaliza) AndAlso mvarFirmwareBaliza >= 1000 _
-            Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 AndAlso IsNumeric(mvarFirmwareBaliza) AndAlso mvarFirmwareBaliza >= 1000 _
-            Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 AndAlso IsNumeric(mvarFirmwareBaliza) AndAlso mvarFirmwareBaliza >= 0
+        Return mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 AndAlso IsNumeric(mvarFirmwareBaliza) AndAlso mvarFirmwareBaliza >= CTE_FIRMWARE_MF07_BT_ALFANUM _
+            Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 AndAlso IsNumeric(mvarFirmwareBaliza) AndAlso mvarFirmwareBaliza >= CTE_FIRMWARE_MF08_BT_ALFANUM _
+            Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 AndAlso IsNumeric(mvarFirmwareBaliza) AndAlso mvarFirmwareBaliza >= CTE_FIRMWARE_MF09_BT_ALFANUM
     End Function
 
     ''' <summary>
