@@ -371,7 +371,7 @@ Partial Public Class frm05Telemandos
 			Tx(2) = &H36 'Acceso
 			Tx(3) = &H30 'Acceso
 			Tx(4) = &HE
-			Tx(5) = &H3
+			Tx(5) = COMANDO_TEST
 			Tx(6) = Subcomando
 			Tx(7) = 0
 			Tx(8) = 0
