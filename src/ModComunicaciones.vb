@@ -299,7 +299,7 @@ Module ModComunicaciones
                                     'Para el caso de que de error, reintentamos quitando volviendo a a probar quitando el 1er byte, para por si viene con bytes de porque, (que esta ocurriendo en las pasarelas, ya sea wifi y/o BT, sobre todo con el cambio de primer byte a pasar a 15...)
                                     mvarDatosBuffer = FiltrarInicioTrama_VerificarTrama(mvarDatosBuffer, TramaIn, respuestaOk)
                                 End If
-                                MostrarTextoConsola(String.Join(", ", mvarDatosBuffer.Select(Function(b) b.ToString())), 0)
+                                MostrarTextoConsola(String.Join(", ", mvarDatosBuffer.Select(Function(b) b.ToString())), RX)
                                 ' The buffer may have been trimmed, so the header position is
                                 ' found again.
                                 mPosCabecera = Array.IndexOf(mvarDatosBuffer, CByte(35))
@@ -463,7 +463,7 @@ ManejadeoManual_COM_Ocupado:
             ' ConectarCom opens the port at 38400 baud only when it is closed, and an open port
             ' keeps its current settings.
             If ConectarCom() Then
-                MostrarTextoConsola(String.Join(" ", Trama.Select(Function(b) b.ToString())), 1)
+                MostrarTextoConsola(String.Join(" ", Trama.Select(Function(b) b.ToString())), TX)
 
                 If frmMain.comActivo.IsOpen Then
                     ' An empty frame counts as sent but writes nothing.
@@ -756,7 +756,7 @@ ManejadeoManual_COM_Ocupado:
                     End If
                     If Not IsNothing(mvarDatosRecibidosCOM) Then
                         If mvarDatosRecibidosCOM.Length > 0 Then
-                            MostrarTextoConsola(String.Join(", ", mvarDatosRecibidosCOM.Select(Function(b) b.ToString())), 0)
+                            MostrarTextoConsola(String.Join(", ", mvarDatosRecibidosCOM.Select(Function(b) b.ToString())), RX)
                             mvarDatosBuffer = If(mvarDatosBuffer Is Nothing, mvarDatosRecibidosCOM, mvarDatosBuffer.Concat(mvarDatosRecibidosCOM).ToArray)
                             mvarDatosRecibidosCOM = {}
                             If InStr(Text.Encoding.ASCII.GetString(mvarDatosBuffer), TramaRespuestaLimpiada) > 0 Then
