@@ -59,14 +59,14 @@ Partial Public Class frm05Configuracion
                     NumElementos = mvarNumIncidenciasActuales
                     ' Once more than 100 incidents have occurred the log is full, so all 100 slots
                     ' are read instead of only the current count.
-                    If mvarNumIncidenciasTotales > 100 Then NumElementos = 100
-                    If NumElementos > 0 And NumElementos <= 100 Then
+                    If mvarNumIncidenciasTotales > CTE_NUM_MAX_INCIDENCIAS_LOG Then NumElementos = CTE_NUM_MAX_INCIDENCIAS_LOG
+                    If NumElementos > 0 And NumElementos <= CTE_NUM_MAX_INCIDENCIAS_LOG Then
                         'cada trama contiene 80 bytes
-                        FinBucle = (NumElementos * 8) \ 80
-                        If (NumElementos * 8) Mod 80 > 0 Then FinBucle += 1
+                        FinBucle = (NumElementos * CTE_NUM_BYTES_X_INCIDENCIA) \ 80
+                        If (NumElementos * CTE_NUM_BYTES_X_INCIDENCIA) Mod 80 > 0 Then FinBucle += 1
                         For Contador = 1 To FinBucle
                             'Leemos las incidencias
-                            ByteaEnviar = EnviarTrama_EsperarRespuesta(MontarTrama_SolicitudGeneral(COMANDO.LECTURA, SUBCOMANDO_LECTURA.CONFIGURACION, DIRECCION_MEMORIA_MF09_INCIDENCIAS_MIN + (Contador - 1) * 8 * 10, 8 * 10), RespuestaPuerto, 2000, 2)
+                            ByteaEnviar = EnviarTrama_EsperarRespuesta(MontarTrama_SolicitudGeneral(COMANDO.LECTURA, SUBCOMANDO_LECTURA.CONFIGURACION, DIRECCION_MEMORIA_MF09_INCIDENCIAS_MIN + (Contador - 1) * CTE_NUM_BYTES_X_INCIDENCIA * 10, CTE_NUM_BYTES_X_INCIDENCIA * 10), RespuestaPuerto, 2000, 2)
                             If ProcesadoComun_RespuestaValorada(RespuestaPuerto) Then
                                 'decodificamos la trama
                                 If frmMain.Procesar_Trama_Respuesta(ByteaEnviar) = False Then GoTo AprovechamosElLogReceptor
@@ -246,7 +246,7 @@ AprovechamosElLogReceptor:
             NumIncidVisualizadas = 0
             RealizarDesplazamientoDeIncidencias()
             'tratamos las incidencias
-            For I = 0 To mvarLecturaIncidencias.Length - 7 Step 8
+            For I = 0 To mvarLecturaIncidencias.Length - 7 Step CTE_NUM_BYTES_X_INCIDENCIA
                 ' The value is big-endian. Example: bytes 4 and 210 give 1234, shown as 12.34 V on
                 ' a low battery alarm.
                 CodIncidencia = mvarLecturaIncidencias(I + 6) * 256 + mvarLecturaIncidencias(I + 7)
@@ -267,7 +267,7 @@ AprovechamosElLogReceptor:
                 NumIncidVisualizadas += 1
                 ' Before the log wraps, the loop stops after the current count. Once the total
                 ' reaches 100, every slot is shown.
-                If NumIncidVisualizadas >= mvarNumIncidenciasActuales And mvarNumIncidenciasTotales < 100 Then Exit For
+                If NumIncidVisualizadas >= mvarNumIncidenciasActuales And mvarNumIncidenciasTotales < CTE_NUM_MAX_INCIDENCIAS_LOG Then Exit For
             Next
             'mostramos el resultado final
             frmLog.ShowDialog()
@@ -300,7 +300,7 @@ AprovechamosElLogReceptor:
     ''' </summary>
     Private Sub RealizarDesplazamientoDeIncidencias()
         Dim Desplazamiento As Int32  'numero de posiciones que se desplazan (entero)
-        Dim BytesIncidencia As Int32 = 8   'Cada incidencia se almacena en 8 bytes
+        Dim BytesIncidencia As Int32 = CTE_NUM_BYTES_X_INCIDENCIA   'Cada incidencia se almacena en 8 bytes
 
         Try
             'Si es un log circular es posible que necesitemos balancear las incidencias para que se visualicen 
