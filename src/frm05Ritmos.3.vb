@@ -443,7 +443,7 @@ Partial Public Class frm05Ritmos
 
                     dgvRitmos.Rows.Add(6)
                     For i = 0 To 5
-                        dgvRitmos(0, i).Value = i + 1
+                        dgvRitmos(COL_IND, i).Value = i + 1
                     Next
                 Else
 
@@ -468,10 +468,10 @@ Partial Public Class frm05Ritmos
                                 dgvRitmos.Rows.Add(linea)
                                 ' The stored index is overwritten with the row's position in the
                                 ' grid.
-                                dgvRitmos(0, dgvRitmos.Rows.Count - 1).Value = dgvRitmos.Rows.Count
+                                dgvRitmos(COL_IND, dgvRitmos.Rows.Count - 1).Value = dgvRitmos.Rows.Count
                             Else
                                 dgvRitmos.Rows.Add()
-                                dgvRitmos(0, dgvRitmos.Rows.Count - 1).Value = dgvRitmos.Rows.Count
+                                dgvRitmos(COL_IND, dgvRitmos.Rows.Count - 1).Value = dgvRitmos.Rows.Count
                             End If
                         End If
                     Next
@@ -481,7 +481,7 @@ Partial Public Class frm05Ritmos
                 ' run.
                 For i = dgvRitmos.Rows.Count + 1 To 6
                     dgvRitmos.Rows.Add()
-                    dgvRitmos(0, dgvRitmos.Rows.Count - 1).Value = dgvRitmos.Rows.Count
+                    dgvRitmos(COL_IND, dgvRitmos.Rows.Count - 1).Value = dgvRitmos.Rows.Count
                 Next i
 
                 Me.Cursor = Cursors.Default
@@ -532,7 +532,7 @@ Partial Public Class frm05Ritmos
 
                     For i = dgvRitmos.Rows.Count + 1 To 6
                         dgvRitmos.Rows.Add()
-                        dgvRitmos(0, dgvRitmos.Rows.Count - 1).Value = dgvRitmos.Rows.Count
+                        dgvRitmos(COL_IND, dgvRitmos.Rows.Count - 1).Value = dgvRitmos.Rows.Count
                     Next i
                     Dim linea() As String = New String() {}
                     For i = 2 To Min(251, ficheros.Length - 1)
@@ -544,10 +544,10 @@ Partial Public Class frm05Ritmos
                             If linea.Length = 29 And IsNumeric(linea(0)) Then
                                 linea = Split(ficheros(i).Replace(",", "."), vbTab) 'SEPARADOR DECIMAL
                                 dgvRitmos.Rows.Add(linea)
-                                dgvRitmos(0, dgvRitmos.Rows.Count - 1).Value = dgvRitmos.Rows.Count
+                                dgvRitmos(COL_IND, dgvRitmos.Rows.Count - 1).Value = dgvRitmos.Rows.Count
                             Else
                                 dgvRitmos.Rows.Add()
-                                dgvRitmos(0, dgvRitmos.Rows.Count - 1).Value = dgvRitmos.Rows.Count
+                                dgvRitmos(COL_IND, dgvRitmos.Rows.Count - 1).Value = dgvRitmos.Rows.Count
                             End If
                         End If
 

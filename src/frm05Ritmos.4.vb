@@ -336,7 +336,7 @@ Partial Public Class frm05Ritmos
 
                 'dar valor al grid de parametros
                 dgvRitmos.Rows(CInt(nudRitmoSeleccionado.Value - 1)).Selected = True
-                dgvRitmos.CurrentCell = dgvRitmos.Rows(nudRitmoSeleccionado.Value - 1).Cells(0)
+                dgvRitmos.CurrentCell = dgvRitmos.Rows(nudRitmoSeleccionado.Value - 1).Cells(COL_IND)
 
             Else
                 If f05Ritmos.Visible Then
@@ -361,7 +361,7 @@ Partial Public Class frm05Ritmos
         Try
 
             ' Column 1 of the grid holds the rhythm name.
-            f05Informacion.txtInfoRitmo.Text = nudRitmoSeleccionado.Value & " - " & dgvRitmos.Item(1, CInt(nudRitmoSeleccionado.Value - 1)).Value
+            f05Informacion.txtInfoRitmo.Text = nudRitmoSeleccionado.Value & " - " & dgvRitmos.Item(COL_NOMBRE, CInt(nudRitmoSeleccionado.Value - 1)).Value
 
             ' Rhythms 1 to 6 are the fixed ones and show translated text 337. Higher numbers come
             ' from the loaded table, so its version name is shown instead.
@@ -443,7 +443,7 @@ Partial Public Class frm05Ritmos
                     If dgvRitmos.RowCount = vRitmosLeidos Then
                         dgvRitmos.Rows.Add(1) 'Si la fila que se va a rellenar no está en la tabla, añadimos una
                     End If
-                    dgvRitmos(0, vRitmosLeidos).Value = vRitmosLeidos + 1
+                    dgvRitmos(COL_IND, vRitmosLeidos).Value = vRitmosLeidos + 1
 
                     'Actualizamos la barra de progreso de carga del archivo
                     f05Ritmos.AcualizarProgressBarRitmos(vFilaRitmos, vTextoEnviado.Length - 1)
@@ -460,7 +460,7 @@ Partial Public Class frm05Ritmos
                             ' the first standard line must carry id 7. On a mismatch the row
                             ' number is collected for the warning and the rest of that row is left
                             ' untouched.
-                            If dgvRitmos(0, vRitmosLeidos).Value = vTextosLinea(0) Then
+                            If dgvRitmos(COL_IND, vRitmosLeidos).Value = vTextosLinea(0) Then
 
                                 'estas hexas las estabamos metiendo mal
                                 If IsNothing(dgvRitmos(ContColumnas, vRitmosLeidos).Value) OrElse Not (IsNumeric(dgvRitmos(ContColumnas, vRitmosLeidos).Value) And IsNumeric(vTextosLinea(ContColumnas))) _
@@ -558,7 +558,7 @@ Partial Public Class frm05Ritmos
                     ' Column 0 is renumbered 1..n so the ids written match row positions, the same
                     ' rule the loader checks.
                     For i = 0 To dgvRitmos.Rows.Count - 1
-                        dgvRitmos.Item(0, i).Value = i + 1
+                        dgvRitmos.Item(COL_IND, i).Value = i + 1
                     Next
                 End If
 
@@ -588,7 +588,7 @@ Partial Public Class frm05Ritmos
                 ' Only the first six ids are renumbered. A non-empty grid with fewer than six rows
                 ' throws, and the write is reported as failed.
                 For i = 0 To 5
-                    dgvRitmosPersonalesEdicion.Item(0, i).Value = i + 1
+                    dgvRitmosPersonalesEdicion.Item(COL_IND, i).Value = i + 1
                 Next
             End If
 
@@ -611,7 +611,7 @@ Partial Public Class frm05Ritmos
             'Inicializar la id de los ritmos a 0
             If dgvRitmosPersonalesEdicion.Rows.Count > 0 Then
                 For i = 0 To dgvRitmosPersonalesEdicion.Rows.Count - 1
-                    dgvRitmosPersonalesEdicion.Item(0, i).Value = i + 1
+                    dgvRitmosPersonalesEdicion.Item(COL_IND, i).Value = i + 1
                 Next
             End If
 

@@ -13,7 +13,7 @@ Partial Public Class frm05Ritmos
                 ' This renumbers the first column from 1 to 6. The edit grid needs at least six
                 ' rows; otherwise the exception shows message 457 and the read is not started.
                 For i = 0 To 5
-                    dgvRitmosPersonalesEdicion(0, i).Value = i + 1
+                    dgvRitmosPersonalesEdicion(COL_IND, i).Value = i + 1
                 Next
             End If
 

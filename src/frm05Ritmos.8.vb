@@ -107,9 +107,9 @@ Partial Public Class frm05Ritmos
             If Not IsNothing(dgvRitmos.CurrentRow) Then
                 ' Rows whose first cell has the disabled background are ignored, so
                 ' nudRitmoSeleccionado keeps its previous value. Column 0 holds the rhythm number.
-                If Not dgvRitmos.Item(0, dgvRitmos.CurrentRow.Index).Style.BackColor = COLOR_INHABILITADO_FONDO Then
+                If Not dgvRitmos.Item(COL_IND, dgvRitmos.CurrentRow.Index).Style.BackColor = COLOR_INHABILITADO_FONDO Then
                     ' Obtener valor del raw seleccionado y actualizar el nudRitmoSeleccionado
-                    Me.nudRitmoSeleccionado.Value = dgvRitmos.Item(0, dgvRitmos.CurrentRow.Index).Value
+                    Me.nudRitmoSeleccionado.Value = dgvRitmos.Item(COL_IND, dgvRitmos.CurrentRow.Index).Value
                 End If
             End If
         Catch ex As Exception
@@ -125,9 +125,9 @@ Partial Public Class frm05Ritmos
     Private Sub dgvRitmos_Click(sender As Object, e As EventArgs) Handles dgvRitmos.Click
         Try
             If Not IsNothing(dgvRitmos.CurrentRow) Then
-                If Not dgvRitmos.Item(0, dgvRitmos.CurrentRow.Index).Style.BackColor = COLOR_INHABILITADO_FONDO Then
+                If Not dgvRitmos.Item(COL_IND, dgvRitmos.CurrentRow.Index).Style.BackColor = COLOR_INHABILITADO_FONDO Then
                     ' Obtener valor del raw seleccionado y actualizar el nudRitmoSeleccionado
-                    Me.nudRitmoSeleccionado.Value = dgvRitmos.Item(0, dgvRitmos.CurrentRow.Index).Value
+                    Me.nudRitmoSeleccionado.Value = dgvRitmos.Item(COL_IND, dgvRitmos.CurrentRow.Index).Value
                 End If
             End If
         Catch ex As Exception

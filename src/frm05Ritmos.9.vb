@@ -357,15 +357,15 @@ Partial Public Class frm05Ritmos
 
             ' In column 0, text that is not numeric, has a decimal mark, or lies outside 1..6
             ' skips validation. Change detection below still runs.
-            If Col = 0 And (Not IsNumeric(texto) OrElse (IsNumeric(texto) And (InStr(texto, ",") > 0 Or InStr(texto, ".") > 0 Or CDbl(texto) < 1 Or CDbl(texto) > 6))) Then
+            If Col = COL_IND And (Not IsNumeric(texto) OrElse (IsNumeric(texto) And (InStr(texto, ",") > 0 Or InStr(texto, ".") > 0 Or CDbl(texto) < 1 Or CDbl(texto) > 6))) Then
                 ' No actuamos...
             Else
                 ' A name must exist and be at most 15 characters. Otherwise the value saved in
                 ' CellBeginEdit is restored.
-                If Col = 1 And (String.IsNullOrEmpty(texto) OrElse (texto.Length > 15)) Then
+                If Col = COL_NOMBRE And (String.IsNullOrEmpty(texto) OrElse (texto.Length > 15)) Then
                     MsgBoxOni(mvarCadenaTraduccion(516), MsgBoxStyle.Exclamation, MsgBoxStyle.OkCancel, "", Nothing)
                     dgvRitmosPersonalesEdicion(Col, Fil).Value = ValorPrevio
-                ElseIf e.ColumnIndex >= 5 Then
+                ElseIf e.ColumnIndex >= COL_LUZ_0 Then
                     texto = CorreccionDecimal(texto)
                     If IsNothing(texto) OrElse texto = "" Then
                         'NOP!
@@ -399,7 +399,7 @@ Partial Public Class frm05Ritmos
                 _AvisarUsuarioSalirEditarRitmoSinGrabar = True
                 ' The name column sets the modified flags but does not trigger recalculation of
                 ' the totals.
-                If e.ColumnIndex = 1 Then
+                If e.ColumnIndex = COL_NOMBRE Then
                     _AvisarUsuarioSalirEditarRitmoSinGrabar = False
                 End If
             Else
@@ -418,7 +418,7 @@ Partial Public Class frm05Ritmos
                 Dim _disparosParciales As Double = 0
                 Dim _porcPico As Double = 0 ' En %
 
-                For r As Integer = 5 To dgvRitmosPersonalesEdicion.Columns.Count - 1
+                For r As Integer = COL_LUZ_0 To dgvRitmosPersonalesEdicion.Columns.Count - 1
                     If IsNumeric(dgvRitmosPersonalesEdicion(r, e.RowIndex).Value) Then
                         _total = _total + CDbl(CorreccionDecimal(CStr(dgvRitmosPersonalesEdicion(r, e.RowIndex).Value)))
                         ' no contemos los añadidos...
@@ -436,17 +436,17 @@ Partial Public Class frm05Ritmos
                 ' gives NaN instead of throwing.
                 _porcPico = _disparosParciales * 100 / _total
                 ' Finalmente si los valores son distintos a los que figura en la celda los actualizamos.
-                If dgvRitmosPersonalesEdicion.Item(2, e.RowIndex).Value <> _total Then
-                    dgvRitmosPersonalesEdicion.Item(2, e.RowIndex).Value = FormatNumber(_total, 2, TriState.True, TriState.False, TriState.False).ToString.Replace(",", ".")
-                    dgvRitmosPersonalesEdicion.Item(2, e.RowIndex).Style.ForeColor = Color.Red
+                If dgvRitmosPersonalesEdicion.Item(COL_T_SUM, e.RowIndex).Value <> _total Then
+                    dgvRitmosPersonalesEdicion.Item(COL_T_SUM, e.RowIndex).Value = FormatNumber(_total, 2, TriState.True, TriState.False, TriState.False).ToString.Replace(",", ".")
+                    dgvRitmosPersonalesEdicion.Item(COL_T_SUM, e.RowIndex).Style.ForeColor = Color.Red
                 End If
-                If dgvRitmosPersonalesEdicion.Item(3, e.RowIndex).Value <> CStr(Math.Round(_porcPico, 0)) & "%" Then
-                    dgvRitmosPersonalesEdicion.Item(3, e.RowIndex).Value = CStr(Math.Round(_porcPico, 0)) & "%"
-                    dgvRitmosPersonalesEdicion.Item(3, e.RowIndex).Style.ForeColor = Color.Red
+                If dgvRitmosPersonalesEdicion.Item(COL_DUTY, e.RowIndex).Value <> CStr(Math.Round(_porcPico, 0)) & "%" Then
+                    dgvRitmosPersonalesEdicion.Item(COL_DUTY, e.RowIndex).Value = CStr(Math.Round(_porcPico, 0)) & "%"
+                    dgvRitmosPersonalesEdicion.Item(COL_DUTY, e.RowIndex).Style.ForeColor = Color.Red
                 End If
-                If dgvRitmosPersonalesEdicion.Item(4, e.RowIndex).Value <> _maxima Then
-                    dgvRitmosPersonalesEdicion.Item(4, e.RowIndex).Value = FormatNumber(_maxima, 2, TriState.True, TriState.False, TriState.False).ToString.Replace(",", ".")
-                    dgvRitmosPersonalesEdicion.Item(4, e.RowIndex).Style.ForeColor = Color.Red
+                If dgvRitmosPersonalesEdicion.Item(COL_T_MIN, e.RowIndex).Value <> _maxima Then
+                    dgvRitmosPersonalesEdicion.Item(COL_T_MIN, e.RowIndex).Value = FormatNumber(_maxima, 2, TriState.True, TriState.False, TriState.False).ToString.Replace(",", ".")
+                    dgvRitmosPersonalesEdicion.Item(COL_T_MIN, e.RowIndex).Style.ForeColor = Color.Red
                 End If
             End If
 
@@ -467,8 +467,8 @@ Partial Public Class frm05Ritmos
 
             ' The selected rhythm follows the row being edited only when the row is not shown as
             ' disabled. The number is read from dgvRitmos at the same row index.
-            If Not (dgvRitmosPersonalesEdicion(0, dgvRitmosPersonalesEdicion.CurrentRow.Index).Style.BackColor = COLOR_INHABILITADO_FONDO) Then
-                nudRitmoSeleccionado.Value = CDec(dgvRitmos(0, dgvRitmosPersonalesEdicion.CurrentRow.Index).Value)
+            If Not (dgvRitmosPersonalesEdicion(COL_IND, dgvRitmosPersonalesEdicion.CurrentRow.Index).Style.BackColor = COLOR_INHABILITADO_FONDO) Then
+                nudRitmoSeleccionado.Value = CDec(dgvRitmos(COL_IND, dgvRitmosPersonalesEdicion.CurrentRow.Index).Value)
             End If
         Catch ex As Exception
 
