@@ -24,8 +24,8 @@ Partial Public Class frm05Configuracion
                         aDistintos = Split(mvarTablaIntensidadesBaliza(h), vbTab)
                         ' Each table row must have at least six tab-separated fields. A shorter
                         ' row throws and aborts the whole update.
-                        If aDistintos(5) = cmbConfProPanelesSolares.Text AndAlso InStr(strDistintos, "," & aDistintos(3) & ",") = 0 Then
-                            strDistintos = strDistintos & aDistintos(3) & ","
+                        If aDistintos(COLS_TABLA_INTENSIDADES.TAM_PANEL) = cmbConfProPanelesSolares.Text AndAlso InStr(strDistintos, "," & aDistintos(COLS_TABLA_INTENSIDADES.DIV_PROGRAMA) & ",") = 0 Then
+                            strDistintos = strDistintos & aDistintos(COLS_TABLA_INTENSIDADES.DIV_PROGRAMA) & ","
                         End If
                     End If
                 Next

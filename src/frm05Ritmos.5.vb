@@ -597,12 +597,12 @@ Partial Public Class frm05Ritmos
                     LineaArrayStr = Split(mvarTablaIntensidadesBaliza(i), vbTab)
 
                     '//Filtros para encontrar la línea buscada
-                    If LineaArrayStr(5) = TamPanelIn _
-                     And LineaArrayStr(0) = ColorIn_str _
-                     And CorreccionDecimal(LineaArrayStr(3)) = CorreccionDecimal(DivIn) Then
+                    If LineaArrayStr(COLS_TABLA_INTENSIDADES.TAM_PANEL) = TamPanelIn _
+                     And LineaArrayStr(COLS_TABLA_INTENSIDADES.COLOR) = ColorIn_str _
+                     And CorreccionDecimal(LineaArrayStr(COLS_TABLA_INTENSIDADES.DIV_PROGRAMA)) = CorreccionDecimal(DivIn) Then
 
                         '//Intensidad
-                        IoMax = CorreccionDecimal(LineaArrayStr(7))
+                        IoMax = CorreccionDecimal(LineaArrayStr(COLS_TABLA_INTENSIDADES.I_MAX))
 
                         HayPatron = True
 
@@ -677,12 +677,12 @@ Partial Public Class frm05Ritmos
                     LineaArrayStr = Split(mvarTablaIntensidadesBaliza(i), vbTab)
 
                     '//Filtros para encontrar la línea buscada
-                    If LineaArrayStr(5) = TamPanelIn _
-                     And LineaArrayStr(0) = ColorIn_str _
-                     And CorreccionDecimal(LineaArrayStr(3)) = CorreccionDecimal(DivIn) Then
+                    If LineaArrayStr(COLS_TABLA_INTENSIDADES.TAM_PANEL) = TamPanelIn _
+                     And LineaArrayStr(COLS_TABLA_INTENSIDADES.COLOR) = ColorIn_str _
+                     And CorreccionDecimal(LineaArrayStr(COLS_TABLA_INTENSIDADES.DIV_PROGRAMA)) = CorreccionDecimal(DivIn) Then
 
                         '//Intensidad
-                        IoMin = CorreccionDecimal(LineaArrayStr(9))
+                        IoMin = CorreccionDecimal(LineaArrayStr(COLS_TABLA_INTENSIDADES.I_MIN))
 
                         HayPatron = True
 

@@ -49,11 +49,11 @@ Partial Public Class frm05Ritmos
 
                     ' A line with fewer than six fields throws here, which ends the search with
                     ' -1.
-                    If wContenidoLinea(5) = wPanel And
-                      wContenidoLinea(0) = wColor And
-                      CorreccionDecimal(wContenidoLinea(3)) = CorreccionDecimal(DivIn) Then
+                    If wContenidoLinea(COLS_TABLA_INTENSIDADES.TAM_PANEL) = wPanel And
+                      wContenidoLinea(COLS_TABLA_INTENSIDADES.COLOR) = wColor And
+                      CorreccionDecimal(wContenidoLinea(COLS_TABLA_INTENSIDADES.DIV_PROGRAMA)) = CorreccionDecimal(DivIn) Then
 
-                        wPotencia = CorreccionDecimal(wContenidoLinea(6))
+                        wPotencia = CorreccionDecimal(wContenidoLinea(COLS_TABLA_INTENSIDADES.POTENCIA_MAX))
                         wCombinacionEncontrada = True
                         Exit For
                     End If
@@ -96,8 +96,8 @@ Partial Public Class frm05Ritmos
                 If mvarTablaCuerpos(wIndex) <> "" Then
                     wContenidoLinea = Split(mvarTablaCuerpos(wIndex), vbTab)
 
-                    If wContenidoLinea(0) = wPanel Then
-                        Return CorreccionDecimal(wContenidoLinea(6))
+                    If wContenidoLinea(COLS_TABLA_CUERPOS.TAM_PANEL) = wPanel Then
+                        Return CorreccionDecimal(wContenidoLinea(COLS_TABLA_CUERPOS.BATERIA))
                     End If
                 End If
             Next
@@ -129,9 +129,9 @@ Partial Public Class frm05Ritmos
                 If mvarTablaCuerpos(wIndex) <> "" Then
                     wContenidoLinea = Split(mvarTablaCuerpos(wIndex), vbTab)
 
-                    If wContenidoLinea(0) = wPanel Then
+                    If wContenidoLinea(COLS_TABLA_CUERPOS.TAM_PANEL) = wPanel Then
                         ' Voltage comes from column 3 of the same row that GetBateriaAh reads.
-                        Return CorreccionDecimal(wContenidoLinea(3))
+                        Return CorreccionDecimal(wContenidoLinea(COLS_TABLA_CUERPOS.TENSION_SISTEMA))
                     End If
                 End If
             Next
@@ -173,10 +173,10 @@ Partial Public Class frm05Ritmos
 
                     ' Only the first matching row fills the outputs. When none matches they are
                     ' left unchanged and False is returned.
-                    If wContenidoLinea(0) = wPanel Then
-                        PotenciaSolarOut = CorreccionDecimal(wContenidoLinea(5))
-                        OrientacionOut = CorreccionDecimal(wContenidoLinea(2))
-                        VmppOut = CorreccionDecimal(wContenidoLinea(4))
+                    If wContenidoLinea(COLS_TABLA_CUERPOS.TAM_PANEL) = wPanel Then
+                        PotenciaSolarOut = CorreccionDecimal(wContenidoLinea(COLS_TABLA_CUERPOS.POTENCIA_SOLAR))
+                        OrientacionOut = CorreccionDecimal(wContenidoLinea(COLS_TABLA_CUERPOS.ORIENTACION))
+                        VmppOut = CorreccionDecimal(wContenidoLinea(COLS_TABLA_CUERPOS.TENSION_MPPV))
 
                         Return True
                     End If
@@ -217,8 +217,8 @@ Partial Public Class frm05Ritmos
                 If mvarTablaPowerBanks(wIndex) <> "" Then
                     wContenidoLinea = Split(mvarTablaPowerBanks(wIndex), vbTab)
 
-                    If wContenidoLinea(0) = wTamPowerBank Then
-                        wPotenciaBank = CorreccionDecimal(wContenidoLinea(6))
+                    If wContenidoLinea(COLS_TABLA_POWER_BANKS.TAM_POWER_BANK) = wTamPowerBank Then
+                        wPotenciaBank = CorreccionDecimal(wContenidoLinea(COLS_TABLA_POWER_BANKS.POTENCIA_ADICIONAL))
                         AddLogRitmos("Power Bank seleccionada: " & wTamPowerBank & " => Potencia: " & wPotenciaBank & vbCrLf & vbCrLf, Color.Blue)
                         Exit For
                     End If
