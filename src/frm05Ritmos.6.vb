@@ -201,7 +201,7 @@ Partial Public Class frm05Ritmos
         ' Every failure returns 0 rather than -1. Types -1 and 0 both mean no power bank.
         Try
             If TipoPowarBankIn = -1 Then Return 0.0
-            If TipoPowarBankIn = 0 Then Return 0.0
+            If TipoPowarBankIn = TAM_POWER_BANK.NINGUNO Then Return 0.0
 
             If IsNothing(mvarTablaPowerBanks) OrElse mvarTablaPowerBanks.Length = 0 Then
                 If Not mvarModoLecturaBaliza Then MsgBoxOni(mvarCadenaTraduccion(450), MsgBoxStyle.Exclamation)
