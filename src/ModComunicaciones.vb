@@ -299,7 +299,7 @@ Module ModComunicaciones
                                     'Para el caso de que de error, reintentamos quitando volviendo a a probar quitando el 1er byte, para por si viene con bytes de porque, (que esta ocurriendo en las pasarelas, ya sea wifi y/o BT, sobre todo con el cambio de primer byte a pasar a 15...)
                                     mvarDatosBuffer = FiltrarInicioTrama_VerificarTrama(mvarDatosBuffer, TramaIn, respuestaOk)
                                 End If
-                                MostrarTextoConsola(String.Join(", ", mvarDatosBuffer.Select(Function(b) b.ToString())), 0)
+                                MostrarTextoConsola(String.Join(", ", mvarDatosBuffer.Select(Function(b) b.ToString())), RX)
                                 ' The buffer may have been trimmed, so the header position is
                                 ' found again.
                                 mPosCabecera = Array.IndexOf(mvarDatosBuffer, CByte(35))
@@ -463,7 +463,7 @@ ManejadeoManual_COM_Ocupado:
             ' ConectarCom opens the port at 38400 baud only when it is closed, and an open port
             ' keeps its current settings.
             If ConectarCom() Then
-                MostrarTextoConsola(String.Join(" ", Trama.Select(Function(b) b.ToString())), 1)
+                MostrarTextoConsola(String.Join(" ", Trama.Select(Function(b) b.ToString())), TX)
 
                 If frmMain.comActivo.IsOpen Then
                     ' An empty frame counts as sent but writes nothing.
@@ -508,7 +508,7 @@ ManejadeoManual_COM_Ocupado:
             TramaMF07 = {64, 77, 70, 55, 13, &H0, &H0, &H0, &H0, &H0, 1, &H9A, &H85} '@MF7
             RespuestaEsperada = {35, 77, 70, 55, 13, 0, 0, 0, 0, 0, 1}
             If EnviarTrama_OtrosDispositivos(TramaMF07, RespuestaEsperada, 1000, 2) Then
-                mvarTipoBaliza = 2 'MF07
+                mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 'MF07
                 mvarCabeceraTramaRespuesta = "#MF7"
                 PRIMER_INTENTO_DE_CONEXION = False
             Else
@@ -516,7 +516,7 @@ ManejadeoManual_COM_Ocupado:
                 TramaMF08 = {64, 77, 70, 56, 13, &H0, &H0, &H0, &H0, &H0, 1, &HDA, &HC5} '@MF8
                 RespuestaEsperada = {35, 77, 70, 56, 13, 0, 0, 0, 0, 0, 1}
                 If EnviarTrama_OtrosDispositivos(TramaMF08, RespuestaEsperada, 1000, 2) Then
-                    mvarTipoBaliza = 3 'MF08
+                    mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 'MF08
                     mvarCabeceraTramaRespuesta = "#MF8"
                     PRIMER_INTENTO_DE_CONEXION = False
                 Else
@@ -524,7 +524,7 @@ ManejadeoManual_COM_Ocupado:
                     TramaMF09 = {64, 77, 70, 57, 13, &H0, &H0, &H0, &H0, &H0, 1, 22, 4} '@MF9
                     RespuestaEsperada = {35, 77, 70, 57, 13, 0, 0, 0, 0, 0, 1}
                     If EnviarTrama_OtrosDispositivos(TramaMF09, RespuestaEsperada, 1000, 2) Then
-                        mvarTipoBaliza = 5 'MF09
+                        mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 'MF09
                         mvarCabeceraTramaRespuesta = "#MF9"
                         PRIMER_INTENTO_DE_CONEXION = False
                     End If
@@ -551,7 +551,7 @@ ManejadeoManual_COM_Ocupado:
 
             If Not PRIMER_INTENTO_DE_CONEXION Then Return ""
 
-            frmMain.lblOtrosDispositivos.Text = mvarCadenaTraduccion(747)
+            frmMain.lblOtrosDispositivos.Text = mvarCadenaTraduccion(cFrase_OtrosDispositivosBT)
             frmMain.lblOtrosDispositivos.Visible = True
             Mi_Sleep(500)
             frmMain.lblOtrosDispositivos.Visible = False
@@ -665,7 +665,7 @@ ManejadeoManual_COM_Ocupado:
 
             ' Models already set in mvarTipoBaliza (2 = MF07, 3 = MF08, 5 = MF09) are not probed
             ' again.
-            If Not mvarTipoBaliza = 2 Then
+            If Not mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 Then
                 If Not frmMain.comActivo.IsOpen Then
                     ConectarCom()      'y conectamos por puerto serie...
                 End If
@@ -678,7 +678,7 @@ ManejadeoManual_COM_Ocupado:
 
             If mvarDetenerManualmente_BusquedaOtrosDispositivos Then Return ""
 
-            If Not mvarTipoBaliza = 3 Then
+            If Not mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Then
                 If Not frmMain.comActivo.IsOpen Then
                     ConectarCom()      'y conectamos por puerto serie...
                 End If
@@ -689,7 +689,7 @@ ManejadeoManual_COM_Ocupado:
                 If EnviarTrama_OtrosDispositivos(TramaMF08, RespuestaEsperada, 4000, 3) Then Return "DISPOSITIVO_MF08"
             End If
 
-            If Not mvarTipoBaliza = 5 Then
+            If Not mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
                 If Not frmMain.comActivo.IsOpen Then
                     ConectarCom()      'y conectamos por puerto serie...
                 End If
@@ -735,10 +735,10 @@ ManejadeoManual_COM_Ocupado:
                 Dim TimeEspera As DateTime
                 TimeEspera = Now.AddMilliseconds(MAX_RETARDO_COMUNICACIONES)
                 If NUM_MAX_REINTENTOS > 1 Then
-                    frmMain.lblOtrosDispositivos.Text = mvarCadenaTraduccion(747) & "  (" & (reintento + 1) & "/" & NUM_MAX_REINTENTOS & ")"
+                    frmMain.lblOtrosDispositivos.Text = mvarCadenaTraduccion(cFrase_OtrosDispositivosBT) & "  (" & (reintento + 1) & "/" & NUM_MAX_REINTENTOS & ")"
                     frmMain.lblOtrosDispositivos.Refresh()
                 Else
-                    frmMain.lblOtrosDispositivos.Text = mvarCadenaTraduccion(747)
+                    frmMain.lblOtrosDispositivos.Text = mvarCadenaTraduccion(cFrase_OtrosDispositivosBT)
                     frmMain.lblOtrosDispositivos.Refresh()
                 End If
                 Do
@@ -756,7 +756,7 @@ ManejadeoManual_COM_Ocupado:
                     End If
                     If Not IsNothing(mvarDatosRecibidosCOM) Then
                         If mvarDatosRecibidosCOM.Length > 0 Then
-                            MostrarTextoConsola(String.Join(", ", mvarDatosRecibidosCOM.Select(Function(b) b.ToString())), 0)
+                            MostrarTextoConsola(String.Join(", ", mvarDatosRecibidosCOM.Select(Function(b) b.ToString())), RX)
                             mvarDatosBuffer = If(mvarDatosBuffer Is Nothing, mvarDatosRecibidosCOM, mvarDatosBuffer.Concat(mvarDatosRecibidosCOM).ToArray)
                             mvarDatosRecibidosCOM = {}
                             If InStr(Text.Encoding.ASCII.GetString(mvarDatosBuffer), TramaRespuestaLimpiada) > 0 Then

@@ -179,7 +179,7 @@ Partial Module ModControles
         Dim intBaliza As Integer = datos(mvarDatas)
 
         'si es CCWW
-        If mvarTipoBaliza = 3 Or mvarTipoBaliza = 5 Then
+        If mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
             'C14:CC-Temperature
             'C15-Temperature (Celsius)
             If datos.Length >= 92 Then  'Comprobación de longitud del dato
@@ -243,7 +243,7 @@ Partial Module ModControles
         ' Every alarm line ends in vbCrLf, so Split leaves one trailing empty element and
         ' subtracting one gives the count. Two alarms give three elements and a count of 2; no
         ' alarms give one empty element and 0.
-        f05Telemandos.txtTelemandosAlarmas.Text = mvarCadenaTraduccion(318) & ": " & (lineasAlarmas.Count - 1) & vbCrLf & mvarAlarmas
+        f05Telemandos.txtTelemandosAlarmas.Text = mvarCadenaTraduccion(cFrase_Alarmas) & ": " & (lineasAlarmas.Count - 1) & vbCrLf & mvarAlarmas
         f05Informacion.txtInformacionAlarmas.Text = f05Telemandos.txtTelemandosAlarmas.Text
 
         'Control del valor de la lectura de la fotocélula
@@ -456,7 +456,7 @@ MsgError:
         Dim intBaliza As Integer = datos(mvarDatas)
 
         'si es CCWW
-        If mvarTipoBaliza = 3 Or mvarTipoBaliza = 5 Then
+        If mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
             'C14:CC-Temperature
             'C15-Temperature (Celsius)
 
@@ -517,7 +517,7 @@ MsgError:
 
         '-Errores
         Dim lineasAlarmas As String() = Split(mvarAlarmas, vbCrLf)
-        f05Telemandos.txtTelemandosAlarmas.Text = mvarCadenaTraduccion(318) & ": " & (lineasAlarmas.Count - 1) & vbCrLf & mvarAlarmas
+        f05Telemandos.txtTelemandosAlarmas.Text = mvarCadenaTraduccion(cFrase_Alarmas) & ": " & (lineasAlarmas.Count - 1) & vbCrLf & mvarAlarmas
         f05Informacion.txtInformacionAlarmas.Text = f05Telemandos.txtTelemandosAlarmas.Text
 
         'Control del valor de la lectura de la fotocélula

@@ -510,7 +510,7 @@ Partial Module ModControles
 
             Revision_Size_Trama(bytOrden, iPosArray, 1)
 
-            Dim bytIn As Byte() = MontarTrama_EscrituraDispositivo_General(1, 1, bytOrden, 0)
+            Dim bytIn As Byte() = MontarTrama_EscrituraDispositivo_General(COMANDO.ESCRITURA, SUBCOMANDO_ESCRITURA.CONFIGURACION_PRO, bytOrden, DIRECCION_MF05_MEMORIA_PRO_PANELES)
             _lstOrdenes.Add(ArrayCopy(bytIn))
 
             'Offset Lectura Luxes
@@ -533,7 +533,7 @@ Partial Module ModControles
             bytOrden(iPosArray) = ((f05Configuracion.nudConfProFpwm.Value * 100) Mod 256)
             Revision_Size_Trama(bytOrden, iPosArray, 2)
 
-            bytIn = MontarTrama_EscrituraDispositivo_General(1, 1, bytOrden, 145)
+            bytIn = MontarTrama_EscrituraDispositivo_General(COMANDO.ESCRITURA, SUBCOMANDO_ESCRITURA.CONFIGURACION_PRO, bytOrden, DIRECCION_MF05_MEMORIA_PRO_OFFSET_LUXES)
             _lstOrdenes.Add(ArrayCopy(bytIn))
 
             'Ioff % 
@@ -544,23 +544,23 @@ Partial Module ModControles
             ReDim bytOrden(0)
             bytOrden(iPosArray) = iTemp
             ' Beacon type 5 adds a second byte with the display rotation flag to this frame.
-            If mvarTipoBaliza = 5 Then
+            If mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
                 ReDim Preserve bytOrden(1)
                 iPosArray += 1
-                bytOrden(iPosArray) = IIf(f05Configuracion.chkRotarDisplay.Checked, 1, 0)
+                bytOrden(iPosArray) = IIf(f05Configuracion.chkRotarDisplay.Checked, SI, NO)
             End If
             Revision_Size_Trama(bytOrden, iPosArray, 123)
 
-            bytIn = MontarTrama_EscrituraDispositivo_General(1, 1, bytOrden, 156)
+            bytIn = MontarTrama_EscrituraDispositivo_General(COMANDO.ESCRITURA, SUBCOMANDO_ESCRITURA.CONFIGURACION_PRO, bytOrden, DIRECCION_MF05_MEMORIA_PRO_PWM_MINIMO)
             _lstOrdenes.Add(ArrayCopy(bytIn))
 
             ' Only beacon type 5 gets the extra Bluetooth frame.
-            If mvarTipoBaliza = 5 Then
+            If mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
                 ReDim bytOrden(0)
-                bytOrden(0) = IIf(f05Configuracion.chkProBluetoothActivo.Checked, 1, 0)
+                bytOrden(0) = IIf(f05Configuracion.chkProBluetoothActivo.Checked, SI, NO)
                 Revision_Size_Trama(bytOrden, 0, 124)
 
-                bytIn = MontarTrama_EscrituraDispositivo_General(1, 1, bytOrden, 165)
+                bytIn = MontarTrama_EscrituraDispositivo_General(COMANDO.ESCRITURA, SUBCOMANDO_ESCRITURA.CONFIGURACION_PRO, bytOrden, DIRECCION_MEMORIA_MF09_PRO_BT)
                 _lstOrdenes.Add(ArrayCopy(bytIn))
             End If
             Return _lstOrdenes

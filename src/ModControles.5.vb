@@ -8,9 +8,9 @@ Partial Module ModControles
     Private Function FirmwareConBloqueBluetooth() As Boolean
         ' AndAlso binds tighter than Or, so each type is paired with its own firmware limit.
         ' IsNumeric runs first so the string-to-number comparison cannot throw.
-        Return mvarTipoBaliza = 2 AndAlso IsNumeric(mvarFirmwareBaliza) AndAlso mvarFirmwareBaliza >= 1000 _
-            Or mvarTipoBaliza = 3 AndAlso IsNumeric(mvarFirmwareBaliza) AndAlso mvarFirmwareBaliza >= 1000 _
-            Or mvarTipoBaliza = 5 AndAlso IsNumeric(mvarFirmwareBaliza) AndAlso mvarFirmwareBaliza >= 0
+        Return mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 AndAlso IsNumeric(mvarFirmwareBaliza) AndAlso mvarFirmwareBaliza >= CTE_FIRMWARE_MF07_BT_ALFANUM _
+            Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 AndAlso IsNumeric(mvarFirmwareBaliza) AndAlso mvarFirmwareBaliza >= CTE_FIRMWARE_MF08_BT_ALFANUM _
+            Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 AndAlso IsNumeric(mvarFirmwareBaliza) AndAlso mvarFirmwareBaliza >= CTE_FIRMWARE_MF09_BT_ALFANUM
     End Function
 
     ''' <summary>
@@ -47,12 +47,12 @@ Partial Module ModControles
                 End If
 
                 Revision_Size_Trama(datosAux, ultimoItem, 156)
-                If mvarTipoBaliza = 2 Then
-                    datosAux = MontarTrama_EscrituraDispositivo_General(Comando:=1, SubComando:=9, datosIn:=datosAux, PosIni:=151)
-                ElseIf mvarTipoBaliza = 3 Then
-                    datosAux = MontarTrama_EscrituraDispositivo_General(Comando:=1, SubComando:=9, datosIn:=datosAux, PosIni:=157)
-                ElseIf mvarTipoBaliza = 5 Then
-                    datosAux = MontarTrama_EscrituraDispositivo_General(Comando:=1, SubComando:=9, datosIn:=datosAux, PosIni:=158)
+                If mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 Then
+                    datosAux = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=SUBCOMANDO_ESCRITURA.CONFIGURACION_NO_BASICA, datosIn:=datosAux, PosIni:=DIRECCION_MEMORIA_BLUETOOTH_POWER_MF07)
+                ElseIf mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Then
+                    datosAux = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=SUBCOMANDO_ESCRITURA.CONFIGURACION_NO_BASICA, datosIn:=datosAux, PosIni:=DIRECCION_MEMORIA_BLUETOOTH_POWER_MF08)
+                ElseIf mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
+                    datosAux = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=SUBCOMANDO_ESCRITURA.CONFIGURACION_NO_BASICA, datosIn:=datosAux, PosIni:=DIRECCION_MEMORIA_BLUETOOTH_POWER_MF09)
                 End If
                 LT.Add(ArrayCopy(datosAux))
             End If
@@ -62,7 +62,7 @@ Partial Module ModControles
             datosAlarmas(0) = f05Ritmos.cmbLatitud.SelectedIndex
             datosAlarmas(1) = f05Fotocelula.cmbFotoModoFuncionamiento.SelectedIndex
             datosAlarmas(2) = f05Fotocelula.nudFotoAtenuacionNocturna.Value
-            If mvarTipoBaliza = 3 Or mvarTipoBaliza = 5 Then
+            If mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
                 mData = FloatToBytes(CSng(f05Ritmos.nudPowerAlarmaTemperatura.Value))
                 If Not IsNothing(mData) Then
                     datosAlarmas(3) = mData(0)
@@ -78,8 +78,8 @@ Partial Module ModControles
                 ' temperature float.
                 ReDim Preserve datosAlarmas(2)
             End If
-            TramaaGuardar = MontarTrama_EscrituraDispositivo_General(Comando:=1, SubComando:=9, datosIn:=datosAlarmas,
-                         PosIni:=148)
+            TramaaGuardar = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=SUBCOMANDO_ESCRITURA.CONFIGURACION_NO_BASICA, datosIn:=datosAlarmas,
+                         PosIni:=DIRECCION_MF05_MEMORIA_RITMOS_LATITUD_NS)
             LT.Add(ArrayCopy(TramaaGuardar))
 
             Dim cont As Integer
@@ -97,7 +97,7 @@ Partial Module ModControles
             buffer(cont) = f05Fotocelula.nudFotoRetardoFotocelula.Value
 
             cont = cont + 1
-            buffer(cont) = IIf(f05Fotocelula.chkFotoHibernacion.Checked, 1, 0)
+            buffer(cont) = IIf(f05Fotocelula.chkFotoHibernacion.Checked, SI, NO)
 
             cont = cont + 1
             buffer(cont) = f05Fotocelula.dtpFotoHibernacion_FechaIni.Value.Value.Month
@@ -112,13 +112,13 @@ Partial Module ModControles
             buffer(cont) = f05Fotocelula.dtpFotoHibernacion_FechaFin.Value.Value.Day
 
             cont = cont + 1
-            buffer(cont) = IIf(f05Fotocelula.chkFotoRelojAstronomico.Checked, 1, 0)
+            buffer(cont) = IIf(f05Fotocelula.chkFotoRelojAstronomico.Checked, SI, NO)
 
             cont = cont + 1
             buffer(cont) = f05Fotocelula.nudFotoOffsetSeguridad.Value
 
             cont = cont + 1
-            buffer(cont) = IIf(f05Comunicacion.chkComBluetoothActivo.Checked, 1, 0)
+            buffer(cont) = IIf(f05Comunicacion.chkComBluetoothActivo.Checked, SI, NO)
 
             ' The same password text is sent here as a 16-bit number, high byte first; 1234 gives
             ' 4 and 210. A non-numeric or too large value sends 255, 255.
@@ -145,7 +145,7 @@ Partial Module ModControles
             buffer(cont) = CDbl(f05Comunicacion.txtComIrdaPass.Text) Mod 256
 
             cont = cont + 1
-            buffer(cont) = IIf(f05GPS.chkGpsActivarSincro.Checked, 1, 0)
+            buffer(cont) = IIf(f05GPS.chkGpsActivarSincro.Checked, SI, NO)
 
             cont = cont + 1
             ' Sent in tenths: 1.5 becomes 15, so values up to 25.5 fit.
@@ -206,10 +206,10 @@ Partial Module ModControles
             buffer(cont) = f05Ritmos.nudPowerAlBat_Atenuacion.Value
 
             cont = cont + 1
-            buffer(cont) = IIf(f05Ritmos.chkPowerAlBat_BT.Checked, 1, 0)
+            buffer(cont) = IIf(f05Ritmos.chkPowerAlBat_BT.Checked, SI, NO)
 
             cont = cont + 1
-            buffer(cont) = IIf(f05Ritmos.chkPowerAlBat_GPS.Checked, 1, 0)
+            buffer(cont) = IIf(f05Ritmos.chkPowerAlBat_GPS.Checked, SI, NO)
 
 
             ' The name is cut or zero-padded to exactly 15 bytes, filling positions 34 to 48.
@@ -225,8 +225,8 @@ Partial Module ModControles
             End If
 
             Revision_Size_Trama(buffer, cont, 3)
-            TramaaGuardar = MontarTrama_EscrituraDispositivo_General(Comando:=1, SubComando:=0, datosIn:=buffer,
-                         PosIni:=96)
+            TramaaGuardar = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=SUBCOMANDO_ESCRITURA.CONFIGURACION_BASICA, datosIn:=buffer,
+                         PosIni:=DIRECCION_MF05_MEMORIA_FOTOCELULA_UMBRAL_NOCHE)
             LT.Add(ArrayCopy(TramaaGuardar))
 
 
@@ -239,17 +239,17 @@ Partial Module ModControles
             cont = cont + 1
             ' The year is sent as two digits: 2031 becomes 31.
             buffer(cont) = Now.Year - 2000
-            If mvarTipoBaliza = 2 Then
-                buffer = MontarTrama_EscrituraDispositivo_General(Comando:=1, SubComando:=9, datosIn:=buffer,
-                                                              PosIni:=158)
-            ElseIf mvarTipoBaliza = 3 Then
-                buffer = MontarTrama_EscrituraDispositivo_General(Comando:=1, SubComando:=9, datosIn:=buffer,
-                                                              PosIni:=164)
-            ElseIf mvarTipoBaliza = 5 Then
-                buffer = MontarTrama_EscrituraDispositivo_General(Comando:=1, SubComando:=9, datosIn:=buffer,
-                                                              PosIni:=166)
+            If mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 Then
+                buffer = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=SUBCOMANDO_ESCRITURA.CONFIGURACION_NO_BASICA, datosIn:=buffer,
+                                                              PosIni:=DIRECCION_MEMORIA_MF07_FECHA_ULTIMA_CONF)
+            ElseIf mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Then
+                buffer = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=SUBCOMANDO_ESCRITURA.CONFIGURACION_NO_BASICA, datosIn:=buffer,
+                                                              PosIni:=DIRECCION_MEMORIA_MF08_FECHA_ULTIMA_CONF)
+            ElseIf mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
+                buffer = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=SUBCOMANDO_ESCRITURA.CONFIGURACION_NO_BASICA, datosIn:=buffer,
+                                                              PosIni:=DIRECCION_MEMORIA_MF09_FECHA_ULTIMA_CONF)
             End If
-            If mvarTipoBaliza = 2 Or mvarTipoBaliza = 3 Or mvarTipoBaliza = 5 Then LT.Add(ArrayCopy(buffer))
+            If mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then LT.Add(ArrayCopy(buffer))
 
             Return LT
 
@@ -283,8 +283,8 @@ Partial Module ModControles
             ReDim buffer(ultimaPos - 1)
             buffer(0) = VersionMapa
             Revision_Size_Trama(TramaIn:=buffer, ultimaPos:=0, Referencia:=4)
-            buffer = MontarTrama_EscrituraDispositivo_General(Comando:=1, SubComando:=4, datosIn:=buffer,
-                         PosIni:=18944)
+            buffer = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=SUBCOMANDO_ESCRITURA.VERSION_TABLA_RITMOS, datosIn:=buffer,
+                         PosIni:=DIRECCION_MEMORIA_RITMOS_VERSION)
             LT.Add(ArrayCopy(buffer))
             Return LT
         Catch ex As Exception
@@ -323,14 +323,14 @@ Partial Module ModControles
             End If
             Revision_Size_Trama(buffer, 69, 5)
 
-            buffer = MontarTrama_EscrituraDispositivo_General(Comando:=1, SubComando:=9, datosIn:=buffer,
-                                                              PosIni:=20000)
+            buffer = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=SUBCOMANDO_ESCRITURA.CONFIGURACION_NO_BASICA, datosIn:=buffer,
+                                                              PosIni:=DIRECCION_MEMORIA_MF09_LOG)
             LT.Add(ArrayCopy(buffer))
 
             ' Second frame: three zero bytes written at address 20097.
             ReDim buffer(2)
-            buffer = MontarTrama_EscrituraDispositivo_General(Comando:=1, SubComando:=9, datosIn:=buffer,
-                                                          PosIni:=20097)
+            buffer = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=SUBCOMANDO_ESCRITURA.CONFIGURACION_NO_BASICA, datosIn:=buffer,
+                                                          PosIni:=DIRECCION_MEMORIA_MF09_INCIDENCIAS_TOTALES)
             LT.Add(ArrayCopy(buffer))
             Return LT
         Catch ex As Exception
@@ -383,7 +383,7 @@ Partial Module ModControles
     Private Function LineaRitmoToBytes(ByVal CadenaIn As String) As Byte()
         Try
             CadenaIn = CorreccionDecimal_EnCadena(CadenaIn)
-            Dim LongitudLineaRitmo As Integer = 72
+            Dim LongitudLineaRitmo As Integer = CTE_RITMOS_LEN
             Dim CamposLinea() As String = Split(CadenaIn, vbTab)
             If CamposLinea.Length < 7 OrElse Not IsNumeric(CamposLinea(0)) Then
                 Return Nothing
@@ -401,7 +401,7 @@ Partial Module ModControles
             Dim PosIni As Integer
             ' Each rhythm has a fixed 72-byte slot from address 512. For example, coordX 1 is
             ' written at 512 and coordX 3 at 656.
-            PosIni = 512 + ((coordX) - 1) * 72
+            PosIni = DIRECCION_MEMORIA_RITMOS + ((coordX) - 1) * CTE_RITMOS_LEN
 
             Dim posi As Integer = -1
             posi = posi + 1
@@ -502,7 +502,7 @@ Partial Module ModControles
             Next
             GuardarFichero = GuardarFichero & vbCrLf
 
-            Tr = MontarTrama_EscrituraDispositivo_General(Comando:=1, SubComando:=3, datosIn:=Tr,
+            Tr = MontarTrama_EscrituraDispositivo_General(Comando:=COMANDO.ESCRITURA, SubComando:=SUBCOMANDO_ESCRITURA.RITMOS, datosIn:=Tr,
                                                           PosIni:=PosIni)
             Return Tr
         Catch ex As Exception

@@ -33,9 +33,9 @@ Partial Module ModControles
             Dim LT As New List(Of Byte())
             If SubComando = SUBCOMANDO_LECTURA.LECTURA_MODO_PRODUCCION Then
                 ' Address and size pairs, in the order the blocks are filled.
-                Dim Bloques As New List(Of Integer) From {0, 91, 96, 49, 145, 3,
-                    148, IIf(mvarTipoBaliza = 3 Or mvarTipoBaliza = 5, 8, 3), 156, IIf(mvarTipoBaliza = 5, 2, 1)}
-                If mvarTipoBaliza = 5 Then Bloques.AddRange({DIRECCION_MEMORIA_MF09_PRO_BT, 1})
+                Dim Bloques As New List(Of Integer) From {DIRECCION_MF05_MEMORIA_PRO_PANELES, 91, DIRECCION_MF05_MEMORIA_FOTOCELULA_UMBRAL_NOCHE, 49, DIRECCION_MF05_MEMORIA_PRO_OFFSET_LUXES, 3,
+                    DIRECCION_MF05_MEMORIA_RITMOS_LATITUD_NS, IIf(mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF09, 8, 3), DIRECCION_MF05_MEMORIA_PRO_PWM_MINIMO, IIf(mvarTipoBaliza = CTE_TIPO_BALIZA_MF09, 2, 1)}
+                If mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then Bloques.AddRange({DIRECCION_MEMORIA_MF09_PRO_BT, 1})
                 ' The Bluetooth block is read under the same firmware condition it is written with,
                 ' after the basic block so that its password text is the one that stays.
                 If FirmwareConBloqueBluetooth() Then
@@ -66,14 +66,14 @@ Partial Module ModControles
     End Function
 
     Private Function DireccionBluetooth() As Integer
-        If mvarTipoBaliza = 2 Then Return DIRECCION_MEMORIA_BLUETOOTH_POWER_MF07
-        If mvarTipoBaliza = 3 Then Return DIRECCION_MEMORIA_BLUETOOTH_POWER_MF08
+        If mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 Then Return DIRECCION_MEMORIA_BLUETOOTH_POWER_MF07
+        If mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Then Return DIRECCION_MEMORIA_BLUETOOTH_POWER_MF08
         Return DIRECCION_MEMORIA_BLUETOOTH_POWER_MF09
     End Function
 
     Private Function DireccionFechaUltimaConfig() As Integer
-        If mvarTipoBaliza = 2 Then Return DIRECCION_MEMORIA_MF07_FECHA_ULTIMA_CONF
-        If mvarTipoBaliza = 3 Then Return DIRECCION_MEMORIA_MF08_FECHA_ULTIMA_CONF
+        If mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 Then Return DIRECCION_MEMORIA_MF07_FECHA_ULTIMA_CONF
+        If mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Then Return DIRECCION_MEMORIA_MF08_FECHA_ULTIMA_CONF
         Return DIRECCION_MEMORIA_MF09_FECHA_ULTIMA_CONF
     End Function
 
@@ -96,7 +96,7 @@ Partial Module ModControles
             ' 16-bit values are high byte first.
             Dim HL = Function(i As Integer) d(i) * 256 + d(i + 1)
 
-            If Direccion = 0 Then
+            If Direccion = DIRECCION_MF05_MEMORIA_PRO_PANELES Then
                 If d.Length < 91 Then Return False
                 With f05Configuracion
                     Rellenar_Control(.cmbConfProPanelesSolares, d(0))
@@ -132,22 +132,22 @@ Partial Module ModControles
                     Rellenar_Control(.nudProFenvejecimiento, BytesToFloat(d, 87, 4))
                 End With
 
-            ElseIf Direccion = 96 Then
+            ElseIf Direccion = DIRECCION_MF05_MEMORIA_FOTOCELULA_UMBRAL_NOCHE Then
                 If d.Length < 49 Then Return False
                 Rellenar_Control(f05Fotocelula.nudFotoUmbralNoche, d(0))
                 Rellenar_Control(f05Fotocelula.nudFotoUmbralDia, d(1))
                 Rellenar_Control(f05Fotocelula.nudFotoRetardoFotocelula, d(2))
-                Rellenar_Control(f05Fotocelula.chkFotoHibernacion, d(3) = 1)
+                Rellenar_Control(f05Fotocelula.chkFotoHibernacion, d(3) = SI)
                 Rellenar_Fecha(f05Fotocelula.dtpFotoHibernacion_FechaIni, d(4), d(5))
                 Rellenar_Fecha(f05Fotocelula.dtpFotoHibernacion_FechaFin, d(6), d(7))
-                Rellenar_Control(f05Fotocelula.chkFotoRelojAstronomico, d(8) = 1)
+                Rellenar_Control(f05Fotocelula.chkFotoRelojAstronomico, d(8) = SI)
                 Rellenar_Control(f05Fotocelula.nudFotoOffsetSeguridad, d(9))
-                Rellenar_Control(f05Comunicacion.chkComBluetoothActivo, d(10) = 1)
+                Rellenar_Control(f05Comunicacion.chkComBluetoothActivo, d(10) = SI)
                 ' 255, 255 stands for a password that is not a number; the Bluetooth block holds
                 ' its text.
                 If Not (d(11) = 255 And d(12) = 255) Then Rellenar_Control(f05Comunicacion.txtComBluetoothPass, HL(11))
                 Rellenar_Control(f05Comunicacion.txtComIrdaPass, HL(13))
-                Rellenar_Control(f05GPS.chkGpsActivarSincro, d(15) = 1)
+                Rellenar_Control(f05GPS.chkGpsActivarSincro, d(15) = SI)
                 Rellenar_Control(f05GPS.nudGpsOffsetSincronismo, d(16) / 10)
                 ' The zone is the list entry whose hour (+12) and minutes were sent.
                 Dim Zonas = f05GPS.cmbGpsZonasHorarias.DataSource
@@ -165,34 +165,34 @@ Partial Module ModControles
                 Rellenar_Control(f05Ritmos.nudRitmoHorasPico, d(28) / 10)
                 Rellenar_Control(f05Ritmos.nudRitmosLatitud, d(29))
                 Rellenar_Control(f05Ritmos.nudPowerAlBat_Atenuacion, d(31))
-                Rellenar_Control(f05Ritmos.chkPowerAlBat_BT, d(32) = 1)
-                Rellenar_Control(f05Ritmos.chkPowerAlBat_GPS, d(33) = 1)
+                Rellenar_Control(f05Ritmos.chkPowerAlBat_BT, d(32) = SI)
+                Rellenar_Control(f05Ritmos.chkPowerAlBat_GPS, d(33) = SI)
                 Rellenar_Control(f05Informacion.txtInfoNombre, BytesToString(d, 34, 15))
 
-            ElseIf Direccion = 145 Then
+            ElseIf Direccion = DIRECCION_MF05_MEMORIA_PRO_OFFSET_LUXES Then
                 If d.Length < 3 Then Return False
                 ' Bit 7 is the sign of the lux offset; FPWM is sent in hundredths.
                 Rellenar_Control(f05Configuracion.nudProOffsetLuxes, IIf(d(0) >= 128, 128 - d(0), d(0)))
                 Rellenar_Control(f05Configuracion.nudConfProFpwm, HL(1) / 100)
 
-            ElseIf Direccion = 148 Then
-                If d.Length < IIf(mvarTipoBaliza = 3 Or mvarTipoBaliza = 5, 8, 3) Then Return False
+            ElseIf Direccion = DIRECCION_MF05_MEMORIA_RITMOS_LATITUD_NS Then
+                If d.Length < IIf(mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF09, 8, 3) Then Return False
                 Rellenar_Control(f05Ritmos.cmbLatitud, d(0))
                 Rellenar_Control(f05Fotocelula.cmbFotoModoFuncionamiento, d(1))
                 Rellenar_Control(f05Fotocelula.nudFotoAtenuacionNocturna, d(2))
-                If mvarTipoBaliza = 3 Or mvarTipoBaliza = 5 Then
+                If mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
                     Rellenar_Control(f05Ritmos.nudPowerAlarmaTemperatura, BytesToFloat(d, 3, 4))
                     Rellenar_Control(f05Ritmos.nudPowerAlTemp_Atenuacion, d(7))
                 End If
 
-            ElseIf Direccion = 156 Then
-                If d.Length < IIf(mvarTipoBaliza = 5, 2, 1) Then Return False
+            ElseIf Direccion = DIRECCION_MF05_MEMORIA_PRO_PWM_MINIMO Then
+                If d.Length < IIf(mvarTipoBaliza = CTE_TIPO_BALIZA_MF09, 2, 1) Then Return False
                 Rellenar_Control(f05Configuracion.lblIoMinPorcentaje, d(0))
-                If mvarTipoBaliza = 5 Then Rellenar_Control(f05Configuracion.chkRotarDisplay, d(1) = 1)
+                If mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then Rellenar_Control(f05Configuracion.chkRotarDisplay, d(1) = SI)
 
-            ElseIf Direccion = DIRECCION_MEMORIA_MF09_PRO_BT And mvarTipoBaliza = 5 Then
+            ElseIf Direccion = DIRECCION_MEMORIA_MF09_PRO_BT And mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
                 If d.Length < 1 Then Return False
-                Rellenar_Control(f05Configuracion.chkProBluetoothActivo, d(0) = 1)
+                Rellenar_Control(f05Configuracion.chkProBluetoothActivo, d(0) = SI)
 
             ElseIf Direccion = DireccionBluetooth() Then
                 If d.Length < 7 Then Return False
@@ -374,9 +374,9 @@ Partial Module ModControles
                 Lista.Add("txtTestTemperatura", {T(223)})
                 Lista.Add("txtTestEstadoCarga", {T(669)})
             Case CTE_TIPO_ALARMAS_TEST
-                Lista.Add("txtTelemandosAlarmas", {T(318)})
+                Lista.Add("txtTelemandosAlarmas", {T(cFrase_Alarmas)})
             Case CTE_TIPO_ALARMAS_INFO
-                Lista.Add("txtInformacionAlarmas", {T(318)})
+                Lista.Add("txtInformacionAlarmas", {T(cFrase_Alarmas)})
             Case CTE_TIPO_ESTADO_ACTUAL
                 ' The main window's status summary, which the status parsers fill.
                 Lista.Add("txtMainModoFotocelula", {T(cCFR10).Replace(":", "")})

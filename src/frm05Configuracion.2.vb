@@ -53,11 +53,11 @@ Partial Public Class frm05Configuracion
             Dim cmbDataSource_divergencia = New List(Of String)
             ' Only types 2, 3 and 5 get divergences. For any other type the list stays empty, Text
             ' stays "", and the maximum intensity is not filled.
-            If (mvarTipoBaliza = 2) Then
+            If (mvarTipoBaliza = CTE_TIPO_BALIZA_MF07) Then
                 cmbDataSource_divergencia.Add("5")
                 cmbDataSource_divergencia.Add("12")
                 cmbDataSource_divergencia.Add("15")
-            ElseIf (mvarTipoBaliza = 3 Or mvarTipoBaliza = 5) Then
+            ElseIf (mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF09) Then
                 cmbDataSource_divergencia.Add("5")
                 cmbDataSource_divergencia.Add("8")
                 cmbDataSource_divergencia.Add("10")
@@ -160,13 +160,13 @@ Partial Public Class frm05Configuracion
         ' The order matters because cmbConfProColor.SelectedIndex is passed to GetIoMaxBaliza as a
         ' colour index. The fifth entry is appended last, so the first four indices are the same
         ' for every type.
-        clrDataSource.Add(mvarCadenaTraduccion(283))
-        clrDataSource.Add(mvarCadenaTraduccion(284))
-        clrDataSource.Add(mvarCadenaTraduccion(285))
-        clrDataSource.Add(mvarCadenaTraduccion(286))
+        clrDataSource.Add(mvarCadenaTraduccion(Registro.f07_Blanca))
+        clrDataSource.Add(mvarCadenaTraduccion(Registro.f07_Verde))
+        clrDataSource.Add(mvarCadenaTraduccion(Registro.f07_Roja))
+        clrDataSource.Add(mvarCadenaTraduccion(Registro.f07_Amarilla))
         'Solo los multidestello pueden ser tipo amarilla
-        If mvarTipoBaliza = 2 Then
-            clrDataSource.Add(mvarCadenaTraduccion(287))
+        If mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 Then
+            clrDataSource.Add(mvarCadenaTraduccion(Registro.f07_Azul))
         End If
 
         cmbConfProColor.DropDownListView.ItemHeight = 23

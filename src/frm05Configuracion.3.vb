@@ -171,7 +171,7 @@ Partial Public Class frm05Configuracion
             f05Informacion.txtInfoRefModSolar.Text = cmbConfProPanelesSolares.SelectedItem
 
             ' For MF07C with panel index 3, no battery capacity is shown, only "-".
-            If mvarTipoBaliza = TiposBaliza.MF07C AndAlso cmbConfProPanelesSolares.SelectedIndex = 3 Then
+            If mvarTipoBaliza = TiposBaliza.MF07C AndAlso cmbConfProPanelesSolares.SelectedIndex = TAM_PANELES_MF07.MBL120 Then
                 f05Ritmos.txtPowerBateriaAh.Text = "-"
                 f05Informacion.txtInfoBateriaAh.Text = "-"
             Else
@@ -192,19 +192,19 @@ Partial Public Class frm05Configuracion
     Public Function Actualizar_ImagenColor(ByRef PicBoxIn As PictureBox, ByRef LabelIn As Control, Index As Integer) As Object
         Try
             Select Case Index
-                Case 0
+                Case COLOR_DESTELLADOR.BLANCO
                     PicBoxIn.Image = My.Resources.icoLuzBlanca.GetThumbnailImage(40, 40, Nothing, IntPtr.Zero)
                     LabelIn.Text = mvarCadenaTraduccion(Registro.f07_Blanca)
-                Case 1
+                Case COLOR_DESTELLADOR.VERDE
                     PicBoxIn.Image = My.Resources.icoLuzVerde.GetThumbnailImage(40, 40, Nothing, IntPtr.Zero)
                     LabelIn.Text = mvarCadenaTraduccion(Registro.f07_Verde)
-                Case 2
+                Case COLOR_DESTELLADOR.ROJO
                     PicBoxIn.Image = My.Resources.icoLuzRoja.GetThumbnailImage(40, 40, Nothing, IntPtr.Zero)
                     LabelIn.Text = mvarCadenaTraduccion(Registro.f07_Roja)
-                Case 3
+                Case COLOR_DESTELLADOR.AMBAR
                     PicBoxIn.Image = My.Resources.icoLuzAmbar.GetThumbnailImage(40, 40, Nothing, IntPtr.Zero)
                     LabelIn.Text = mvarCadenaTraduccion(Registro.f07_Amarilla)
-                Case 4
+                Case COLOR_DESTELLADOR.AZUL
                     PicBoxIn.Image = My.Resources.icoLuzAzul.GetThumbnailImage(40, 40, Nothing, IntPtr.Zero)
                     LabelIn.Text = mvarCadenaTraduccion(Registro.f07_Azul)
             End Select
@@ -228,31 +228,31 @@ Partial Public Class frm05Configuracion
             ' For beacon types 3 and 5 the picture depends only on colour, and the model is always
             ' MCL360XS. Blue (index 4) reuses the white picture. Panel and divergence are still
             ' required by the check above.
-            If mvarTipoBaliza = 3 Or mvarTipoBaliza = 5 Then
+            If mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
                 Select Case cmbConfProColor.SelectedIndex
-                    Case 0, 4 : f05Informacion.picImagenBaliza.Image = My.Resources.MF08_XS_BLANCO
-                    Case 1 : f05Informacion.picImagenBaliza.Image = My.Resources.MF08_XS_VERDE
-                    Case 2 : f05Informacion.picImagenBaliza.Image = My.Resources.MF08_XS_ROJO
-                    Case 3 : f05Informacion.picImagenBaliza.Image = My.Resources.MF08_XS_AMARILLO
+                    Case COLOR_DESTELLADOR.BLANCO, COLOR_DESTELLADOR.AZUL : f05Informacion.picImagenBaliza.Image = My.Resources.MF08_XS_BLANCO
+                    Case COLOR_DESTELLADOR.VERDE : f05Informacion.picImagenBaliza.Image = My.Resources.MF08_XS_VERDE
+                    Case COLOR_DESTELLADOR.ROJO : f05Informacion.picImagenBaliza.Image = My.Resources.MF08_XS_ROJO
+                    Case COLOR_DESTELLADOR.AMBAR : f05Informacion.picImagenBaliza.Image = My.Resources.MF08_XS_AMARILLO
                 End Select
                 f05Informacion.lblInfoModelo.Text = "MCL360XS"
                 Exit Sub
             End If
 
             ' En el caso de ser la Baliza efectivamente MF07 XL o XL+
-            If cmbConfProPanelesSolares.SelectedIndex = 0 Then
+            If cmbConfProPanelesSolares.SelectedIndex = TAM_PANELES_MF07.MCL100 Then
                 Select Case cmbConfProDivergencia.SelectedIndex
                     Case 2
                         f05Informacion.picImagenBaliza.Image = My.Resources.MCL100_15
                         f05Informacion.lblInfoModelo.Text = "MCL100"
                 End Select
-            ElseIf cmbConfProPanelesSolares.SelectedIndex = 1 Then
+            ElseIf cmbConfProPanelesSolares.SelectedIndex = TAM_PANELES_MF07.MCL120 Then
                 Select Case cmbConfProDivergencia.SelectedIndex
                     Case 1
                         f05Informacion.picImagenBaliza.Image = My.Resources.MCL120_12
                         f05Informacion.lblInfoModelo.Text = "MCL120"
                 End Select
-            ElseIf cmbConfProPanelesSolares.SelectedIndex = 2 Then
+            ElseIf cmbConfProPanelesSolares.SelectedIndex = TAM_PANELES_MF07.MCL180 Then
                 Select Case cmbConfProDivergencia.SelectedIndex
                     Case 0
                         f05Informacion.picImagenBaliza.Image = My.Resources.MCL180_5
@@ -261,7 +261,7 @@ Partial Public Class frm05Configuracion
                         f05Informacion.picImagenBaliza.Image = My.Resources.MCL180_12
                         f05Informacion.lblInfoModelo.Text = "MCL180"
                 End Select
-            ElseIf cmbConfProPanelesSolares.SelectedIndex = 3 Then
+            ElseIf cmbConfProPanelesSolares.SelectedIndex = TAM_PANELES_MF07.MBL120 Then
                 Select Case cmbConfProDivergencia.SelectedIndex
                     Case 0
                         f05Informacion.picImagenBaliza.Image = My.Resources.MBL120_5
@@ -293,8 +293,8 @@ Partial Public Class frm05Configuracion
 
                 ' Beacon types 3 and 5 always use panel index 0, and the combo is locked before
                 ' the values are recalculated.
-                If mvarTipoBaliza = 3 Or mvarTipoBaliza = 5 Then
-                    f05Configuracion.cmbConfProPanelesSolares.SelectedIndex = 0
+                If mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
+                    f05Configuracion.cmbConfProPanelesSolares.SelectedIndex = TAM_PANELES_MF08.MCL360XS
                     f05Configuracion.cmbConfProPanelesSolares.Enabled = False
                 End If
 

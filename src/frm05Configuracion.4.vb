@@ -24,8 +24,8 @@ Partial Public Class frm05Configuracion
                         aDistintos = Split(mvarTablaIntensidadesBaliza(h), vbTab)
                         ' Each table row must have at least six tab-separated fields. A shorter
                         ' row throws and aborts the whole update.
-                        If aDistintos(5) = cmbConfProPanelesSolares.Text AndAlso InStr(strDistintos, "," & aDistintos(3) & ",") = 0 Then
-                            strDistintos = strDistintos & aDistintos(3) & ","
+                        If aDistintos(COLS_TABLA_INTENSIDADES.TAM_PANEL) = cmbConfProPanelesSolares.Text AndAlso InStr(strDistintos, "," & aDistintos(COLS_TABLA_INTENSIDADES.DIV_PROGRAMA) & ",") = 0 Then
+                            strDistintos = strDistintos & aDistintos(COLS_TABLA_INTENSIDADES.DIV_PROGRAMA) & ","
                         End If
                     End If
                 Next
@@ -64,7 +64,7 @@ Partial Public Class frm05Configuracion
                 f05Ritmos.btnRitmosFiltrarDestellos.Visible = True
                 ' On a colour change the flash image is redrawn only for types 3 and 5. A
                 ' divergence change always redraws it.
-                If mvarTipoBaliza = 3 Or mvarTipoBaliza = 5 Then Actualizar_ImagenDestellador()
+                If mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Or mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then Actualizar_ImagenDestellador()
             End If
             Actualizar_Info_Ritmo23()
             Actualizar_CamposExternos_Informativos()
@@ -254,7 +254,7 @@ Partial Public Class frm05Configuracion
         Try
             Cursor = Cursors.WaitCursor
             HabilitarBotones(False)
-            If frmMain.EnviarConfiguracion_Baliza(6, "") Then
+            If frmMain.EnviarConfiguracion_Baliza(SUBCOMANDO_ESCRITURA.NOTA_PRO, "") Then
                 MsgBoxOni(mvarCadenaTraduccion(422), MsgBoxStyle.Information, MsgBoxStyle.OkCancel, "", Nothing)
             End If
             Controles_ForeColor_Black(False)
@@ -367,7 +367,7 @@ Partial Public Class frm05Configuracion
             f05Informacion.txtInfoTipoMF05.Text = cmbConfProTipoDestellador.Text
             ' Type 2 with the third flasher option hides the peak-hours and latitude inputs. Every
             ' other combination shows them.
-            If mvarTipoBaliza = 2 AndAlso cmbConfProTipoDestellador.SelectedIndex = 2 Then
+            If mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 AndAlso cmbConfProTipoDestellador.SelectedIndex = 2 Then
                 f05Ritmos.nudRitmoHorasPico.Visible = False
                 f05Ritmos.nudRitmosLatitud.Visible = False
                 f05Ritmos.cmbLatitud.Visible = False
@@ -432,7 +432,7 @@ Partial Public Class frm05Configuracion
             End If
             HabilitarBotones(False)
             Cursor = Cursors.WaitCursor
-            If frmMain.EnviarConfiguracion_Baliza(10, "") Then MsgBoxOni("Log inicializado correctamente.", MsgBoxStyle.Information, MsgBoxStyle.OkCancel, "", Nothing)
+            If frmMain.EnviarConfiguracion_Baliza(SUBCOMANDO_ESCRITURA.INICIALIZAR_LOGS_MF09, "") Then MsgBoxOni("Log inicializado correctamente.", MsgBoxStyle.Information, MsgBoxStyle.OkCancel, "", Nothing)
 
             ' These resets run whether or not the reset command reported success.
             mvarFormularioModificado = False

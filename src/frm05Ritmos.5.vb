@@ -13,7 +13,7 @@ Partial Public Class frm05Ritmos
                 ' This renumbers the first column from 1 to 6. The edit grid needs at least six
                 ' rows; otherwise the exception shows message 457 and the read is not started.
                 For i = 0 To 5
-                    dgvRitmosPersonalesEdicion(0, i).Value = i + 1
+                    dgvRitmosPersonalesEdicion(COL_IND, i).Value = i + 1
                 Next
             End If
 
@@ -108,7 +108,7 @@ Partial Public Class frm05Ritmos
 
                 ' The personal table is sent from the backup file path, which
                 ' Save_RitmosPersonales_FicheroRespaldo has just rewritten from the screen.
-                If frmMain.EnviarConfiguracion_Baliza(2, RutaArchivo) Then
+                If frmMain.EnviarConfiguracion_Baliza(SUBCOMANDO_ESCRITURA.RITMOS_PERSONALES, RutaArchivo) Then
                     '//OK
                     MsgBoxOni(mvarCadenaTraduccion(461), MsgBoxStyle.Information, MsgBoxStyle.OkCancel, "", Nothing)
                 End If
@@ -117,8 +117,8 @@ Partial Public Class frm05Ritmos
 
                 ' Command 3 is sent only after command 4 succeeds. If either fails, message 462 is
                 ' skipped and no other message is shown.
-                If frmMain.EnviarConfiguracion_Baliza(4, RutaArchivo) Then
-                    If frmMain.EnviarConfiguracion_Baliza(3, RutaArchivo) Then
+                If frmMain.EnviarConfiguracion_Baliza(SUBCOMANDO_ESCRITURA.VERSION_TABLA_RITMOS, RutaArchivo) Then
+                    If frmMain.EnviarConfiguracion_Baliza(SUBCOMANDO_ESCRITURA.RITMOS, RutaArchivo) Then
                         '//OK
                         MsgBoxOni(mvarCadenaTraduccion(462), MsgBoxStyle.Information, MsgBoxStyle.OkCancel, "", Me)
                     End If
@@ -236,7 +236,7 @@ Partial Public Class frm05Ritmos
                 ' The buffer was seeded with the header before command 6. That is the same prefix
                 ' MontarTexto_FicheroRitmosPersonales writes, so MiArray(1) below is the line
                 ' after the header.
-                Resultado = frmMain.SolicitarConfiguracion_Baliza(6, 1000, 10)
+                Resultado = frmMain.SolicitarConfiguracion_Baliza(SUBCOMANDO_LECTURA.RITMOS_PERSONALES, 1000, 10)
 
                 Dim MiArray() As String
                 Dim CamposPrimeraLinea() As String
@@ -263,11 +263,11 @@ Partial Public Class frm05Ritmos
 
                 ' Command 8 is sent first, and its reply becomes the first line of the table. The
                 ' exact reply "255" followed by CRLF stops the read with message 467.
-                If frmMain.SolicitarConfiguracion_Baliza(8, 3000, 10) Then
+                If frmMain.SolicitarConfiguracion_Baliza(SUBCOMANDO_LECTURA.VERSION_TABLA_RITMOS, 3000, 10) Then
                     If mvarTablaRitmos_LeidaDeDispositivo <> ("255" & vbCrLf) Then
                         '//En el caso de leer todos los gtm no cambio la cabecera
                         mvarTablaRitmos_LeidaDeDispositivo = mvarTablaRitmos_LeidaDeDispositivo & mvarCadenaCabeceraRitmos
-                        Resultado = frmMain.SolicitarConfiguracion_Baliza(7, 1000, 10)
+                        Resultado = frmMain.SolicitarConfiguracion_Baliza(SUBCOMANDO_LECTURA.RITMOS, 1000, 10)
                     Else
                         MsgBoxOni(mvarCadenaTraduccion(467), MsgBoxStyle.Information, MsgBoxStyle.OkCancel, "", Nothing)
                         Resultado = False
@@ -597,12 +597,12 @@ Partial Public Class frm05Ritmos
                     LineaArrayStr = Split(mvarTablaIntensidadesBaliza(i), vbTab)
 
                     '//Filtros para encontrar la línea buscada
-                    If LineaArrayStr(5) = TamPanelIn _
-                     And LineaArrayStr(0) = ColorIn_str _
-                     And CorreccionDecimal(LineaArrayStr(3)) = CorreccionDecimal(DivIn) Then
+                    If LineaArrayStr(COLS_TABLA_INTENSIDADES.TAM_PANEL) = TamPanelIn _
+                     And LineaArrayStr(COLS_TABLA_INTENSIDADES.COLOR) = ColorIn_str _
+                     And CorreccionDecimal(LineaArrayStr(COLS_TABLA_INTENSIDADES.DIV_PROGRAMA)) = CorreccionDecimal(DivIn) Then
 
                         '//Intensidad
-                        IoMax = CorreccionDecimal(LineaArrayStr(7))
+                        IoMax = CorreccionDecimal(LineaArrayStr(COLS_TABLA_INTENSIDADES.I_MAX))
 
                         HayPatron = True
 
@@ -677,12 +677,12 @@ Partial Public Class frm05Ritmos
                     LineaArrayStr = Split(mvarTablaIntensidadesBaliza(i), vbTab)
 
                     '//Filtros para encontrar la línea buscada
-                    If LineaArrayStr(5) = TamPanelIn _
-                     And LineaArrayStr(0) = ColorIn_str _
-                     And CorreccionDecimal(LineaArrayStr(3)) = CorreccionDecimal(DivIn) Then
+                    If LineaArrayStr(COLS_TABLA_INTENSIDADES.TAM_PANEL) = TamPanelIn _
+                     And LineaArrayStr(COLS_TABLA_INTENSIDADES.COLOR) = ColorIn_str _
+                     And CorreccionDecimal(LineaArrayStr(COLS_TABLA_INTENSIDADES.DIV_PROGRAMA)) = CorreccionDecimal(DivIn) Then
 
                         '//Intensidad
-                        IoMin = CorreccionDecimal(LineaArrayStr(9))
+                        IoMin = CorreccionDecimal(LineaArrayStr(COLS_TABLA_INTENSIDADES.I_MIN))
 
                         HayPatron = True
 

@@ -49,11 +49,11 @@ Partial Public Class frm05Ritmos
 
                     ' A line with fewer than six fields throws here, which ends the search with
                     ' -1.
-                    If wContenidoLinea(5) = wPanel And
-                      wContenidoLinea(0) = wColor And
-                      CorreccionDecimal(wContenidoLinea(3)) = CorreccionDecimal(DivIn) Then
+                    If wContenidoLinea(COLS_TABLA_INTENSIDADES.TAM_PANEL) = wPanel And
+                      wContenidoLinea(COLS_TABLA_INTENSIDADES.COLOR) = wColor And
+                      CorreccionDecimal(wContenidoLinea(COLS_TABLA_INTENSIDADES.DIV_PROGRAMA)) = CorreccionDecimal(DivIn) Then
 
-                        wPotencia = CorreccionDecimal(wContenidoLinea(6))
+                        wPotencia = CorreccionDecimal(wContenidoLinea(COLS_TABLA_INTENSIDADES.POTENCIA_MAX))
                         wCombinacionEncontrada = True
                         Exit For
                     End If
@@ -96,8 +96,8 @@ Partial Public Class frm05Ritmos
                 If mvarTablaCuerpos(wIndex) <> "" Then
                     wContenidoLinea = Split(mvarTablaCuerpos(wIndex), vbTab)
 
-                    If wContenidoLinea(0) = wPanel Then
-                        Return CorreccionDecimal(wContenidoLinea(6))
+                    If wContenidoLinea(COLS_TABLA_CUERPOS.TAM_PANEL) = wPanel Then
+                        Return CorreccionDecimal(wContenidoLinea(COLS_TABLA_CUERPOS.BATERIA))
                     End If
                 End If
             Next
@@ -129,9 +129,9 @@ Partial Public Class frm05Ritmos
                 If mvarTablaCuerpos(wIndex) <> "" Then
                     wContenidoLinea = Split(mvarTablaCuerpos(wIndex), vbTab)
 
-                    If wContenidoLinea(0) = wPanel Then
+                    If wContenidoLinea(COLS_TABLA_CUERPOS.TAM_PANEL) = wPanel Then
                         ' Voltage comes from column 3 of the same row that GetBateriaAh reads.
-                        Return CorreccionDecimal(wContenidoLinea(3))
+                        Return CorreccionDecimal(wContenidoLinea(COLS_TABLA_CUERPOS.TENSION_SISTEMA))
                     End If
                 End If
             Next
@@ -173,10 +173,10 @@ Partial Public Class frm05Ritmos
 
                     ' Only the first matching row fills the outputs. When none matches they are
                     ' left unchanged and False is returned.
-                    If wContenidoLinea(0) = wPanel Then
-                        PotenciaSolarOut = CorreccionDecimal(wContenidoLinea(5))
-                        OrientacionOut = CorreccionDecimal(wContenidoLinea(2))
-                        VmppOut = CorreccionDecimal(wContenidoLinea(4))
+                    If wContenidoLinea(COLS_TABLA_CUERPOS.TAM_PANEL) = wPanel Then
+                        PotenciaSolarOut = CorreccionDecimal(wContenidoLinea(COLS_TABLA_CUERPOS.POTENCIA_SOLAR))
+                        OrientacionOut = CorreccionDecimal(wContenidoLinea(COLS_TABLA_CUERPOS.ORIENTACION))
+                        VmppOut = CorreccionDecimal(wContenidoLinea(COLS_TABLA_CUERPOS.TENSION_MPPV))
 
                         Return True
                     End If
@@ -201,7 +201,7 @@ Partial Public Class frm05Ritmos
         ' Every failure returns 0 rather than -1. Types -1 and 0 both mean no power bank.
         Try
             If TipoPowarBankIn = -1 Then Return 0.0
-            If TipoPowarBankIn = 0 Then Return 0.0
+            If TipoPowarBankIn = TAM_POWER_BANK.NINGUNO Then Return 0.0
 
             If IsNothing(mvarTablaPowerBanks) OrElse mvarTablaPowerBanks.Length = 0 Then
                 If Not mvarModoLecturaBaliza Then MsgBoxOni(mvarCadenaTraduccion(450), MsgBoxStyle.Exclamation)
@@ -217,8 +217,8 @@ Partial Public Class frm05Ritmos
                 If mvarTablaPowerBanks(wIndex) <> "" Then
                     wContenidoLinea = Split(mvarTablaPowerBanks(wIndex), vbTab)
 
-                    If wContenidoLinea(0) = wTamPowerBank Then
-                        wPotenciaBank = CorreccionDecimal(wContenidoLinea(6))
+                    If wContenidoLinea(COLS_TABLA_POWER_BANKS.TAM_POWER_BANK) = wTamPowerBank Then
+                        wPotenciaBank = CorreccionDecimal(wContenidoLinea(COLS_TABLA_POWER_BANKS.POTENCIA_ADICIONAL))
                         AddLogRitmos("Power Bank seleccionada: " & wTamPowerBank & " => Potencia: " & wPotenciaBank & vbCrLf & vbCrLf, Color.Blue)
                         Exit For
                     End If
@@ -430,7 +430,7 @@ Partial Public Class frm05Ritmos
                 If Calculos_FASE_1(wDutyFases, wPWMFases) Then
 
                     'CONTROLAREMOS SI SE TRATA DE UN MF07 TIPO C PARA SALIR INMEDIATAMENTE DESPUES DE VERIFICAR QUE EL PASO 1 SE HACE DE FORMA VALIDA
-                    If mvarTipoBaliza = 2 AndAlso f05Configuracion.cmbConfProTipoDestellador.SelectedIndex = 2 Then
+                    If mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 AndAlso f05Configuracion.cmbConfProTipoDestellador.SelectedIndex = 2 Then
                         AddLogRitmos("FASE 1 OK + MF07 TIPO C  => HEMOS TERMINADO OK.", Color.DarkViolet)
 
                         mvarMostrarMsgBox = True

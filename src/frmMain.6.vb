@@ -106,7 +106,7 @@ Partial Public Class frmMain
                         'Trama respuesta Here I Am
 
                         'Solicitar la lectura del tipo de alimentacion
-                        mTramaLecturaAlimentacion = EnviarTrama_EsperarRespuesta(MontarTrama_SolicitudGeneral(COMANDO.LECTURA, 0, 5, 1), TramaRespuesta, 1000, 2)
+                        mTramaLecturaAlimentacion = EnviarTrama_EsperarRespuesta(MontarTrama_SolicitudGeneral(COMANDO.LECTURA, SUBCOMANDO_LECTURA.CONFIGURACION, DIRECCION_MF05_MEMORIA_PRO_TIPO, 1), TramaRespuesta, 1000, 2)
                         DesconectarCom()
 
                         If ProcesadoComun_RespuestaValorada(TramaRespuesta) Then
@@ -417,7 +417,7 @@ Partial Public Class frmMain
                 If (mvarTipoBaliza = TIPO_BALIZA.PRODUCCION_BLUETOOTH Or mvarTipoBaliza = TIPO_BALIZA.PRODUCCION_CABLE) Then
                     ' Production models always get index 0 in the solar panel combo, locked
                     ' against change.
-                    f05Configuracion.cmbConfProPanelesSolares.SelectedIndex = 0
+                    f05Configuracion.cmbConfProPanelesSolares.SelectedIndex = TAM_PANELES_MF08.MCL360XS
                     f05Configuracion.cmbConfProPanelesSolares.Enabled = False
                 End If
 
@@ -429,13 +429,13 @@ Partial Public Class frmMain
 
                 ' After the rhythm read, any value other than 1 counts as failure. Presetting 2
                 ' makes failure the result unless the value becomes 1.
-                mvarResultadoLecturaRitmosPersonales = 2
+                mvarResultadoLecturaRitmosPersonales = RESULTADO_LECTURA.ERROR_NO_OK
                 f05Ritmos.mvarModificacionEnRitmosPersonales = False
 
                 Call f05Ritmos.Lectura_Ritmos_DesdeDispositivo(True)
 
                 Dim mMensajeRitmos As String
-                If (mvarResultadoLecturaRitmosPersonales = 1) Then
+                If (mvarResultadoLecturaRitmosPersonales = RESULTADO_LECTURA.OK) Then
                     mMensajeRitmos = mvarCadenaTraduccion(CTE_CADENA.MENSAJE_LECTURA_RITMOS_CORRECTA)
                 Else
                     mMensajeRitmos = mvarCadenaTraduccion(CTE_CADENA.MENSAJE_LECTURA_RITMOS_ERROR)

@@ -34,7 +34,7 @@ Partial Public Class frmMain
             txtMainIrdaActivado.Text = ""
             txtMainVbat.Text = ""
             picMainColor.Text = ""
-            If SolicitarConfiguracion_Baliza(2, 2000, 2) = True Then
+            If SolicitarConfiguracion_Baliza(SUBCOMANDO_LECTURA.ESTADO_EXTRAS, 2000, 2) = True Then
                 Call MsgBoxOni(mvarCadenaTraduccion(446), MsgBoxStyle.Information)
             End If
             ' Any selected port name containing "COM" shows the Bluetooth checkbox.
@@ -79,33 +79,33 @@ Partial Public Class frmMain
             ' returning early.
             If TramaIn(10) = &H1S Then
                 Select Case Tipo
-                    Case &H0S
+                    Case COMANDO.LECTURA
                         Select Case SubTipo
-                            Case &H0S
+                            Case SUBCOMANDO_LECTURA.CONFIGURACION
                                 Return Rellenar_Controles_CONFIGURACION(TramaIn)
-                            Case &H1S
+                            Case SUBCOMANDO_LECTURA.ESTADO
                                 Call Rellenar_Controles_ESTADO(TramaIn)
-                            Case &H2S
+                            Case SUBCOMANDO_LECTURA.ESTADO_EXTRAS
                                 Call Rellenar_Controles_ESTADO_EXTRAS(TramaIn)
-                            Case &H4S
+                            Case SUBCOMANDO_LECTURA.ALARMAS
                                 Call Rellenar_Controles_ALARMAS(TramaIn)
-                            Case &H5S
+                            Case SUBCOMANDO_LECTURA.POSICION_GPS
                                 Call Rellenar_Controles_GPS(TramaIn)
-                            Case &H3S
+                            Case SUBCOMANDO_LECTURA.PARAM_TEST
                                 Call Rellenar_Controles_TEST(TramaIn)
-                            Case &H6S
+                            Case SUBCOMANDO_LECTURA.RITMOS_PERSONALES
                                 Call Completar_FicheroVirtual_Ritmos(TramaIn)
-                            Case &H7S
+                            Case SUBCOMANDO_LECTURA.RITMOS
                                 Call Completar_FicheroVirtual_Ritmos(TramaIn)
-                            Case &H8S
+                            Case SUBCOMANDO_LECTURA.VERSION_TABLA_RITMOS
                                 Call Completar_FicheroVirtual_Ritmos_versionTabla(TramaIn)
                         End Select
-                    Case &H1S
+                    Case COMANDO.ESCRITURA
                         Select Case SubTipo
-                            Case &H0S
-                            Case &H1S
+                            Case SUBCOMANDO_ESCRITURA.CONFIGURACION_BASICA
+                            Case SUBCOMANDO_ESCRITURA.CONFIGURACION_PRO
                         End Select
-                    Case &H2S
+                    Case COMANDO.TELEMADOS
                 End Select
                 Return True
             Else
@@ -211,7 +211,7 @@ Partial Public Class frmMain
 
             ' User type 1 switches to the PRO configuration; the backup and erase buttons are
             ' hidden for every user.
-            If MySettings.TipoUsuario = 1 Then
+            If MySettings.TipoUsuario = MODO_USUARIO.TELSAREX Then
                 mvarModoUsuario = MODO_USUARIO.TELSAREX
                 Call Habilitar_Configuracion_PRO()
             End If
@@ -250,22 +250,22 @@ Partial Public Class frmMain
         If btnBTConectarMain.Tag = "START" Then
             Call ActualizarColumnasGridBluetooth()
             If dgvDispBT.Rows.Count = 0 Then
-                Call ConexionBluetooth(1, False)
+                Call ConexionBluetooth(CONEXION.BUSCAR, False)
             Else
                 pnlGridBluetooth.BringToFront()
                 pnlGridBluetooth.Visible = True
             End If
         Else
-            Call ConexionBluetooth(3, False)
+            Call ConexionBluetooth(CONEXION.DESCONECTAR, False)
         End If
     End Sub
 
 #Region "Panel BlueTooth"
     Private Sub BtnConectarBT_Click(sender As Object, e As EventArgs) Handles btnBTConectar.Click
-        Call ConexionBluetooth(2, False)
+        Call ConexionBluetooth(CONEXION.CONECTAR, False)
     End Sub
     Private Sub BtnRefrescarBT_Click(sender As Object, e As EventArgs) Handles btnBTRefrescar.Click
-        Call ConexionBluetooth(1, False)
+        Call ConexionBluetooth(CONEXION.BUSCAR, False)
     End Sub
     Private Sub BtnCancelarBT_Click(sender As Object, e As EventArgs) Handles btnBTCancelar.Click
         Try
@@ -341,8 +341,8 @@ Partial Public Class frmMain
             mvarEstableciendoConexionBT = False
             btnBTConectarMain.Enabled = True
             btnBTConectarMain.Tag = "START"
-            btnBTConectarMain.Text = mvarCadenaTraduccion(702).Replace("GPRS", "BLUETOOTH")
-            lblBTEstadoConexion.Text = mvarCadenaTraduccion(703) & ": " & mvarCadenaTraduccion(698)
+            btnBTConectarMain.Text = mvarCadenaTraduccion(cFrase_702_ConnectGPRS).Replace("GPRS", "BLUETOOTH")
+            lblBTEstadoConexion.Text = mvarCadenaTraduccion(cTextoConexion) & ": " & mvarCadenaTraduccion(cFraseDesconectado)
             pboxConBTEstadoConexion.BackgroundImage = My.Resources.Rojo
             txtLogBT.Text = ""
             chkMainBluetooth.Enabled = True
@@ -374,7 +374,7 @@ Partial Public Class frmMain
                 'Hay que probar Lectura, por si es un M218DC
                 Dim TramasLectura As List(Of Byte()) = New List(Of Byte())
 
-                Dim mTrama_Lectura As Byte() = MontarTrama_SolicitudGeneral(ModConstantes.COMANDO.LECTURA, 1, 0, 0)
+                Dim mTrama_Lectura As Byte() = MontarTrama_SolicitudGeneral(ModConstantes.COMANDO.LECTURA, ModConstantes.SUBCOMANDO_LECTURA.ESTADO, 0, 0)
                 TramasLectura.Add(ArrayCopy(mTrama_Lectura))
                 Dim RespuestaLectura As String = ""
                 Dim EstadoLecturaDC_TEST As Byte() = EnviarTrama_EsperarRespuesta(TramasLectura(0), RespuestaLectura, 2000, 2)
@@ -383,7 +383,7 @@ Partial Public Class frmMain
                 If InStr(RespuestaLectura, "DISPOSITIVO_") > 0 Then
                     TramasLectura.Clear()
                     'Petición datos
-                    mTrama_Lectura = MontarTrama_SolicitudGeneral(ModConstantes.COMANDO.LECTURA, 1, 0, 0)
+                    mTrama_Lectura = MontarTrama_SolicitudGeneral(ModConstantes.COMANDO.LECTURA, ModConstantes.SUBCOMANDO_LECTURA.ESTADO, 0, 0)
                     TramasLectura.Add(ArrayCopy(mTrama_Lectura))
                     EstadoLecturaDC_TEST = EnviarTrama_EsperarRespuesta(TramasLectura(0), RespuestaLectura, 2000, 2)
                 End If
@@ -425,7 +425,7 @@ Partial Public Class frmMain
                         ' A type that does not match the selected beacon returns True with no
                         ' version warning. The caller tells this case apart through
                         ' mvarTipoDispositivoSegunTramaWho, which stays empty otherwise.
-                        If (mvarTipoBaliza = 2 And TipoBalizaIn <> "MF07") Or (mvarTipoBaliza = 3 And TipoBalizaIn <> "MF08") Or (mvarTipoBaliza = 5 And TipoBalizaIn <> "MF09") Then
+                        If (mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 And TipoBalizaIn <> "MF07") Or (mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 And TipoBalizaIn <> "MF08") Or (mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 And TipoBalizaIn <> "MF09") Then
                             mvarTipoDispositivoSegunTramaWho = TipoBalizaIn
                             TipoBalizaValidoIn = False
                         End If
@@ -452,7 +452,7 @@ Partial Public Class frmMain
                 Else
                     ResultadoIn = True
                 End If
-                If mvarTipoBaliza = 5 Then
+                If mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
                     f05Configuracion.chkRotarDisplay.Visible = True
                 Else
                     f05Configuracion.chkRotarDisplay.Visible = False
@@ -552,11 +552,11 @@ Partial Public Class frmMain
     Private Function VersionValidaFirmware(FwIn As String) As Boolean
         Try
             Dim CTE_FIRMWARE_MINIMO_VALIDO As String = ""
-            If mvarTipoBaliza = 2 Then
+            If mvarTipoBaliza = CTE_TIPO_BALIZA_MF07 Then
                 CTE_FIRMWARE_MINIMO_VALIDO = CTE_FIRMWARE_MINIMO_VALIDO_MF07
-            ElseIf mvarTipoBaliza = 3 Then
+            ElseIf mvarTipoBaliza = CTE_TIPO_BALIZA_MF08 Then
                 CTE_FIRMWARE_MINIMO_VALIDO = CTE_FIRMWARE_MINIMO_VALIDO_MF08
-            ElseIf mvarTipoBaliza = 5 Then
+            ElseIf mvarTipoBaliza = CTE_TIPO_BALIZA_MF09 Then
                 CTE_FIRMWARE_MINIMO_VALIDO = CTE_FIRMWARE_MINIMO_VALIDO_MF09
             End If
             Dim FwRevisado As String = RevisarFw_Numeric(FwIn)

@@ -50,7 +50,7 @@ Public Class ConLinternaTests
         Dim respuestas = Responder(avisos)
         Rellenar_Controles_ESTADO(New Byte(63) {})
         respuestas.Stop()
-        Assert.Equal(mvarCadenaTraduccion(318) & ": 0" & vbCrLf, f05Telemandos.txtTelemandosAlarmas.Text)
+        Assert.Equal(mvarCadenaTraduccion(cFrase_Alarmas) & ": 0" & vbCrLf, f05Telemandos.txtTelemandosAlarmas.Text)
     End Sub
 
     ' Closing the window with the port open asks first; "No" keeps the window and the port open.
@@ -73,7 +73,7 @@ Public Class ConLinternaTests
     <Fact>
     Public Sub Consola_MuestraLaTramaEnviadaYLaRecibida()
         Pulsar(f05Configuracion.btnShowConsola)
-        Dim trama = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, 2, 0, 0)
+        Dim trama = MontarTrama_SolicitudGeneral(COMANDO.LECTURA, SUBCOMANDO_LECTURA.ESTADO_EXTRAS, 0, 0)
         Dim respuesta = EnviarTrama_EsperarRespuesta(trama, "")
         Dim lineas = elnevo.My.MyProject.Forms.frmConsola.rtbConsola.Lines
         elnevo.My.MyProject.Forms.frmConsola.Close()

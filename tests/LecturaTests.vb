@@ -5,8 +5,8 @@ Public Class LecturaTests
     Friend Shared Function RespuestaDeLectura(escritura As Byte()) As Byte()
         Dim r As Byte() = CType(escritura.Clone(), Byte())
         r(0) = 35
-        r(5) = 0
-        r(6) = 0
+        r(5) = COMANDO.LECTURA
+        r(6) = SUBCOMANDO_LECTURA.CONFIGURACION
         r(10) = 1
         CalcularCRC16(r, r.Length - 3, True)
         Return r
@@ -17,7 +17,7 @@ Public Class LecturaTests
     <Fact>
     Public Sub SolicitudGeneral_EsLaTramaDeSondeo()
         mvarCabeceraTramaRespuesta = "#MF9"
-        Assert.Equal(New Byte() {64, 77, 70, 57, 13, 0, 0, 0, 0, 0, 1, 22, 4}, MontarTrama_SolicitudGeneral(COMANDO.LECTURA, 0, 0, 1))
+        Assert.Equal(New Byte() {64, 77, 70, 57, 13, 0, 0, 0, 0, 0, 1, 22, 4}, MontarTrama_SolicitudGeneral(COMANDO.LECTURA, SUBCOMANDO_LECTURA.CONFIGURACION, 0, 1))
 
         Dim ritmos = MontarGrupoTramas_LecturaDispositivo(SUBCOMANDO_LECTURA.RITMOS_PERSONALES)
         Assert.Equal(6, ritmos.Count)
@@ -110,14 +110,14 @@ Public Class LecturaTests
         mvarTipoBaliza = CTE_TIPO_BALIZA_MF09
         mvarCabeceraTramaRespuesta = "#MF9"
         Dim Respuesta = Function(direccion As Integer, datos As Byte())
-                            Return RespuestaDeLectura(MontarTrama_EscrituraDispositivo_General(1, 0, datos, direccion))
+                            Return RespuestaDeLectura(MontarTrama_EscrituraDispositivo_General(COMANDO.ESCRITURA, SUBCOMANDO_ESCRITURA.CONFIGURACION_BASICA, datos, direccion))
                         End Function
         Assert.False(Rellenar_Controles_CONFIGURACION(Respuesta(300, {1, 2, 3})))
-        Assert.False(Rellenar_Controles_CONFIGURACION(Respuesta(96, {1, 2, 3})))
+        Assert.False(Rellenar_Controles_CONFIGURACION(Respuesta(DIRECCION_MF05_MEMORIA_FOTOCELULA_UMBRAL_NOCHE, {1, 2, 3})))
 
         mvarLecturaIncidencias = {}
-        Assert.True(Rellenar_Controles_CONFIGURACION(Respuesta(20097, {1, 44, 12})))
-        Assert.True(Rellenar_Controles_CONFIGURACION(Respuesta(20100, Enumerable.Repeat(CByte(7), 80).ToArray())))
+        Assert.True(Rellenar_Controles_CONFIGURACION(Respuesta(DIRECCION_MEMORIA_MF09_INCIDENCIAS_TOTALES, {1, 44, 12})))
+        Assert.True(Rellenar_Controles_CONFIGURACION(Respuesta(DIRECCION_MEMORIA_MF09_INCIDENCIAS_MIN, Enumerable.Repeat(CByte(7), 80).ToArray())))
         Assert.True(Rellenar_Controles_CONFIGURACION(Respuesta(20180, Enumerable.Repeat(CByte(8), 80).ToArray())))
         Assert.Equal(300, mvarNumIncidenciasTotales)
         Assert.Equal(12, mvarNumIncidenciasActuales)
