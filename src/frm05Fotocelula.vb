@@ -36,7 +36,7 @@ Public Class frm05Fotocelula
     Public Sub Inicializar_Textos_Formulario()
         ' A failing lookup does not stop the rest of the setup.
         On Error Resume Next
-        ' Index 1 is the attenuated mode (frmMain.6.vb); index 0 is the mode it falls back to.
+        ' Index 1 is the attenuated mode (frmMain.LecturaEscrituraBaliza.vb); index 0 is the mode it falls back to.
         Dim lstModos As New List(Of String)
         lstModos.Add("Adaptativo")
         lstModos.Add("Atenuado")
