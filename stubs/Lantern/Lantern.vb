@@ -48,7 +48,7 @@ Module Lantern
         For i = 0 To Fabrica.Length - 1 Step 2
             mvarMemoria(Fabrica(i)) = Fabrica(i + 1)
         Next
-        ' The base table as the program writes it from that file (LineaRitmoToBytes, ModControles.5.vb):
+        ' The base table as the program writes it from that file (LineaRitmoToBytes, ModControles.TramasEscritura.vb):
         ' name in 16 bytes, period, duty, shortest flash, the number of flash and eclipse times, then
         ' the times; times in twentieths of a second, two bytes high first.
         Dim tabla() As String = IO.File.ReadAllLines(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "TablasRitmos_MF0" & If(mvarModelo = "7", "7", "8"), "TablaRitmos1.rtm"))
